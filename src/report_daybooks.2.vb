@@ -1,0 +1,288 @@
+Partial Public Class report_daybooks
+    Inherits System.Windows.Forms.Form
+
+    Dim rowCount As Object
+    Dim bankob As Double
+    Dim ct1 As Double
+    Dim bt1 As Double
+    Dim ct2 As Double
+    Dim bt2 As Double
+    Private Sub btn_cash_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_cash.Click
+        ' Each branch loads the book's rows into out. It then resets the paging state (rowCount,
+        ' pageCount, lastRow) and the totals, so a second preview does not carry on from the last
+        ' one.
+        If Report = "Cashbook" Then
+            Dim obj As New class_report
+            Dim ObjTrans As New class_trans
+
+            cashob = ObjTrans.GetAccBalance_New(10001001, "0", "0", dt_from.Value, "ob")
+            ' FormatNumber returns a string, which is converted back into the Double. This rounds
+            ' the balance to two decimals, so 1234.567 becomes 1234.57.
+            cashob = FormatNumber(cashob, 2)
+            bankob = ObjTrans.GetAccBalance_New(10002001, "0", "0", dt_from.Value, "ob")
+            bankob = FormatNumber(bankob, 2)
+
+            out = obj.cashBookReportNew(dt_from.Value, dt_to.Value)
+            rowCount = 0
+            d = #01/01/2000#
+
+            Dim pd As New Printing.PrintDocument
+            Dim PaperSize As New Printing.PaperSize
+            ct1 = FormatNumber(0, 2)
+            ct2 = FormatNumber(0, 2)
+            bt1 = FormatNumber(0, 2)
+            bt2 = FormatNumber(0, 2)
+
+            PrintDocument1.DefaultPageSettings.PaperSize = prnt.PapperSizeSetting(PrintDocument1, "A4")
+            PrintPreviewDialog1.Document = PrintDocument1
+            With PrintDocument1
+                .DefaultPageSettings.Margins.Top = 0
+                .DefaultPageSettings.Landscape = True
+            End With
+            pageCount = 1
+            ' If the query returns no rows, lastRow is -1. This branch has no empty-table check,
+            ' so the preview still opens.
+            lastRow = out.Rows.Count - 1
+        ElseIf Report = "Daybook" Then
+            Dim obj As New class_report
+            Dim ObjTrans As New class_trans
+            cashob = ObjTrans.GetAccBalance_New(10001001, "0", "0", dt_from.Value, "ob")
+            cashob = FormatNumber(cashob, 2)
+            bankob = 0
+            out = obj.GetDaybookForAudit(dt_from.Value, dt_to.Value)
+            rowCount = 0
+            d = #01/01/2000#
+
+            Dim pd As New Printing.PrintDocument
+            Dim PaperSize As New Printing.PaperSize
+            ct1 = FormatNumber(0, 2)
+            ct2 = FormatNumber(0, 2)
+            bt1 = FormatNumber(0, 2)
+            bt2 = FormatNumber(0, 2)
+
+            PrintDocument1.DefaultPageSettings.PaperSize = prnt.PapperSizeSetting(PrintDocument1, "A4")
+            PrintPreviewDialog1.Document = PrintDocument1
+            With PrintDocument1
+                .DefaultPageSettings.Margins.Top = 0
+                .DefaultPageSettings.Landscape = True
+            End With
+            pageCount = 1
+            lastRow = out.Rows.Count - 1
+        ElseIf Report = "Salesbook" Then
+            Dim obj As New class_report
+            out = obj.SalesJournal(Format(dt_from.Value, "yyyy-MM-dd"), Format(dt_to.Value, "yyyy-MM-dd"))
+            ' An empty result stops here, before the preview opens.
+            If out.Rows.Count = 0 Then
+                MsgBox("No Data...")
+                Exit Sub
+            End If
+            rowCount = 0
+            d = #01/01/2000#
+
+            Dim pd As New Printing.PrintDocument
+            Dim PaperSize As New Printing.PaperSize
+            PrintDocument1.DefaultPageSettings.PaperSize = prnt.PapperSizeSetting(PrintDocument1, "A4")
+            PrintPreviewDialog1.Document = PrintDocument1
+            With PrintDocument1
+                .DefaultPageSettings.Margins.Top = 0
+                .DefaultPageSettings.Landscape = True
+            End With
+            pageCount = 1
+            lastRow = out.Rows.Count - 1
+        ElseIf Report = "ChequesIssue" Then
+            Dim obj As New class_report
+            ' bankob is only rounded here, not fetched. It keeps the value from the last Cashbook
+            ' or Daybook run, or 0 if neither has run yet.
+            bankob = FormatNumber(bankob, 2)
+            out = obj.ChequeIssues(Format(dt_from.Value, "yyyy-MM-dd"), Format(dt_to.Value, "yyyy-MM-dd"))
+            If out.Rows.Count = 0 Then
+                MsgBox("No Data...")
+                Exit Sub
+            End If
+            rowCount = 0
+            d = #01/01/2000#
+
+            Dim pd As New Printing.PrintDocument
+            Dim PaperSize As New Printing.PaperSize
+
+            PrintDocument1.DefaultPageSettings.PaperSize = prnt.PapperSizeSetting(PrintDocument1, "A4")
+            PrintPreviewDialog1.Document = PrintDocument1
+            With PrintDocument1
+                .DefaultPageSettings.Margins.Top = 0
+                .DefaultPageSettings.Landscape = True
+            End With
+            pageCount = 1
+            lastRow = out.Rows.Count - 1
+        ElseIf Report = "GeneralJournal" Then
+            Dim ObjRpt As New class_report
+            out = ObjRpt.GetGeneralJournal(Format(dt_from.Value, "yyyy-MM-dd"), Format(dt_to.Value, "yyyy-MM-dd"))
+            If out.Rows.Count = 0 Then
+                MsgBox("No Data...")
+                Exit Sub
+            End If
+            rowCount = 0
+            d = #01/01/2000#
+
+            Dim pd As New Printing.PrintDocument
+            Dim PaperSize As New Printing.PaperSize
+            PrintDocument1.DefaultPageSettings.PaperSize = prnt.PapperSizeSetting(PrintDocument1, "A4")
+            PrintPreviewDialog1.Document = PrintDocument1
+            With PrintDocument1
+                .DefaultPageSettings.Margins.Top = 0
+                ' The general journal is the only book printed in portrait. All the others are
+                ' landscape.
+                .DefaultPageSettings.Landscape = False
+            End With
+            pageCount = 1
+            lastRow = out.Rows.Count - 1
+
+        ElseIf Report = "Purchasebook" Then
+            Dim ObjRpt As New class_report
+            out = ObjRpt.PurchaseDayBook(Format(dt_from.Value, "yyyy-MM-dd"), Format(dt_to.Value, "yyyy-MM-dd"))
+            If out.Rows.Count = 0 Then
+                MsgBox("No Data...")
+                Exit Sub
+            End If
+            rowCount = 0
+            d = #01/01/2000#
+
+            Dim pd As New Printing.PrintDocument
+            Dim PaperSize As New Printing.PaperSize
+            PrintDocument1.DefaultPageSettings.PaperSize = prnt.PapperSizeSetting(PrintDocument1, "A4")
+            PrintPreviewDialog1.Document = PrintDocument1
+            With PrintDocument1
+                .DefaultPageSettings.Margins.Top = 0
+                .DefaultPageSettings.Landscape = True
+            End With
+            pageCount = 1
+            lastRow = out.Rows.Count - 1
+        ElseIf Report = "Stock_consol" Then
+            Dim obj As New class_report
+            Dim ObjTrans As New class_trans
+
+
+
+            out = obj.GetConsolidatedStockTrans(dt_from.Value, dt_to.Value)
+            rowCount = 0
+            d = #01/01/2000#
+
+            Dim pd As New Printing.PrintDocument
+            Dim PaperSize As New Printing.PaperSize
+            ct1 = FormatNumber(0, 2)
+            ct2 = FormatNumber(0, 2)
+            bt1 = FormatNumber(0, 2)
+            bt2 = FormatNumber(0, 2)
+
+            PrintDocument1.DefaultPageSettings.PaperSize = prnt.PapperSizeSetting(PrintDocument1, "A4")
+            PrintPreviewDialog1.Document = PrintDocument1
+            With PrintDocument1
+                .DefaultPageSettings.Margins.Top = 0
+                .DefaultPageSettings.Landscape = True
+            End With
+            pageCount = 1
+            lastRow = out.Rows.Count - 1
+        End If
+
+        ' This runs even when Report matches no branch. In that case no state is reset and the
+        ' preview shows whatever PrintDocument1 was last set up for.
+        PrintPreviewDialog1.ShowDialog()
+    End Sub
+
+    Private Sub report_daybooks_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        Dim newb As New ToolStripButton
+        ' Replaces the preview's stock print button with one that runs PrintPreview_PrintClick, so
+        ' printing goes through a page-range dialog instead of printing straight away. It assumes
+        ' Controls(1) is the preview's ToolStrip and that item 0 and image 0 are its print button.
+        newb.Image = CType(PrintPreviewDialog1.Controls(1), ToolStrip).ImageList.Images(0)
+        newb.ToolTipText = "Print"
+        newb.DisplayStyle = ToolStripItemDisplayStyle.Image
+        AddHandler newb.Click, AddressOf PrintPreview_PrintClick
+
+        CType(PrintPreviewDialog1.Controls(1), ToolStrip).Items.RemoveAt(0)
+        CType(PrintPreviewDialog1.Controls(1), ToolStrip).Items.Insert(0, newb)
+        PrintPreviewDialog1.Document = PrintDocument1
+        ' With this False, drawing coordinates start at the printable area's top-left corner, not
+        ' at the margins.
+        PrintDocument1.OriginAtMargins = False
+        dt_from.Format = DateTimePickerFormat.Custom
+        dt_to.Format = DateTimePickerFormat.Custom
+        dt_from.CustomFormat = "dd-MM-yyyy"
+        dt_to.CustomFormat = "dd-MM-yyyy"
+        pnl_dt_from.Format = DateTimePickerFormat.Custom
+        pnl_dt_to.Format = DateTimePickerFormat.Custom
+        pnl_dt_from.CustomFormat = "dd-MM-yyyy"
+        pnl_dt_to.CustomFormat = "dd-MM-yyyy"
+
+    End Sub
+
+    Private Sub PrintPreview_PrintClick(ByVal sender As Object, ByVal e As EventArgs)
+
+        ' GeneralJournal and Purchasebook have no branch here, so the print button does nothing
+        ' for them.
+        If Report = "Cashbook" Then
+            CashPrint()
+        ElseIf Report = "GD_sub_journal" Then
+            GDPrint()
+        ElseIf Report = "Salesbook" Then
+            SalesPrint()
+        ElseIf Report = "StockReg" Then
+            StockPrint()
+        ElseIf Report = "ChequesIssue" Then
+            ChequeIssuePrint()
+        ElseIf Report = "Daybook" Then
+            DBPrint()
+        ElseIf Report = "Stock_consol" Then
+            ConsolidatedStockPrint()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' noprint is True only while Print() runs. It is False whenever the preview renders pages.
+    ''' </summary>
+    Dim noprint
+    Private Sub ChequeIssuePrint()
+        Try
+            Dim ObjTrans As New class_trans
+            PrintDialog1.Document = PrintDocument1
+            PrintDialog1.AllowSomePages = True
+
+            If PrintDialog1.ShowDialog() = DialogResult.OK Then
+                ' Gd_print_array is read as a table of pageno and row_end values. It is used to
+                ' turn the chosen page range back into rows.
+                out1 = Orpt1.Gd_print_array
+                For k As Integer = 0 To out1.Rows.Count - 1
+                    ' A page number with no matching pageno row leaves pageCount and lastRow at
+                    ' their earlier values.
+                    If out1(k).Item("pageno") = PrintDialog1.PrinterSettings.FromPage Then
+                        pageCount = PrintDialog1.PrinterSettings.FromPage
+                    End If
+                    If out1(k).Item("pageno") = PrintDialog1.PrinterSettings.ToPage Then
+                        ' If the last chosen page has row_end 75, printing stops after row index
+                        ' 74.
+                        lastRow = out1(k).Item("row_end") - 1
+                    End If
+                Next
+
+                ' FromPage and ToPage are 0 when the user prints all pages. In that case printing
+                ' starts at row 0 and runs to the last row of out.
+                If PrintDialog1.PrinterSettings.FromPage = 0 Then
+                    rowCount = 0
+                End If
+
+                If PrintDialog1.PrinterSettings.ToPage = 0 Then
+                    lastRow = out.Rows.Count - 1
+                End If
+
+                noprint = True
+                PrintDialog1.Document = PrintDocument1
+                PrintDialog1.Document.Print()
+                noprint = False
+            End If
+
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+End Class
