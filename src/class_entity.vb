@@ -1143,7 +1143,7 @@ Public Class class_entity
 
 
         Dim qry As String = " "
-        Dim emp_code As Int32 = frm_memb_cancel.txt_emp_code 'form variable directly accessed
+        Dim emp_code As Int32 = Val(frm_memb_cancel.txt_emp_code.Text) 'form variable directly accessed
         'check whether the member is already in memb_cancell table with dm_status 11
         qry = "select * from memb_cancell mc inner join dm on dm.dm_id=mc.dm_id where dm_status=11" & vbCrLf &
                   "and memb_id='" & SqlStr(entid) & "' "

@@ -1,16 +1,4 @@
 Partial Public Class class_trans
-    Public Property amount As Double
-    Public Property acc_code As Integer
-    Public Property emp_code As Integer
-    Public Property entity_id As String
-    Public Property inv_no As String
-    Public Property inv_dt
-    Public Property cheque_no As Long
-    Public Property t_status As Integer
-    Public Property t_id As Integer
-    Public Property t_type As Integer
-    Public Property t_date As Date
-    Public Property arrayGoods As DataTable
     Public Function SaveOpeningStockPurchase() As Boolean 'item opening purchase
         oDb.transbegin()
         If TransSave() = False Then

@@ -293,6 +293,19 @@ Partial Public Class class_trans
         Return True
     End Function
 
+    ''' <summary>
+    ''' Books one member's GD instalment of an approved draw: the member's due under the approval
+    ''' voucher, billed by the dividend voucher main_t_id, and its chit_installment_due row, which
+    ''' DeleteGDApprov undoes.
+    ''' </summary>
+    Public Function SaveGDInstallment(main_t_id As Long, appro_t_id As Long, due_date As Date, gd_id As Integer, chit_memb_no As String,
+                                      gd_acc As Integer, amount As Double, memb_id As String, emp_code As Integer, dividend As Double,
+                                      instalment_no As Integer, chit_memb_id As Integer) As Boolean
+        If Not SaveMemberDues(due_date, appro_t_id, main_t_id, gd_id, memb_id, emp_code, chit_memb_no, gd_acc, amount, 1) Then Return False
+        Return oDb.execqry("insert into chit_installment_due(bill_id,approval_id,chit_id,installment,chit_memb_id,memb_id,amount,dividend)
+                            values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7)", main_t_id, appro_t_id, gd_id, instalment_no, chit_memb_id, memb_id, amount, dividend) > 0
+    End Function
+
     Public Function DeleteGDApprov(tid As Long, chit_id As Integer)
 
         oDb.transbegin()

@@ -40,8 +40,9 @@ Public Class dbconnect
         End Try
 
     End Function
-    Function execqry(ByVal qry) As Integer
+    Function execqry(ByVal qry As Object, ByVal ParamArray values() As Object) As Integer
         Dim execsqlcom = New SqlCommand(qry, sqlcon)
+        AddParams(execsqlcom, values)
         Try
             ' SqlClient requires a command on a connection with a pending transaction to carry
             ' that transaction.
@@ -56,9 +57,10 @@ Public Class dbconnect
         End Try
     End Function
 
-    Function selectdata(ByVal qry) As DataTable
+    Function selectdata(ByVal qry As Object, ByVal ParamArray values() As Object) As DataTable
         Dim dt As New DataTable
         Dim execsqlcom = New SqlCommand(qry, sqlcon)
+        AddParams(execsqlcom, values)
         execsqlcom.Transaction = dbt
         Dim sqlad As New SqlDataAdapter(execsqlcom)
         Dim cnt As Integer = execsqlcom.ExecuteNonQuery
@@ -95,6 +97,12 @@ Public Class dbconnect
         End If
         Return True
     End Function
+    ''' <summary>New SQL takes its values as @p0, @p1, ... in the order given.</summary>
+    Private Sub AddParams(ByVal cmd As SqlCommand, ByVal values() As Object)
+        For i = 0 To values.Length - 1
+            cmd.Parameters.AddWithValue("@p" & i, If(values(i), DBNull.Value))
+        Next
+    End Sub
     Private Function GetLocalHostServer(fileContents) As String
         Dim psswrd As String = ""
         Dim DB As String = ""

@@ -125,6 +125,34 @@ Partial Public Class frm_memb
     Private Sub rd_upi_CheckedChanged(sender As Object, e As EventArgs) Handles rd_upi.CheckedChanged
         Payment_panel()
     End Sub
+    ''' <summary>
+    ''' Shows the bank list for bank and UPI, the reference field for all but cash, and sets the
+    ''' account the receipt debits: 10001001 for cash and cheque, 10002001 with the bank for the rest.
+    ''' </summary>
+    Private Sub Payment_panel()
+        pnl_paybnk.Visible = rd_bank.Checked Or rd_upi.Checked
+        pnl_paybnk.Enabled = pnl_paybnk.Visible
+        pnl_cheque.Visible = Not rd_cash.Checked
+        pnl_cheque.Enabled = pnl_cheque.Visible
+        txt_pay_acc.Text = If(pnl_paybnk.Visible, 10002001, 10001001)
+        txt_chqueno.Text = ""
+        cmb_bank.SelectedValue = "0"
+    End Sub
+    Private Sub FillDistrictCombo1()
+        FillDistricts(cmb_state, cmb_dist)
+    End Sub
+    Private Sub FillDistrictCombo2()
+        FillDistricts(cmb_state2, cmb_per_dist)
+    End Sub
+    ''' <summary>Lists in dist the districts of the state chosen in state.</summary>
+    Private Sub FillDistricts(ByVal state As ComboBox, ByVal dist As ComboBox)
+        Dim all As DataTable = New class_entity().GetDistrict()
+        Dim dt As DataTable = all.Clone()
+        For Each r As DataRow In all.Rows
+            If r("state_name") = state.SelectedValue Then dt.ImportRow(r)
+        Next
+        CreateCombo(dt, dist, "dist_id", "dist_name", "0")
+    End Sub
     Private Sub Panel6_Paint(sender As Object, e As PaintEventArgs) Handles pnl_payment.Paint
 
     End Sub

@@ -1,12 +1,6 @@
 Partial Public Class report_daybooks
     Inherits System.Windows.Forms.Form
 
-    Dim rowCount As Object
-    Dim bankob As Double
-    Dim ct1 As Double
-    Dim bt1 As Double
-    Dim ct2 As Double
-    Dim bt2 As Double
     Private Sub btn_cash_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btn_cash.Click
         ' Each branch loads the book's rows into out. It then resets the paging state (rowCount,
         ' pageCount, lastRow) and the totals, so a second preview does not carry on from the last
@@ -240,7 +234,6 @@ Partial Public Class report_daybooks
     ''' <summary>
     ''' noprint is True only while Print() runs. It is False whenever the preview renders pages.
     ''' </summary>
-    Dim noprint
     Private Sub ChequeIssuePrint()
         Try
             Dim ObjTrans As New class_trans

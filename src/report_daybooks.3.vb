@@ -1,7 +1,6 @@
 Partial Public Class report_daybooks
     Inherits System.Windows.Forms.Form
 
-    Dim crtot, brtot, cptot, bptot As Double
     ''' <summary>
     ''' Prints one page of the sales book per call, starting at rowCount. e is late bound, so
     ''' Graphics and HasMorepages are resolved at run time.

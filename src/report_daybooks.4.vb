@@ -5,7 +5,6 @@ Partial Public Class report_daybooks
     Inherits Form
 
     'cash blance variable
-    Dim transid, acccode As Object
 
 #Region "Cash_Book_new"
     ''' <summary>

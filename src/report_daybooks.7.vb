@@ -1,10 +1,6 @@
 Partial Public Class report_daybooks
     Inherits System.Windows.Forms.Form
 
-    Dim r_tot As Double
-    Dim gp_tot As Double
-    Dim gr_tot As Double
-    Dim type, acode As Object
 
     ''' <summary>
     ''' Prints one page and is called again while e.HasMorePages is True. Position and totals are

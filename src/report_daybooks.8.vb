@@ -2,7 +2,6 @@ Imports System.Drawing.Printing
 Partial Public Class report_daybooks
     Inherits System.Windows.Forms.Form
 
-    Dim Grand_tot As Double
 #Region "DAY BOOK"
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Report = "GD_sub_journal"

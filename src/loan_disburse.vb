@@ -1,0 +1,247 @@
+''' <summary>
+''' The screen for the loan payment that class_trans.SaveLoanDisbursement reads.
+''' </summary>
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class loan_disburse
+    Inherits System.Windows.Forms.Form
+
+    Private Sub InitializeComponent()
+        Me.lbl_1 = New System.Windows.Forms.Label()
+        Me.txt_tid = New System.Windows.Forms.TextBox()
+        Me.lbl_2 = New System.Windows.Forms.Label()
+        Me.txt_loanid = New System.Windows.Forms.TextBox()
+        Me.lbl_3 = New System.Windows.Forms.Label()
+        Me.txt_entid = New System.Windows.Forms.TextBox()
+        Me.lbl_4 = New System.Windows.Forms.Label()
+        Me.txt_name = New System.Windows.Forms.TextBox()
+        Me.lbl_5 = New System.Windows.Forms.Label()
+        Me.txt_empcode = New System.Windows.Forms.TextBox()
+        Me.lbl_6 = New System.Windows.Forms.Label()
+        Me.txt_paydt = New System.Windows.Forms.DateTimePicker()
+        Me.lbl_7 = New System.Windows.Forms.Label()
+        Me.txt_amnt = New System.Windows.Forms.TextBox()
+        Me.lbl_8 = New System.Windows.Forms.Label()
+        Me.txt_intrst = New System.Windows.Forms.TextBox()
+        Me.lbl_9 = New System.Windows.Forms.Label()
+        Me.txt_emi = New System.Windows.Forms.TextBox()
+        Me.lbl_10 = New System.Windows.Forms.Label()
+        Me.txt_bankid = New System.Windows.Forms.TextBox()
+        Me.lbl_11 = New System.Windows.Forms.Label()
+        Me.txt_checkno = New System.Windows.Forms.TextBox()
+        Me.lbl_12 = New System.Windows.Forms.Label()
+        Me.txt_finyr = New System.Windows.Forms.TextBox()
+        Me.SuspendLayout()
+        '
+        'lbl_1
+        '
+        Me.lbl_1.Location = New System.Drawing.Point(12, 15)
+        Me.lbl_1.Name = "lbl_1"
+        Me.lbl_1.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_1.Text = "Tid"
+        '
+        'txt_tid
+        '
+        Me.txt_tid.Location = New System.Drawing.Point(147, 12)
+        Me.txt_tid.Name = "txt_tid"
+        Me.txt_tid.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_2
+        '
+        Me.lbl_2.Location = New System.Drawing.Point(12, 43)
+        Me.lbl_2.Name = "lbl_2"
+        Me.lbl_2.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_2.Text = "Loanid"
+        '
+        'txt_loanid
+        '
+        Me.txt_loanid.Location = New System.Drawing.Point(147, 40)
+        Me.txt_loanid.Name = "txt_loanid"
+        Me.txt_loanid.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_3
+        '
+        Me.lbl_3.Location = New System.Drawing.Point(12, 71)
+        Me.lbl_3.Name = "lbl_3"
+        Me.lbl_3.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_3.Text = "Entid"
+        '
+        'txt_entid
+        '
+        Me.txt_entid.Location = New System.Drawing.Point(147, 68)
+        Me.txt_entid.Name = "txt_entid"
+        Me.txt_entid.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_4
+        '
+        Me.lbl_4.Location = New System.Drawing.Point(12, 99)
+        Me.lbl_4.Name = "lbl_4"
+        Me.lbl_4.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_4.Text = "Name"
+        '
+        'txt_name
+        '
+        Me.txt_name.Location = New System.Drawing.Point(147, 96)
+        Me.txt_name.Name = "txt_name"
+        Me.txt_name.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_5
+        '
+        Me.lbl_5.Location = New System.Drawing.Point(12, 127)
+        Me.lbl_5.Name = "lbl_5"
+        Me.lbl_5.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_5.Text = "Empcode"
+        '
+        'txt_empcode
+        '
+        Me.txt_empcode.Location = New System.Drawing.Point(147, 124)
+        Me.txt_empcode.Name = "txt_empcode"
+        Me.txt_empcode.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_6
+        '
+        Me.lbl_6.Location = New System.Drawing.Point(12, 155)
+        Me.lbl_6.Name = "lbl_6"
+        Me.lbl_6.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_6.Text = "Paydt"
+        '
+        'txt_paydt
+        '
+        Me.txt_paydt.Location = New System.Drawing.Point(147, 152)
+        Me.txt_paydt.Name = "txt_paydt"
+        Me.txt_paydt.Size = New System.Drawing.Size(180, 20)
+        Me.txt_paydt.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.txt_paydt.CustomFormat = "dd-MM-yyyy"
+        '
+        'lbl_7
+        '
+        Me.lbl_7.Location = New System.Drawing.Point(12, 183)
+        Me.lbl_7.Name = "lbl_7"
+        Me.lbl_7.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_7.Text = "Amnt"
+        '
+        'txt_amnt
+        '
+        Me.txt_amnt.Location = New System.Drawing.Point(147, 180)
+        Me.txt_amnt.Name = "txt_amnt"
+        Me.txt_amnt.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_8
+        '
+        Me.lbl_8.Location = New System.Drawing.Point(12, 211)
+        Me.lbl_8.Name = "lbl_8"
+        Me.lbl_8.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_8.Text = "Intrst"
+        '
+        'txt_intrst
+        '
+        Me.txt_intrst.Location = New System.Drawing.Point(147, 208)
+        Me.txt_intrst.Name = "txt_intrst"
+        Me.txt_intrst.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_9
+        '
+        Me.lbl_9.Location = New System.Drawing.Point(12, 239)
+        Me.lbl_9.Name = "lbl_9"
+        Me.lbl_9.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_9.Text = "Emi"
+        '
+        'txt_emi
+        '
+        Me.txt_emi.Location = New System.Drawing.Point(147, 236)
+        Me.txt_emi.Name = "txt_emi"
+        Me.txt_emi.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_10
+        '
+        Me.lbl_10.Location = New System.Drawing.Point(12, 267)
+        Me.lbl_10.Name = "lbl_10"
+        Me.lbl_10.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_10.Text = "Bankid"
+        '
+        'txt_bankid
+        '
+        Me.txt_bankid.Location = New System.Drawing.Point(147, 264)
+        Me.txt_bankid.Name = "txt_bankid"
+        Me.txt_bankid.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_11
+        '
+        Me.lbl_11.Location = New System.Drawing.Point(12, 295)
+        Me.lbl_11.Name = "lbl_11"
+        Me.lbl_11.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_11.Text = "Checkno"
+        '
+        'txt_checkno
+        '
+        Me.txt_checkno.Location = New System.Drawing.Point(147, 292)
+        Me.txt_checkno.Name = "txt_checkno"
+        Me.txt_checkno.Size = New System.Drawing.Size(180, 20)
+        '
+        'lbl_12
+        '
+        Me.lbl_12.Location = New System.Drawing.Point(12, 323)
+        Me.lbl_12.Name = "lbl_12"
+        Me.lbl_12.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_12.Text = "Finyr"
+        '
+        'txt_finyr
+        '
+        Me.txt_finyr.Location = New System.Drawing.Point(147, 320)
+        Me.txt_finyr.Name = "txt_finyr"
+        Me.txt_finyr.Size = New System.Drawing.Size(180, 20)
+        Me.Controls.Add(Me.lbl_1)
+        Me.Controls.Add(Me.txt_tid)
+        Me.Controls.Add(Me.lbl_2)
+        Me.Controls.Add(Me.txt_loanid)
+        Me.Controls.Add(Me.lbl_3)
+        Me.Controls.Add(Me.txt_entid)
+        Me.Controls.Add(Me.lbl_4)
+        Me.Controls.Add(Me.txt_name)
+        Me.Controls.Add(Me.lbl_5)
+        Me.Controls.Add(Me.txt_empcode)
+        Me.Controls.Add(Me.lbl_6)
+        Me.Controls.Add(Me.txt_paydt)
+        Me.Controls.Add(Me.lbl_7)
+        Me.Controls.Add(Me.txt_amnt)
+        Me.Controls.Add(Me.lbl_8)
+        Me.Controls.Add(Me.txt_intrst)
+        Me.Controls.Add(Me.lbl_9)
+        Me.Controls.Add(Me.txt_emi)
+        Me.Controls.Add(Me.lbl_10)
+        Me.Controls.Add(Me.txt_bankid)
+        Me.Controls.Add(Me.lbl_11)
+        Me.Controls.Add(Me.txt_checkno)
+        Me.Controls.Add(Me.lbl_12)
+        Me.Controls.Add(Me.txt_finyr)
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(360, 396)
+        Me.Name = "loan_disburse"
+        Me.Text = "Loan disbursement"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
+    Friend WithEvents lbl_1 As System.Windows.Forms.Label
+    Friend WithEvents txt_tid As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_2 As System.Windows.Forms.Label
+    Friend WithEvents txt_loanid As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_3 As System.Windows.Forms.Label
+    Friend WithEvents txt_entid As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_4 As System.Windows.Forms.Label
+    Friend WithEvents txt_name As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_5 As System.Windows.Forms.Label
+    Friend WithEvents txt_empcode As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_6 As System.Windows.Forms.Label
+    Friend WithEvents txt_paydt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lbl_7 As System.Windows.Forms.Label
+    Friend WithEvents txt_amnt As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_8 As System.Windows.Forms.Label
+    Friend WithEvents txt_intrst As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_9 As System.Windows.Forms.Label
+    Friend WithEvents txt_emi As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_10 As System.Windows.Forms.Label
+    Friend WithEvents txt_bankid As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_11 As System.Windows.Forms.Label
+    Friend WithEvents txt_checkno As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_12 As System.Windows.Forms.Label
+    Friend WithEvents txt_finyr As System.Windows.Forms.TextBox
+End Class
