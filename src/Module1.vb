@@ -12,6 +12,12 @@ Public Module Module1
     ''' <summary>The screen mode a menu row sets before it opens its screen.</summary>
     Public t_type As TRANSACTION_TYPE
 
+    ''' <summary>The program's start: the login window, which opens the main window.</summary>
+    Public Sub Main()
+        Application.EnableVisualStyles()
+        Application.Run(loginform)
+    End Sub
+
     Public Enum a_code
         cash = 10001001
         bank = 10002001

@@ -42,6 +42,7 @@ Partial Class frm_bank_withdraw
         Me.tbtid.Location = New System.Drawing.Point(147, 12)
         Me.tbtid.Name = "tbtid"
         Me.tbtid.Size = New System.Drawing.Size(180, 20)
+        Me.tbtid.TabIndex = 0
         '
         'lbl_2
         '
@@ -55,6 +56,7 @@ Partial Class frm_bank_withdraw
         Me.txt_fd_id.Location = New System.Drawing.Point(147, 40)
         Me.txt_fd_id.Name = "txt_fd_id"
         Me.txt_fd_id.Size = New System.Drawing.Size(180, 20)
+        Me.txt_fd_id.TabIndex = 1
         '
         'lbl_3
         '
@@ -68,6 +70,7 @@ Partial Class frm_bank_withdraw
         Me.txt_fd_no.Location = New System.Drawing.Point(147, 68)
         Me.txt_fd_no.Name = "txt_fd_no"
         Me.txt_fd_no.Size = New System.Drawing.Size(180, 20)
+        Me.txt_fd_no.TabIndex = 2
         '
         'lbl_4
         '
@@ -81,6 +84,7 @@ Partial Class frm_bank_withdraw
         Me.txt_principal.Location = New System.Drawing.Point(147, 96)
         Me.txt_principal.Name = "txt_principal"
         Me.txt_principal.Size = New System.Drawing.Size(180, 20)
+        Me.txt_principal.TabIndex = 3
         '
         'lbl_5
         '
@@ -94,6 +98,7 @@ Partial Class frm_bank_withdraw
         Me.txt_int.Location = New System.Drawing.Point(147, 124)
         Me.txt_int.Name = "txt_int"
         Me.txt_int.Size = New System.Drawing.Size(180, 20)
+        Me.txt_int.TabIndex = 4
         '
         'lbl_6
         '
@@ -107,6 +112,7 @@ Partial Class frm_bank_withdraw
         Me.txt_tot.Location = New System.Drawing.Point(147, 152)
         Me.txt_tot.Name = "txt_tot"
         Me.txt_tot.Size = New System.Drawing.Size(180, 20)
+        Me.txt_tot.TabIndex = 5
         '
         'grid_fd
         '
@@ -114,6 +120,7 @@ Partial Class frm_bank_withdraw
         Me.grid_fd.Name = "grid_fd"
         Me.grid_fd.Size = New System.Drawing.Size(620, 260)
         Me.grid_fd.AllowUserToAddRows = False
+        Me.grid_fd.TabIndex = 6
         '
         'grid_view
         '
@@ -121,6 +128,7 @@ Partial Class frm_bank_withdraw
         Me.grid_view.Name = "grid_view"
         Me.grid_view.Size = New System.Drawing.Size(620, 260)
         Me.grid_view.AllowUserToAddRows = False
+        Me.grid_view.TabIndex = 7
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.tbtid)
         Me.Controls.Add(Me.lbl_2)

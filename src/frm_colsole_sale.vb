@@ -22,6 +22,7 @@ Partial Class frm_colsole_sale
         Me.txt_amnt.Location = New System.Drawing.Point(147, 12)
         Me.txt_amnt.Name = "txt_amnt"
         Me.txt_amnt.Size = New System.Drawing.Size(180, 20)
+        Me.txt_amnt.TabIndex = 0
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_amnt)
         Me.AutoScroll = True

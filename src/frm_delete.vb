@@ -22,6 +22,7 @@ Partial Class frm_delete
         Me.txt_reason.Location = New System.Drawing.Point(147, 12)
         Me.txt_reason.Name = "txt_reason"
         Me.txt_reason.Size = New System.Drawing.Size(180, 20)
+        Me.txt_reason.TabIndex = 0
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_reason)
         Me.AutoScroll = True

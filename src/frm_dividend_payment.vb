@@ -15,6 +15,7 @@ Partial Class frm_dividend_payment
         Me.grid_div.Name = "grid_div"
         Me.grid_div.Size = New System.Drawing.Size(620, 260)
         Me.grid_div.AllowUserToAddRows = False
+        Me.grid_div.TabIndex = 0
         Me.Controls.Add(Me.grid_div)
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(660, 328)

@@ -30,6 +30,7 @@ Partial Class frm_fd_creation
         Me.txt_entid.Location = New System.Drawing.Point(147, 12)
         Me.txt_entid.Name = "txt_entid"
         Me.txt_entid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_entid.TabIndex = 0
         '
         'lbl_2
         '
@@ -45,6 +46,7 @@ Partial Class frm_fd_creation
         Me.txt_dt.Size = New System.Drawing.Size(180, 20)
         Me.txt_dt.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.txt_dt.CustomFormat = "dd-MM-yyyy"
+        Me.txt_dt.TabIndex = 1
         '
         'lbl_3
         '
@@ -58,6 +60,7 @@ Partial Class frm_fd_creation
         Me.txt_amnt.Location = New System.Drawing.Point(147, 68)
         Me.txt_amnt.Name = "txt_amnt"
         Me.txt_amnt.Size = New System.Drawing.Size(180, 20)
+        Me.txt_amnt.TabIndex = 2
         '
         'lbl_4
         '
@@ -71,6 +74,7 @@ Partial Class frm_fd_creation
         Me.txt_tenure.Location = New System.Drawing.Point(147, 96)
         Me.txt_tenure.Name = "txt_tenure"
         Me.txt_tenure.Size = New System.Drawing.Size(180, 20)
+        Me.txt_tenure.TabIndex = 3
         '
         'lbl_5
         '
@@ -84,6 +88,7 @@ Partial Class frm_fd_creation
         Me.txt_intrst.Location = New System.Drawing.Point(147, 124)
         Me.txt_intrst.Name = "txt_intrst"
         Me.txt_intrst.Size = New System.Drawing.Size(180, 20)
+        Me.txt_intrst.TabIndex = 4
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_entid)
         Me.Controls.Add(Me.lbl_2)

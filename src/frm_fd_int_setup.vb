@@ -30,6 +30,7 @@ Partial Class frm_fd_int_setup
         Me.eff_dt.Size = New System.Drawing.Size(180, 20)
         Me.eff_dt.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.eff_dt.CustomFormat = "dd-MM-yyyy"
+        Me.eff_dt.TabIndex = 0
         '
         'lbl_2
         '
@@ -43,6 +44,7 @@ Partial Class frm_fd_int_setup
         Me.txt_day_frm.Location = New System.Drawing.Point(147, 40)
         Me.txt_day_frm.Name = "txt_day_frm"
         Me.txt_day_frm.Size = New System.Drawing.Size(180, 20)
+        Me.txt_day_frm.TabIndex = 1
         '
         'lbl_3
         '
@@ -56,6 +58,7 @@ Partial Class frm_fd_int_setup
         Me.txt_day_to.Location = New System.Drawing.Point(147, 68)
         Me.txt_day_to.Name = "txt_day_to"
         Me.txt_day_to.Size = New System.Drawing.Size(180, 20)
+        Me.txt_day_to.TabIndex = 2
         '
         'lbl_4
         '
@@ -69,6 +72,7 @@ Partial Class frm_fd_int_setup
         Me.txt_int_rate.Location = New System.Drawing.Point(147, 96)
         Me.txt_int_rate.Name = "txt_int_rate"
         Me.txt_int_rate.Size = New System.Drawing.Size(180, 20)
+        Me.txt_int_rate.TabIndex = 3
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.eff_dt)
         Me.Controls.Add(Me.lbl_2)

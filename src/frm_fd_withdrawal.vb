@@ -22,6 +22,7 @@ Partial Class frm_fd_withdrawal
         Me.txt_dep_id.Location = New System.Drawing.Point(147, 12)
         Me.txt_dep_id.Name = "txt_dep_id"
         Me.txt_dep_id.Size = New System.Drawing.Size(180, 20)
+        Me.txt_dep_id.TabIndex = 0
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_dep_id)
         Me.AutoScroll = True

@@ -26,6 +26,7 @@ Partial Class frm_gd_admission
         Me.cmb_chit.Location = New System.Drawing.Point(147, 12)
         Me.cmb_chit.Name = "cmb_chit"
         Me.cmb_chit.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_chit.TabIndex = 0
         '
         'lbl_2
         '
@@ -39,6 +40,7 @@ Partial Class frm_gd_admission
         Me.txt_entid.Location = New System.Drawing.Point(147, 40)
         Me.txt_entid.Name = "txt_entid"
         Me.txt_entid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_entid.TabIndex = 1
         '
         'lbl_3
         '
@@ -52,6 +54,7 @@ Partial Class frm_gd_admission
         Me.txt_memb_no.Location = New System.Drawing.Point(147, 68)
         Me.txt_memb_no.Name = "txt_memb_no"
         Me.txt_memb_no.Size = New System.Drawing.Size(180, 20)
+        Me.txt_memb_no.TabIndex = 2
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.cmb_chit)
         Me.Controls.Add(Me.lbl_2)

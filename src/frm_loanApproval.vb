@@ -22,6 +22,7 @@ Partial Class frm_loanApproval
         Me.txt_desc.Location = New System.Drawing.Point(147, 12)
         Me.txt_desc.Name = "txt_desc"
         Me.txt_desc.Size = New System.Drawing.Size(180, 20)
+        Me.txt_desc.TabIndex = 0
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_desc)
         Me.AutoScroll = True

@@ -56,6 +56,7 @@ Partial Class frm_loanapplication
         Me.cmb_loantype.Location = New System.Drawing.Point(147, 12)
         Me.cmb_loantype.Name = "cmb_loantype"
         Me.cmb_loantype.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_loantype.TabIndex = 0
         '
         'lbl_2
         '
@@ -69,6 +70,7 @@ Partial Class frm_loanapplication
         Me.txt_memb_code.Location = New System.Drawing.Point(147, 40)
         Me.txt_memb_code.Name = "txt_memb_code"
         Me.txt_memb_code.Size = New System.Drawing.Size(180, 20)
+        Me.txt_memb_code.TabIndex = 1
         '
         'lbl_3
         '
@@ -82,6 +84,7 @@ Partial Class frm_loanapplication
         Me.txt_acc_code.Location = New System.Drawing.Point(147, 68)
         Me.txt_acc_code.Name = "txt_acc_code"
         Me.txt_acc_code.Size = New System.Drawing.Size(180, 20)
+        Me.txt_acc_code.TabIndex = 2
         '
         'lbl_4
         '
@@ -95,6 +98,7 @@ Partial Class frm_loanapplication
         Me.txt_apply_amnt.Location = New System.Drawing.Point(147, 96)
         Me.txt_apply_amnt.Name = "txt_apply_amnt"
         Me.txt_apply_amnt.Size = New System.Drawing.Size(180, 20)
+        Me.txt_apply_amnt.TabIndex = 3
         '
         'lbl_5
         '
@@ -108,6 +112,7 @@ Partial Class frm_loanapplication
         Me.txt_loan_period.Location = New System.Drawing.Point(147, 124)
         Me.txt_loan_period.Name = "txt_loan_period"
         Me.txt_loan_period.Size = New System.Drawing.Size(180, 20)
+        Me.txt_loan_period.TabIndex = 4
         '
         'lbl_6
         '
@@ -121,6 +126,7 @@ Partial Class frm_loanapplication
         Me.txt_interst.Location = New System.Drawing.Point(147, 152)
         Me.txt_interst.Name = "txt_interst"
         Me.txt_interst.Size = New System.Drawing.Size(180, 20)
+        Me.txt_interst.TabIndex = 5
         '
         'lbl_7
         '
@@ -134,6 +140,7 @@ Partial Class frm_loanapplication
         Me.txt_emi.Location = New System.Drawing.Point(147, 180)
         Me.txt_emi.Name = "txt_emi"
         Me.txt_emi.Size = New System.Drawing.Size(180, 20)
+        Me.txt_emi.TabIndex = 6
         '
         'lbl_8
         '
@@ -147,6 +154,7 @@ Partial Class frm_loanapplication
         Me.txt_desc.Location = New System.Drawing.Point(147, 208)
         Me.txt_desc.Name = "txt_desc"
         Me.txt_desc.Size = New System.Drawing.Size(180, 20)
+        Me.txt_desc.TabIndex = 7
         '
         'lbl_9
         '
@@ -160,6 +168,7 @@ Partial Class frm_loanapplication
         Me.cmb_month1.Location = New System.Drawing.Point(147, 236)
         Me.cmb_month1.Name = "cmb_month1"
         Me.cmb_month1.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_month1.TabIndex = 8
         '
         'lbl_10
         '
@@ -173,6 +182,7 @@ Partial Class frm_loanapplication
         Me.txt_sal1.Location = New System.Drawing.Point(147, 264)
         Me.txt_sal1.Name = "txt_sal1"
         Me.txt_sal1.Size = New System.Drawing.Size(180, 20)
+        Me.txt_sal1.TabIndex = 9
         '
         'lbl_11
         '
@@ -186,6 +196,7 @@ Partial Class frm_loanapplication
         Me.cmb_month2.Location = New System.Drawing.Point(147, 292)
         Me.cmb_month2.Name = "cmb_month2"
         Me.cmb_month2.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_month2.TabIndex = 10
         '
         'lbl_12
         '
@@ -199,6 +210,7 @@ Partial Class frm_loanapplication
         Me.txt_sal2.Location = New System.Drawing.Point(147, 320)
         Me.txt_sal2.Name = "txt_sal2"
         Me.txt_sal2.Size = New System.Drawing.Size(180, 20)
+        Me.txt_sal2.TabIndex = 11
         '
         'lbl_13
         '
@@ -212,6 +224,7 @@ Partial Class frm_loanapplication
         Me.cmb_month3.Location = New System.Drawing.Point(147, 348)
         Me.cmb_month3.Name = "cmb_month3"
         Me.cmb_month3.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_month3.TabIndex = 12
         '
         'lbl_14
         '
@@ -225,6 +238,7 @@ Partial Class frm_loanapplication
         Me.txt_sal3.Location = New System.Drawing.Point(147, 376)
         Me.txt_sal3.Name = "txt_sal3"
         Me.txt_sal3.Size = New System.Drawing.Size(180, 20)
+        Me.txt_sal3.TabIndex = 13
         '
         'lbl_15
         '
@@ -238,6 +252,7 @@ Partial Class frm_loanapplication
         Me.txt_guarantor1.Location = New System.Drawing.Point(147, 404)
         Me.txt_guarantor1.Name = "txt_guarantor1"
         Me.txt_guarantor1.Size = New System.Drawing.Size(180, 20)
+        Me.txt_guarantor1.TabIndex = 14
         '
         'lbl_16
         '
@@ -251,6 +266,7 @@ Partial Class frm_loanapplication
         Me.txt_guar_no1.Location = New System.Drawing.Point(147, 432)
         Me.txt_guar_no1.Name = "txt_guar_no1"
         Me.txt_guar_no1.Size = New System.Drawing.Size(180, 20)
+        Me.txt_guar_no1.TabIndex = 15
         '
         'lbl_17
         '
@@ -264,6 +280,7 @@ Partial Class frm_loanapplication
         Me.txt_guarantor2.Location = New System.Drawing.Point(147, 460)
         Me.txt_guarantor2.Name = "txt_guarantor2"
         Me.txt_guarantor2.Size = New System.Drawing.Size(180, 20)
+        Me.txt_guarantor2.TabIndex = 16
         '
         'lbl_18
         '
@@ -277,6 +294,7 @@ Partial Class frm_loanapplication
         Me.txt_guar_no2.Location = New System.Drawing.Point(147, 488)
         Me.txt_guar_no2.Name = "txt_guar_no2"
         Me.txt_guar_no2.Size = New System.Drawing.Size(180, 20)
+        Me.txt_guar_no2.TabIndex = 17
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.cmb_loantype)
         Me.Controls.Add(Me.lbl_2)

@@ -215,6 +215,7 @@ Partial Class frm_memb
         Me.txt_membno.Location = New System.Drawing.Point(141, 62)
         Me.txt_membno.Name = "txt_membno"
         Me.txt_membno.Size = New System.Drawing.Size(180, 20)
+        Me.txt_membno.TabIndex = 0
         '
         'House
         '
@@ -228,6 +229,7 @@ Partial Class frm_memb
         Me.txt_memb_name.Location = New System.Drawing.Point(141, 90)
         Me.txt_memb_name.Name = "txt_memb_name"
         Me.txt_memb_name.Size = New System.Drawing.Size(180, 20)
+        Me.txt_memb_name.TabIndex = 1
         '
         'Label1
         '
@@ -241,6 +243,7 @@ Partial Class frm_memb
         Me.txt_fathr.Location = New System.Drawing.Point(141, 118)
         Me.txt_fathr.Name = "txt_fathr"
         Me.txt_fathr.Size = New System.Drawing.Size(180, 20)
+        Me.txt_fathr.TabIndex = 2
         '
         'Label2
         '
@@ -256,6 +259,7 @@ Partial Class frm_memb
         Me.dt_dob.Size = New System.Drawing.Size(180, 20)
         Me.dt_dob.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dt_dob.CustomFormat = "dd-MM-yyyy"
+        Me.dt_dob.TabIndex = 3
         '
         'Label3
         '
@@ -269,6 +273,7 @@ Partial Class frm_memb
         Me.emp_code.Location = New System.Drawing.Point(141, 174)
         Me.emp_code.Name = "emp_code"
         Me.emp_code.Size = New System.Drawing.Size(180, 20)
+        Me.emp_code.TabIndex = 4
         '
         'Label4
         '
@@ -282,6 +287,7 @@ Partial Class frm_memb
         Me.txt_mobno.Location = New System.Drawing.Point(141, 202)
         Me.txt_mobno.Name = "txt_mobno"
         Me.txt_mobno.Size = New System.Drawing.Size(180, 20)
+        Me.txt_mobno.TabIndex = 5
         '
         'Label5
         '
@@ -295,6 +301,7 @@ Partial Class frm_memb
         Me.txt_office.Location = New System.Drawing.Point(141, 230)
         Me.txt_office.Name = "txt_office"
         Me.txt_office.Size = New System.Drawing.Size(180, 20)
+        Me.txt_office.TabIndex = 6
         '
         'Label6
         '
@@ -308,6 +315,7 @@ Partial Class frm_memb
         Me.txt_occu.Location = New System.Drawing.Point(141, 258)
         Me.txt_occu.Name = "txt_occu"
         Me.txt_occu.Size = New System.Drawing.Size(180, 20)
+        Me.txt_occu.TabIndex = 7
         '
         'Label7
         '
@@ -321,6 +329,7 @@ Partial Class frm_memb
         Me.txt_mnth_incm.Location = New System.Drawing.Point(141, 286)
         Me.txt_mnth_incm.Name = "txt_mnth_incm"
         Me.txt_mnth_incm.Size = New System.Drawing.Size(180, 20)
+        Me.txt_mnth_incm.TabIndex = 8
         '
         'Label8
         '
@@ -334,6 +343,7 @@ Partial Class frm_memb
         Me.txt_apply_share.Location = New System.Drawing.Point(141, 314)
         Me.txt_apply_share.Name = "txt_apply_share"
         Me.txt_apply_share.Size = New System.Drawing.Size(180, 20)
+        Me.txt_apply_share.TabIndex = 9
         '
         'Label9
         '
@@ -347,6 +357,7 @@ Partial Class frm_memb
         Me.txt_share_amnt.Location = New System.Drawing.Point(141, 342)
         Me.txt_share_amnt.Name = "txt_share_amnt"
         Me.txt_share_amnt.Size = New System.Drawing.Size(180, 20)
+        Me.txt_share_amnt.TabIndex = 10
         '
         'Street
         '
@@ -360,6 +371,7 @@ Partial Class frm_memb
         Me.txt_appl_fee.Location = New System.Drawing.Point(141, 370)
         Me.txt_appl_fee.Name = "txt_appl_fee"
         Me.txt_appl_fee.Size = New System.Drawing.Size(180, 20)
+        Me.txt_appl_fee.TabIndex = 11
         '
         'Label10
         '
@@ -373,6 +385,7 @@ Partial Class frm_memb
         Me.txt_pay_acc.Location = New System.Drawing.Point(141, 398)
         Me.txt_pay_acc.Name = "txt_pay_acc"
         Me.txt_pay_acc.Size = New System.Drawing.Size(180, 20)
+        Me.txt_pay_acc.TabIndex = 12
         Me.txt_pay_acc.Visible = False
         '
         'Label11
@@ -387,6 +400,7 @@ Partial Class frm_memb
         Me.txt_due.Location = New System.Drawing.Point(141, 426)
         Me.txt_due.Name = "txt_due"
         Me.txt_due.Size = New System.Drawing.Size(180, 20)
+        Me.txt_due.TabIndex = 13
         Me.txt_due.Visible = False
         '
         'Label12
@@ -401,6 +415,7 @@ Partial Class frm_memb
         Me.txt_entid.Location = New System.Drawing.Point(141, 454)
         Me.txt_entid.Name = "txt_entid"
         Me.txt_entid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_entid.TabIndex = 14
         Me.txt_entid.Visible = False
         '
         'Label13
@@ -415,6 +430,7 @@ Partial Class frm_memb
         Me.txt_dmid.Location = New System.Drawing.Point(141, 482)
         Me.txt_dmid.Name = "txt_dmid"
         Me.txt_dmid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_dmid.TabIndex = 15
         Me.txt_dmid.Visible = False
         '
         'Label14
@@ -429,6 +445,7 @@ Partial Class frm_memb
         Me.txt_tid.Location = New System.Drawing.Point(141, 510)
         Me.txt_tid.Name = "txt_tid"
         Me.txt_tid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_tid.TabIndex = 16
         Me.txt_tid.Visible = False
         '
         'Panel1
@@ -437,6 +454,7 @@ Partial Class frm_memb
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(340, 538)
         Me.Panel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel1.TabIndex = 17
         '
         'Label15
         '
@@ -450,6 +468,7 @@ Partial Class frm_memb
         Me.txt_res_add1.Location = New System.Drawing.Point(141, 6)
         Me.txt_res_add1.Name = "txt_res_add1"
         Me.txt_res_add1.Size = New System.Drawing.Size(180, 20)
+        Me.txt_res_add1.TabIndex = 18
         '
         'Label16
         '
@@ -463,6 +482,7 @@ Partial Class frm_memb
         Me.txt_rsd_add2.Location = New System.Drawing.Point(141, 34)
         Me.txt_rsd_add2.Name = "txt_rsd_add2"
         Me.txt_rsd_add2.Size = New System.Drawing.Size(180, 20)
+        Me.txt_rsd_add2.TabIndex = 19
         '
         'Label17
         '
@@ -476,6 +496,7 @@ Partial Class frm_memb
         Me.txt_res_add3.Location = New System.Drawing.Point(141, 62)
         Me.txt_res_add3.Name = "txt_res_add3"
         Me.txt_res_add3.Size = New System.Drawing.Size(180, 20)
+        Me.txt_res_add3.TabIndex = 20
         '
         'Label18
         '
@@ -489,6 +510,7 @@ Partial Class frm_memb
         Me.res_pin.Location = New System.Drawing.Point(141, 90)
         Me.res_pin.Name = "res_pin"
         Me.res_pin.Size = New System.Drawing.Size(180, 20)
+        Me.res_pin.TabIndex = 21
         '
         'Label19
         '
@@ -502,6 +524,7 @@ Partial Class frm_memb
         Me.txt_res_amsom.Location = New System.Drawing.Point(141, 118)
         Me.txt_res_amsom.Name = "txt_res_amsom"
         Me.txt_res_amsom.Size = New System.Drawing.Size(180, 20)
+        Me.txt_res_amsom.TabIndex = 22
         '
         'Label20
         '
@@ -515,6 +538,7 @@ Partial Class frm_memb
         Me.txt_res_desm.Location = New System.Drawing.Point(141, 146)
         Me.txt_res_desm.Name = "txt_res_desm"
         Me.txt_res_desm.Size = New System.Drawing.Size(180, 20)
+        Me.txt_res_desm.TabIndex = 23
         '
         'Label21
         '
@@ -528,6 +552,7 @@ Partial Class frm_memb
         Me.cmb_state.Location = New System.Drawing.Point(141, 174)
         Me.cmb_state.Name = "cmb_state"
         Me.cmb_state.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_state.TabIndex = 24
         '
         'Label22
         '
@@ -541,6 +566,7 @@ Partial Class frm_memb
         Me.cmb_dist.Location = New System.Drawing.Point(141, 202)
         Me.cmb_dist.Name = "cmb_dist"
         Me.cmb_dist.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_dist.TabIndex = 25
         '
         'check_same_add
         '
@@ -548,6 +574,7 @@ Partial Class frm_memb
         Me.check_same_add.Name = "check_same_add"
         Me.check_same_add.Size = New System.Drawing.Size(180, 20)
         Me.check_same_add.Text = "Check same add"
+        Me.check_same_add.TabIndex = 26
         '
         'Label23
         '
@@ -561,6 +588,7 @@ Partial Class frm_memb
         Me.txt_per_add1.Location = New System.Drawing.Point(141, 258)
         Me.txt_per_add1.Name = "txt_per_add1"
         Me.txt_per_add1.Size = New System.Drawing.Size(180, 20)
+        Me.txt_per_add1.TabIndex = 27
         '
         'Label24
         '
@@ -574,6 +602,7 @@ Partial Class frm_memb
         Me.txt_per_add2.Location = New System.Drawing.Point(141, 286)
         Me.txt_per_add2.Name = "txt_per_add2"
         Me.txt_per_add2.Size = New System.Drawing.Size(180, 20)
+        Me.txt_per_add2.TabIndex = 28
         '
         'Label25
         '
@@ -587,6 +616,7 @@ Partial Class frm_memb
         Me.txt_per_add3.Location = New System.Drawing.Point(141, 314)
         Me.txt_per_add3.Name = "txt_per_add3"
         Me.txt_per_add3.Size = New System.Drawing.Size(180, 20)
+        Me.txt_per_add3.TabIndex = 29
         '
         'Label26
         '
@@ -600,6 +630,7 @@ Partial Class frm_memb
         Me.per_pin.Location = New System.Drawing.Point(141, 342)
         Me.per_pin.Name = "per_pin"
         Me.per_pin.Size = New System.Drawing.Size(180, 20)
+        Me.per_pin.TabIndex = 30
         '
         'Label27
         '
@@ -613,6 +644,7 @@ Partial Class frm_memb
         Me.cmb_state2.Location = New System.Drawing.Point(141, 370)
         Me.cmb_state2.Name = "cmb_state2"
         Me.cmb_state2.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_state2.TabIndex = 31
         '
         'Label28
         '
@@ -626,6 +658,7 @@ Partial Class frm_memb
         Me.cmb_per_dist.Location = New System.Drawing.Point(141, 398)
         Me.cmb_per_dist.Name = "cmb_per_dist"
         Me.cmb_per_dist.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_per_dist.TabIndex = 32
         '
         'Panel2
         '
@@ -633,6 +666,7 @@ Partial Class frm_memb
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(340, 426)
         Me.Panel2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel2.TabIndex = 33
         '
         'rad_oldmemb
         '
@@ -640,6 +674,7 @@ Partial Class frm_memb
         Me.rad_oldmemb.Name = "rad_oldmemb"
         Me.rad_oldmemb.Size = New System.Drawing.Size(180, 20)
         Me.rad_oldmemb.Text = "Oldmemb"
+        Me.rad_oldmemb.TabIndex = 34
         '
         'rad_no_oldmemb
         '
@@ -647,6 +682,7 @@ Partial Class frm_memb
         Me.rad_no_oldmemb.Name = "rad_no_oldmemb"
         Me.rad_no_oldmemb.Size = New System.Drawing.Size(180, 20)
         Me.rad_no_oldmemb.Text = "No oldmemb"
+        Me.rad_no_oldmemb.TabIndex = 35
         '
         'Label29
         '
@@ -660,6 +696,7 @@ Partial Class frm_memb
         Me.txt_old_memb.Location = New System.Drawing.Point(141, 6)
         Me.txt_old_memb.Name = "txt_old_memb"
         Me.txt_old_memb.Size = New System.Drawing.Size(180, 20)
+        Me.txt_old_memb.TabIndex = 36
         '
         'Label30
         '
@@ -673,6 +710,7 @@ Partial Class frm_memb
         Me.txt_reason.Location = New System.Drawing.Point(141, 34)
         Me.txt_reason.Name = "txt_reason"
         Me.txt_reason.Size = New System.Drawing.Size(180, 20)
+        Me.txt_reason.TabIndex = 37
         '
         'pnl_oldmember
         '
@@ -680,6 +718,7 @@ Partial Class frm_memb
         Me.pnl_oldmember.Name = "pnl_oldmember"
         Me.pnl_oldmember.Size = New System.Drawing.Size(340, 62)
         Me.pnl_oldmember.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnl_oldmember.TabIndex = 38
         '
         'Panel4
         '
@@ -687,6 +726,7 @@ Partial Class frm_memb
         Me.Panel4.Name = "Panel4"
         Me.Panel4.Size = New System.Drawing.Size(340, 130)
         Me.Panel4.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel4.TabIndex = 39
         '
         'Label31
         '
@@ -700,6 +740,7 @@ Partial Class frm_memb
         Me.txt_nom_name.Location = New System.Drawing.Point(141, 6)
         Me.txt_nom_name.Name = "txt_nom_name"
         Me.txt_nom_name.Size = New System.Drawing.Size(180, 20)
+        Me.txt_nom_name.TabIndex = 40
         '
         'Label32
         '
@@ -713,6 +754,7 @@ Partial Class frm_memb
         Me.txt_nom_relatn.Location = New System.Drawing.Point(141, 34)
         Me.txt_nom_relatn.Name = "txt_nom_relatn"
         Me.txt_nom_relatn.Size = New System.Drawing.Size(180, 20)
+        Me.txt_nom_relatn.TabIndex = 41
         '
         'Label33
         '
@@ -726,6 +768,7 @@ Partial Class frm_memb
         Me.txt_nom_fathr.Location = New System.Drawing.Point(141, 62)
         Me.txt_nom_fathr.Name = "txt_nom_fathr"
         Me.txt_nom_fathr.Size = New System.Drawing.Size(180, 20)
+        Me.txt_nom_fathr.TabIndex = 42
         '
         'Label34
         '
@@ -739,6 +782,7 @@ Partial Class frm_memb
         Me.txt_prop_name.Location = New System.Drawing.Point(141, 90)
         Me.txt_prop_name.Name = "txt_prop_name"
         Me.txt_prop_name.Size = New System.Drawing.Size(180, 20)
+        Me.txt_prop_name.TabIndex = 43
         '
         'Label35
         '
@@ -752,6 +796,7 @@ Partial Class frm_memb
         Me.txt_pro_area.Location = New System.Drawing.Point(141, 118)
         Me.txt_pro_area.Name = "txt_pro_area"
         Me.txt_pro_area.Size = New System.Drawing.Size(180, 20)
+        Me.txt_pro_area.TabIndex = 44
         '
         'Label36
         '
@@ -765,6 +810,7 @@ Partial Class frm_memb
         Me.txt_pro_amsom.Location = New System.Drawing.Point(141, 146)
         Me.txt_pro_amsom.Name = "txt_pro_amsom"
         Me.txt_pro_amsom.Size = New System.Drawing.Size(180, 20)
+        Me.txt_pro_amsom.TabIndex = 45
         '
         'Label37
         '
@@ -778,6 +824,7 @@ Partial Class frm_memb
         Me.txt_pro_desom.Location = New System.Drawing.Point(141, 174)
         Me.txt_pro_desom.Name = "txt_pro_desom"
         Me.txt_pro_desom.Size = New System.Drawing.Size(180, 20)
+        Me.txt_pro_desom.TabIndex = 46
         '
         'Label38
         '
@@ -791,6 +838,7 @@ Partial Class frm_memb
         Me.txt_survy_no.Location = New System.Drawing.Point(141, 202)
         Me.txt_survy_no.Name = "txt_survy_no"
         Me.txt_survy_no.Size = New System.Drawing.Size(180, 20)
+        Me.txt_survy_no.TabIndex = 47
         '
         'Label39
         '
@@ -804,6 +852,7 @@ Partial Class frm_memb
         Me.txt_resurvey_no.Location = New System.Drawing.Point(141, 230)
         Me.txt_resurvey_no.Name = "txt_resurvey_no"
         Me.txt_resurvey_no.Size = New System.Drawing.Size(180, 20)
+        Me.txt_resurvey_no.TabIndex = 48
         '
         'Label40
         '
@@ -817,6 +866,7 @@ Partial Class frm_memb
         Me.txt_est_price.Location = New System.Drawing.Point(141, 258)
         Me.txt_est_price.Name = "txt_est_price"
         Me.txt_est_price.Size = New System.Drawing.Size(180, 20)
+        Me.txt_est_price.TabIndex = 49
         '
         'Panel3
         '
@@ -824,6 +874,7 @@ Partial Class frm_memb
         Me.Panel3.Name = "Panel3"
         Me.Panel3.Size = New System.Drawing.Size(340, 286)
         Me.Panel3.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel3.TabIndex = 50
         '
         'rad_othrsociety
         '
@@ -831,6 +882,7 @@ Partial Class frm_memb
         Me.rad_othrsociety.Name = "rad_othrsociety"
         Me.rad_othrsociety.Size = New System.Drawing.Size(180, 20)
         Me.rad_othrsociety.Text = "Othrsociety"
+        Me.rad_othrsociety.TabIndex = 51
         '
         'rad_no_othrsociety
         '
@@ -838,6 +890,7 @@ Partial Class frm_memb
         Me.rad_no_othrsociety.Name = "rad_no_othrsociety"
         Me.rad_no_othrsociety.Size = New System.Drawing.Size(180, 20)
         Me.rad_no_othrsociety.Text = "No othrsociety"
+        Me.rad_no_othrsociety.TabIndex = 52
         '
         'Label41
         '
@@ -851,6 +904,7 @@ Partial Class frm_memb
         Me.txt_othrsociety.Location = New System.Drawing.Point(141, 6)
         Me.txt_othrsociety.Name = "txt_othrsociety"
         Me.txt_othrsociety.Size = New System.Drawing.Size(180, 20)
+        Me.txt_othrsociety.TabIndex = 53
         '
         'Label42
         '
@@ -864,6 +918,7 @@ Partial Class frm_memb
         Me.txt_othrsociety_share.Location = New System.Drawing.Point(141, 34)
         Me.txt_othrsociety_share.Name = "txt_othrsociety_share"
         Me.txt_othrsociety_share.Size = New System.Drawing.Size(180, 20)
+        Me.txt_othrsociety_share.TabIndex = 54
         '
         'CheckBox2
         '
@@ -871,6 +926,7 @@ Partial Class frm_memb
         Me.CheckBox2.Name = "CheckBox2"
         Me.CheckBox2.Size = New System.Drawing.Size(180, 20)
         Me.CheckBox2.Text = "Checkbox2"
+        Me.CheckBox2.TabIndex = 55
         '
         'pnl_othr_socity
         '
@@ -878,6 +934,7 @@ Partial Class frm_memb
         Me.pnl_othr_socity.Name = "pnl_othr_socity"
         Me.pnl_othr_socity.Size = New System.Drawing.Size(340, 90)
         Me.pnl_othr_socity.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnl_othr_socity.TabIndex = 56
         '
         'Panel5
         '
@@ -885,6 +942,7 @@ Partial Class frm_memb
         Me.Panel5.Name = "Panel5"
         Me.Panel5.Size = New System.Drawing.Size(340, 158)
         Me.Panel5.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel5.TabIndex = 57
         '
         'rd_cash
         '
@@ -892,6 +950,7 @@ Partial Class frm_memb
         Me.rd_cash.Name = "rd_cash"
         Me.rd_cash.Size = New System.Drawing.Size(180, 20)
         Me.rd_cash.Text = "Cash"
+        Me.rd_cash.TabIndex = 58
         '
         'rd_bank
         '
@@ -899,6 +958,7 @@ Partial Class frm_memb
         Me.rd_bank.Name = "rd_bank"
         Me.rd_bank.Size = New System.Drawing.Size(180, 20)
         Me.rd_bank.Text = "Bank"
+        Me.rd_bank.TabIndex = 59
         '
         'rd_cheque
         '
@@ -906,6 +966,7 @@ Partial Class frm_memb
         Me.rd_cheque.Name = "rd_cheque"
         Me.rd_cheque.Size = New System.Drawing.Size(180, 20)
         Me.rd_cheque.Text = "Cheque"
+        Me.rd_cheque.TabIndex = 60
         '
         'rd_upi
         '
@@ -913,6 +974,7 @@ Partial Class frm_memb
         Me.rd_upi.Name = "rd_upi"
         Me.rd_upi.Size = New System.Drawing.Size(180, 20)
         Me.rd_upi.Text = "Upi"
+        Me.rd_upi.TabIndex = 61
         '
         'Label43
         '
@@ -926,6 +988,7 @@ Partial Class frm_memb
         Me.cmb_bank.Location = New System.Drawing.Point(141, 6)
         Me.cmb_bank.Name = "cmb_bank"
         Me.cmb_bank.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_bank.TabIndex = 62
         '
         'pnl_paybnk
         '
@@ -933,6 +996,7 @@ Partial Class frm_memb
         Me.pnl_paybnk.Name = "pnl_paybnk"
         Me.pnl_paybnk.Size = New System.Drawing.Size(340, 34)
         Me.pnl_paybnk.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnl_paybnk.TabIndex = 63
         '
         'Label44
         '
@@ -946,6 +1010,7 @@ Partial Class frm_memb
         Me.txt_chqueno.Location = New System.Drawing.Point(141, 6)
         Me.txt_chqueno.Name = "txt_chqueno"
         Me.txt_chqueno.Size = New System.Drawing.Size(180, 20)
+        Me.txt_chqueno.TabIndex = 64
         '
         'pnl_cheque
         '
@@ -953,6 +1018,7 @@ Partial Class frm_memb
         Me.pnl_cheque.Name = "pnl_cheque"
         Me.pnl_cheque.Size = New System.Drawing.Size(340, 34)
         Me.pnl_cheque.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnl_cheque.TabIndex = 65
         '
         'pnl_payment
         '
@@ -960,6 +1026,7 @@ Partial Class frm_memb
         Me.pnl_payment.Name = "pnl_payment"
         Me.pnl_payment.Size = New System.Drawing.Size(340, 198)
         Me.pnl_payment.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.pnl_payment.TabIndex = 66
         '
         'btn_save_memb
         '
@@ -967,6 +1034,7 @@ Partial Class frm_memb
         Me.btn_save_memb.Name = "btn_save_memb"
         Me.btn_save_memb.Size = New System.Drawing.Size(90, 26)
         Me.btn_save_memb.Text = "Save"
+        Me.btn_save_memb.TabIndex = 67
         '
         'btn_edit
         '
@@ -974,6 +1042,7 @@ Partial Class frm_memb
         Me.btn_edit.Name = "btn_edit"
         Me.btn_edit.Size = New System.Drawing.Size(90, 26)
         Me.btn_edit.Text = "Edit"
+        Me.btn_edit.TabIndex = 68
         '
         'btn_delete
         '
@@ -981,6 +1050,7 @@ Partial Class frm_memb
         Me.btn_delete.Name = "btn_delete"
         Me.btn_delete.Size = New System.Drawing.Size(90, 26)
         Me.btn_delete.Text = "Delete"
+        Me.btn_delete.TabIndex = 69
         '
         'btn_clear
         '
@@ -988,6 +1058,7 @@ Partial Class frm_memb
         Me.btn_clear.Name = "btn_clear"
         Me.btn_clear.Size = New System.Drawing.Size(90, 26)
         Me.btn_clear.Text = "Clear"
+        Me.btn_clear.TabIndex = 70
         '
         'btn_print
         '
@@ -995,6 +1066,7 @@ Partial Class frm_memb
         Me.btn_print.Name = "btn_print"
         Me.btn_print.Size = New System.Drawing.Size(90, 26)
         Me.btn_print.Text = "Print"
+        Me.btn_print.TabIndex = 71
         '
         'btn_close
         '
@@ -1002,6 +1074,7 @@ Partial Class frm_memb
         Me.btn_close.Name = "btn_close"
         Me.btn_close.Size = New System.Drawing.Size(90, 26)
         Me.btn_close.Text = "Close"
+        Me.btn_close.TabIndex = 72
         Me.Panel1.Controls.Add(Me.memb_head)
         Me.Panel1.Controls.Add(Me.lab_memb_no)
         Me.Panel1.Controls.Add(Me.om)

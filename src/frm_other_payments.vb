@@ -15,6 +15,7 @@ Partial Class frm_other_payments
         Me.grid_view.Name = "grid_view"
         Me.grid_view.Size = New System.Drawing.Size(620, 260)
         Me.grid_view.AllowUserToAddRows = False
+        Me.grid_view.TabIndex = 0
         Me.Controls.Add(Me.grid_view)
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(660, 328)

@@ -26,6 +26,7 @@ Partial Class frm_rd_install_individual
         Me.txt_depid.Location = New System.Drawing.Point(147, 12)
         Me.txt_depid.Name = "txt_depid"
         Me.txt_depid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_depid.TabIndex = 0
         '
         'lbl_2
         '
@@ -41,6 +42,7 @@ Partial Class frm_rd_install_individual
         Me.txt_dt.Size = New System.Drawing.Size(180, 20)
         Me.txt_dt.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.txt_dt.CustomFormat = "dd-MM-yyyy"
+        Me.txt_dt.TabIndex = 1
         '
         'lbl_3
         '
@@ -54,6 +56,7 @@ Partial Class frm_rd_install_individual
         Me.txt_mnth_amnt.Location = New System.Drawing.Point(147, 68)
         Me.txt_mnth_amnt.Name = "txt_mnth_amnt"
         Me.txt_mnth_amnt.Size = New System.Drawing.Size(180, 20)
+        Me.txt_mnth_amnt.TabIndex = 2
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_depid)
         Me.Controls.Add(Me.lbl_2)

@@ -32,6 +32,7 @@ Partial Class frm_rd_receivable
         Me.txt_emp_code.Location = New System.Drawing.Point(147, 12)
         Me.txt_emp_code.Name = "txt_emp_code"
         Me.txt_emp_code.Size = New System.Drawing.Size(180, 20)
+        Me.txt_emp_code.TabIndex = 0
         '
         'lbl_2
         '
@@ -47,6 +48,7 @@ Partial Class frm_rd_receivable
         Me.txt_dt.Size = New System.Drawing.Size(180, 20)
         Me.txt_dt.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.txt_dt.CustomFormat = "dd-MM-yyyy"
+        Me.txt_dt.TabIndex = 1
         '
         'lbl_3
         '
@@ -60,6 +62,7 @@ Partial Class frm_rd_receivable
         Me.txt_mnth_amnt.Location = New System.Drawing.Point(147, 68)
         Me.txt_mnth_amnt.Name = "txt_mnth_amnt"
         Me.txt_mnth_amnt.Size = New System.Drawing.Size(180, 20)
+        Me.txt_mnth_amnt.TabIndex = 2
         '
         'lbl_4
         '
@@ -73,6 +76,7 @@ Partial Class frm_rd_receivable
         Me.txt_mnths.Location = New System.Drawing.Point(147, 96)
         Me.txt_mnths.Name = "txt_mnths"
         Me.txt_mnths.Size = New System.Drawing.Size(180, 20)
+        Me.txt_mnths.TabIndex = 3
         '
         'lbl_5
         '
@@ -86,6 +90,7 @@ Partial Class frm_rd_receivable
         Me.txt_intrst.Location = New System.Drawing.Point(147, 124)
         Me.txt_intrst.Name = "txt_intrst"
         Me.txt_intrst.Size = New System.Drawing.Size(180, 20)
+        Me.txt_intrst.TabIndex = 4
         '
         'lbl_6
         '
@@ -99,6 +104,7 @@ Partial Class frm_rd_receivable
         Me.txt_col_insta.Location = New System.Drawing.Point(147, 152)
         Me.txt_col_insta.Name = "txt_col_insta"
         Me.txt_col_insta.Size = New System.Drawing.Size(180, 20)
+        Me.txt_col_insta.TabIndex = 5
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_emp_code)
         Me.Controls.Add(Me.lbl_2)

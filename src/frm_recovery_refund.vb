@@ -15,6 +15,7 @@ Partial Class frm_recovery_refund
         Me.grid_rec.Name = "grid_rec"
         Me.grid_rec.Size = New System.Drawing.Size(620, 260)
         Me.grid_rec.AllowUserToAddRows = False
+        Me.grid_rec.TabIndex = 0
         Me.Controls.Add(Me.grid_rec)
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(660, 328)

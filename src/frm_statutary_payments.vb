@@ -15,6 +15,7 @@ Partial Class frm_statutary_payments
         Me.grid_bills.Name = "grid_bills"
         Me.grid_bills.Size = New System.Drawing.Size(620, 260)
         Me.grid_bills.AllowUserToAddRows = False
+        Me.grid_bills.TabIndex = 0
         Me.Controls.Add(Me.grid_bills)
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(660, 328)

@@ -22,6 +22,7 @@ Partial Class frm_stock_group
         Me.txt_group.Location = New System.Drawing.Point(147, 12)
         Me.txt_group.Name = "txt_group"
         Me.txt_group.Size = New System.Drawing.Size(180, 20)
+        Me.txt_group.TabIndex = 0
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_group)
         Me.AutoScroll = True

@@ -36,6 +36,7 @@ Partial Class frm_stock_item
         Me.cmb_grp.Location = New System.Drawing.Point(147, 12)
         Me.cmb_grp.Name = "cmb_grp"
         Me.cmb_grp.Size = New System.Drawing.Size(180, 21)
+        Me.cmb_grp.TabIndex = 0
         '
         'lbl_2
         '
@@ -49,6 +50,7 @@ Partial Class frm_stock_item
         Me.txt_item.Location = New System.Drawing.Point(147, 40)
         Me.txt_item.Name = "txt_item"
         Me.txt_item.Size = New System.Drawing.Size(180, 20)
+        Me.txt_item.TabIndex = 1
         '
         'lbl_3
         '
@@ -62,6 +64,7 @@ Partial Class frm_stock_item
         Me.txt_unit.Location = New System.Drawing.Point(147, 68)
         Me.txt_unit.Name = "txt_unit"
         Me.txt_unit.Size = New System.Drawing.Size(180, 20)
+        Me.txt_unit.TabIndex = 2
         '
         'lbl_4
         '
@@ -75,6 +78,7 @@ Partial Class frm_stock_item
         Me.txt_max.Location = New System.Drawing.Point(147, 96)
         Me.txt_max.Name = "txt_max"
         Me.txt_max.Size = New System.Drawing.Size(180, 20)
+        Me.txt_max.TabIndex = 3
         '
         'lbl_5
         '
@@ -88,6 +92,7 @@ Partial Class frm_stock_item
         Me.txt_min.Location = New System.Drawing.Point(147, 124)
         Me.txt_min.Name = "txt_min"
         Me.txt_min.Size = New System.Drawing.Size(180, 20)
+        Me.txt_min.TabIndex = 4
         '
         'lbl_6
         '
@@ -101,6 +106,7 @@ Partial Class frm_stock_item
         Me.txt_reorder.Location = New System.Drawing.Point(147, 152)
         Me.txt_reorder.Name = "txt_reorder"
         Me.txt_reorder.Size = New System.Drawing.Size(180, 20)
+        Me.txt_reorder.TabIndex = 5
         '
         'lbl_7
         '
@@ -114,6 +120,7 @@ Partial Class frm_stock_item
         Me.txt_sale_prft.Location = New System.Drawing.Point(147, 180)
         Me.txt_sale_prft.Name = "txt_sale_prft"
         Me.txt_sale_prft.Size = New System.Drawing.Size(180, 20)
+        Me.txt_sale_prft.TabIndex = 6
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.cmb_grp)
         Me.Controls.Add(Me.lbl_2)

@@ -28,6 +28,7 @@ Partial Class frm_supplier
         Me.txt_add.Location = New System.Drawing.Point(147, 12)
         Me.txt_add.Name = "txt_add"
         Me.txt_add.Size = New System.Drawing.Size(180, 20)
+        Me.txt_add.TabIndex = 0
         '
         'lbl_2
         '
@@ -41,6 +42,7 @@ Partial Class frm_supplier
         Me.txt_gst.Location = New System.Drawing.Point(147, 40)
         Me.txt_gst.Name = "txt_gst"
         Me.txt_gst.Size = New System.Drawing.Size(180, 20)
+        Me.txt_gst.TabIndex = 1
         '
         'lbl_3
         '
@@ -54,6 +56,7 @@ Partial Class frm_supplier
         Me.txt_pan.Location = New System.Drawing.Point(147, 68)
         Me.txt_pan.Name = "txt_pan"
         Me.txt_pan.Size = New System.Drawing.Size(180, 20)
+        Me.txt_pan.TabIndex = 2
         '
         'lbl_4
         '
@@ -67,6 +70,7 @@ Partial Class frm_supplier
         Me.txt_email.Location = New System.Drawing.Point(147, 96)
         Me.txt_email.Name = "txt_email"
         Me.txt_email.Size = New System.Drawing.Size(180, 20)
+        Me.txt_email.TabIndex = 3
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_add)
         Me.Controls.Add(Me.lbl_2)

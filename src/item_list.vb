@@ -22,6 +22,7 @@ Partial Class item_list
         Me.txt_itm_name.Location = New System.Drawing.Point(147, 12)
         Me.txt_itm_name.Name = "txt_itm_name"
         Me.txt_itm_name.Size = New System.Drawing.Size(180, 20)
+        Me.txt_itm_name.TabIndex = 0
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_itm_name)
         Me.AutoScroll = True

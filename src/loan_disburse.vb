@@ -44,6 +44,7 @@ Partial Class loan_disburse
         Me.txt_tid.Location = New System.Drawing.Point(147, 12)
         Me.txt_tid.Name = "txt_tid"
         Me.txt_tid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_tid.TabIndex = 0
         '
         'lbl_2
         '
@@ -57,6 +58,7 @@ Partial Class loan_disburse
         Me.txt_loanid.Location = New System.Drawing.Point(147, 40)
         Me.txt_loanid.Name = "txt_loanid"
         Me.txt_loanid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_loanid.TabIndex = 1
         '
         'lbl_3
         '
@@ -70,6 +72,7 @@ Partial Class loan_disburse
         Me.txt_entid.Location = New System.Drawing.Point(147, 68)
         Me.txt_entid.Name = "txt_entid"
         Me.txt_entid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_entid.TabIndex = 2
         '
         'lbl_4
         '
@@ -83,6 +86,7 @@ Partial Class loan_disburse
         Me.txt_name.Location = New System.Drawing.Point(147, 96)
         Me.txt_name.Name = "txt_name"
         Me.txt_name.Size = New System.Drawing.Size(180, 20)
+        Me.txt_name.TabIndex = 3
         '
         'lbl_5
         '
@@ -96,6 +100,7 @@ Partial Class loan_disburse
         Me.txt_empcode.Location = New System.Drawing.Point(147, 124)
         Me.txt_empcode.Name = "txt_empcode"
         Me.txt_empcode.Size = New System.Drawing.Size(180, 20)
+        Me.txt_empcode.TabIndex = 4
         '
         'lbl_6
         '
@@ -111,6 +116,7 @@ Partial Class loan_disburse
         Me.txt_paydt.Size = New System.Drawing.Size(180, 20)
         Me.txt_paydt.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.txt_paydt.CustomFormat = "dd-MM-yyyy"
+        Me.txt_paydt.TabIndex = 5
         '
         'lbl_7
         '
@@ -124,6 +130,7 @@ Partial Class loan_disburse
         Me.txt_amnt.Location = New System.Drawing.Point(147, 180)
         Me.txt_amnt.Name = "txt_amnt"
         Me.txt_amnt.Size = New System.Drawing.Size(180, 20)
+        Me.txt_amnt.TabIndex = 6
         '
         'lbl_8
         '
@@ -137,6 +144,7 @@ Partial Class loan_disburse
         Me.txt_intrst.Location = New System.Drawing.Point(147, 208)
         Me.txt_intrst.Name = "txt_intrst"
         Me.txt_intrst.Size = New System.Drawing.Size(180, 20)
+        Me.txt_intrst.TabIndex = 7
         '
         'lbl_9
         '
@@ -150,6 +158,7 @@ Partial Class loan_disburse
         Me.txt_emi.Location = New System.Drawing.Point(147, 236)
         Me.txt_emi.Name = "txt_emi"
         Me.txt_emi.Size = New System.Drawing.Size(180, 20)
+        Me.txt_emi.TabIndex = 8
         '
         'lbl_10
         '
@@ -163,6 +172,7 @@ Partial Class loan_disburse
         Me.txt_bankid.Location = New System.Drawing.Point(147, 264)
         Me.txt_bankid.Name = "txt_bankid"
         Me.txt_bankid.Size = New System.Drawing.Size(180, 20)
+        Me.txt_bankid.TabIndex = 9
         '
         'lbl_11
         '
@@ -176,6 +186,7 @@ Partial Class loan_disburse
         Me.txt_checkno.Location = New System.Drawing.Point(147, 292)
         Me.txt_checkno.Name = "txt_checkno"
         Me.txt_checkno.Size = New System.Drawing.Size(180, 20)
+        Me.txt_checkno.TabIndex = 10
         '
         'lbl_12
         '
@@ -189,6 +200,7 @@ Partial Class loan_disburse
         Me.txt_finyr.Location = New System.Drawing.Point(147, 320)
         Me.txt_finyr.Name = "txt_finyr"
         Me.txt_finyr.Size = New System.Drawing.Size(180, 20)
+        Me.txt_finyr.TabIndex = 11
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_tid)
         Me.Controls.Add(Me.lbl_2)

@@ -17,7 +17,10 @@ Public Module Program
             Using c As New NpgsqlCommand("select count(*) from information_schema.tables where table_schema='dbo'", pg)
                 found = c.ExecuteScalar()
             End Using
-            If CLng(found) = 0 Then Setup(pg, args.Skip(2))
+            If CLng(found) = 0 Then
+                Setup(pg, args.Skip(2))
+                pg.ReloadTypes()
+            End If
         End Using
         Dim listener As New TcpListener(IPAddress.Loopback, port)
         listener.Start()

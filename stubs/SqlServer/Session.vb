@@ -242,7 +242,8 @@ Public Class Session
                 End Using
             End Using
             If inTran Then Exec("RELEASE SAVEPOINT s")
-        Catch ex As Exception When TypeOf ex Is NpgsqlException OrElse TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is NotSupportedException
+        Catch ex As Exception
+            w.Buf.SetLength(0)
             If inTran Then Exec("ROLLBACK TO SAVEPOINT s")
             Dim pe = TryCast(ex, PostgresException)
             w.Error(50000, If(pe IsNot Nothing, pe.MessageText, ex.Message))
