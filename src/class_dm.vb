@@ -537,7 +537,7 @@ Public Class class_dm
         Return oDb.selectdata(qry)
     End Function
     Function GetChitMembers(Optional ByVal con As String = "") As DataTable
-        Dim qry = "select ent_id ,ent_name,chit_memb_no,chit_id,cm.dm_id,chit_memb_id,vm.memb_no,vm.emp_code  from chit_members cm inner join 
+        Dim qry = "select vw.ent_id ,ent_name,chit_memb_no,chit_id,cm.dm_id,chit_memb_id,vm.memb_no,vm.emp_code  from chit_members cm inner join 
             dm on dm.dm_id =cm.dm_id inner join vw_entities vw on
                 vw.ent_id =cm .memb_id   inner join vw_members vm on vm.memb_id=vw.ent_id where dm_status =11" & con
         Return oDb.selectdata(qry)

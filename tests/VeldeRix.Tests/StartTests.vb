@@ -37,3 +37,26 @@ Public Class StartTests
         Assert.False(Forms.frm_memb.Visible)
     End Sub
 End Class
+
+Public Class AllScreensTests
+    <Fact>
+    Public Sub EveryMenuItemOpensItsScreenWithoutAnError()
+        Ui.LogIn()
+        Dim main = Forms.frm_main
+        Dim failures As New List(Of String)
+        Dim items = From t In main.MenuStrip1.Items.OfType(Of ToolStripMenuItem)()
+                    From m In t.DropDownItems.OfType(Of ToolStripMenuItem)()
+                    From s In m.DropDownItems.OfType(Of ToolStripMenuItem)() Select s
+        For Each s In items.ToList()
+            Try
+                Dim shown = Ui.Shown(Sub() s.PerformClick())
+                If main.ActiveMdiChild Is Nothing Then failures.Add(s.Text & ": nothing opened")
+                If shown.Count > 0 Then failures.Add(s.Text & ": " & String.Join(" / ", shown))
+                For Each c In main.MdiChildren : c.Close() : Next
+            Catch ex As Exception
+                failures.Add(s.Text & ": " & ex.GetType().Name & " " & ex.Message & " " & ex.StackTrace.Split(vbLf)(0))
+            End Try
+        Next
+        Assert.True(failures.Count = 0, String.Join(vbLf, failures))
+    End Sub
+End Class
