@@ -408,4 +408,33 @@ where (dr_sub_code='" & Replace(ent_id, "'", "''") & "' or cr_sub_code='" & Repl
         Dim dt As DataTable = oDb.selectdata(str)
         Return dt
     End Function
+    ''' <summary>
+    ''' Posts a member's opening RBS deposit and records it in rbs. t_id holds the entry it
+    ''' replaces, or -1.
+    ''' </summary>
+    Public Function SaveRBSsettup() As Boolean
+        oDb.transbegin()
+        old_tid = t_id
+        If Not TransSave() OrElse oDb.execqry("insert into rbs(t_id,ent_id) values(@p0,@p1)", t_id, entity_id) < 1 Then
+            oDb.transrollback()
+            Return False
+        End If
+        oDb.transcommit()
+        Return True
+    End Function
+    ''' <summary>
+    ''' Posts a member's opening RBS interest payable, accrued up to the day before the posting,
+    ''' as the rbs_interest row the RBS screens read. t_id holds the entry it replaces, or -1.
+    ''' </summary>
+    Public Function SaveRBSIntsettup() As Boolean
+        oDb.transbegin()
+        old_tid = t_id
+        If Not TransSave() OrElse oDb.execqry("insert into rbs_interest(t_id,ent_id,interest_upto,interest_amt,refund_approve_id,transfered_id) values(@p0,@p1,@p2,@p3,0,0)",
+                                              t_id, entity_id, t_date.AddDays(-1), amount) < 1 Then
+            oDb.transrollback()
+            Return False
+        End If
+        oDb.transcommit()
+        Return True
+    End Function
 End Class

@@ -84,7 +84,7 @@ Public Class frm_existing_loan
         txt_loan_amnt.Text = ""
         txt_balance.Text = ""
         ' This resets the date picker to the current time.
-        txt_dt.Text = Now
+        txt_dt.Value = Now
         txt_emi.Text = ""
         txt_loan_no.Text = ""
 

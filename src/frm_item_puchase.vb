@@ -278,7 +278,7 @@ Public Class frm_item_puchase
         txt_uni.Text = ""
         txt_batch.Text = ""
         ' Resets the expiry picker to today.
-        txt_exp_dt.Text = Now()
+        txt_exp_dt.Value = Now()
         txt_rt.Text = ""
         txt_qty.Text = ""
         txt_mrp.Text = ""
@@ -561,7 +561,7 @@ Public Class frm_item_puchase
             Next
             txt_tid.Text = dt(0)("t_id")
             txt_invoice.Text = dt(0)("invoice_no")
-            txt_invoce_dt.Text = dt(0)("invoice_dt")
+            txt_invoce_dt.Value = dt(0)("invoice_dt")
             ' The combos are rebuilt with the stored supplier and group ids as their last
             ' argument, where Load passes "0".
             cmb_supplier.SelectedValue = dt(0)("suppl_id")

@@ -174,7 +174,7 @@ Public Class frm_loansettup
         txt_max_installment.Text = dt(0)("max_no_install")
         txt_rate_intrst.Text = dt(0)("rate_intrest_annum")
         txt_emi_due_dt.Text = dt(0)("emi_due_date")
-        txt_dt.Text = dt(0)("eff_date")
+        txt_dt.Value = dt(0)("eff_date")
         txt_dmid.Text = dt(0)("dm_id")
         txt_typeid.Text = dt(0)("type_id")
         txt_acc_code.Text = dt(0)("acc_code")

@@ -29,7 +29,8 @@ Partial Public Class frm_memb
     Private Sub clean()
         cmb_state.SelectedValue = "0"
         cmb_state2.SelectedValue = "0"
-        dt_dob.Text = Now
+        ' Value, not Text: Mono's DateTimePicker parses Text in its own display format only.
+        dt_dob.Value = Now
         txt_res_add1.Text = ""
         txt_rsd_add2.Text = ""
         txt_res_add3.Text = ""
@@ -205,7 +206,7 @@ Partial Public Class frm_memb
 
     End Sub
 
-    Private Sub btn_close_Click_1(sender As Object, e As EventArgs)
+    Private Sub btn_close_Click_1(sender As Object, e As EventArgs) Handles btn_close.Click
         Me.Close()
     End Sub
     ''' <summary>
@@ -251,7 +252,7 @@ Partial Public Class frm_memb
     ''' Only an index above 0 loads districts. Index 0 (the first entry) and -1 (no selection) leave
     ''' the district list unchanged.
     ''' </summary>
-    Private Sub cmb_state_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub cmb_state_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmb_state.SelectedValueChanged
         If cmb_state.SelectedIndex > 0 Then
             FillDistrictCombo1()
         End If
@@ -263,7 +264,7 @@ Partial Public Class frm_memb
     ''' <summary>
     ''' Same rule as the first state combo, but this one fills the second district list.
     ''' </summary>
-    Private Sub cmb_state2_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub cmb_state2_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmb_state2.SelectedValueChanged
         If cmb_state2.SelectedIndex > 0 Then
             FillDistrictCombo2()
         End If
@@ -310,7 +311,7 @@ Partial Public Class frm_memb
     ''' Lays out the receipt: a heading, the member block, one numbered line per transaction row,
     ''' the total in figures and words, and the seal and treasurer signature line.
     ''' </summary>
-    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
 
         Using graphics = e.Graphics
             Dim pageFamily As String = "Arial"
@@ -418,8 +419,9 @@ Partial Public Class frm_memb
 
     End Sub
 
-    Private Sub btn_print_Click(sender As Object, e As EventArgs)
-        PrintReceipt(1000168, 0)
+    Private Sub btn_print_Click(sender As Object, e As EventArgs) Handles btn_print.Click
+        ' The receipt of the last save (it printed the fixed tid 1000168).
+        PrintReceipt(Val(txt_tid.Text), 0)
     End Sub
 
     Private Sub Panel5_Paint(sender As Object, e As PaintEventArgs) Handles Panel5.Paint

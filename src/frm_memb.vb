@@ -69,4 +69,81 @@ Partial Public Class frm_memb
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents cmb_state2 As System.Windows.Forms.ComboBox
     Friend WithEvents btn_print As System.Windows.Forms.Button
+    Private Sub frm_memb_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Dim ent As New class_entity
+        CreateCombo(ent.GetState(), cmb_state, "state_name", "state_name", "0")
+        CreateCombo(ent.GetState(), cmb_state2, "state_name", "state_name", "0")
+        CreateCombo(ent.GetBank(""), cmb_bank, "bnk_id", "bnk_name", "0")
+        FillDistrictCombo1()
+        FillDistrictCombo2()
+        pnl_othr_socity.Visible = False
+        pnl_oldmember.Visible = False
+        clean()
+    End Sub
+
+    ''' <summary>
+    ''' Saves the application with its share and fee receipt, or, in the pre-system mode, the
+    ''' member with the opening share capital.
+    ''' </summary>
+    Private Sub btn_save_memb_Click(sender As Object, e As EventArgs) Handles btn_save_memb.Click
+        If txt_memb_name.Text = "" Or Val(emp_code.Text) = 0 Or (t_type = TRANSACTION_TYPE.RECEIPT_PAYMENT And Val(txt_apply_share.Text) = 0) Then
+            MsgBox("Enter the name, the employee code and the shares applied.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        Dim m As New class_entity With {.dm_type = 1, .dm_date = Now, .old_dm_id = Val(txt_dmid.Text), .entity_type_id = 2,
+            .entname = txt_memb_name.Text, .membFather = txt_fathr.Text, .dob = dt_dob.Value, .empcode = Val(emp_code.Text), .membcode = Val(txt_membno.Text),
+            .add_1 = txt_res_add1.Text, .add_2 = txt_rsd_add2.Text, .add_3 = txt_res_add3.Text, .pincode = Val(res_pin.Text), .distid = Val(cmb_dist.SelectedValue),
+            .am_som = txt_res_amsom.Text, .de_som = txt_res_desm.Text, .peradd_1 = txt_per_add1.Text, .peradd_2 = txt_per_add2.Text, .peradd_3 = txt_per_add3.Text,
+            .perPin = Val(per_pin.Text), .perDistId = Val(cmb_per_dist.SelectedValue), .phnno = txt_mobno.Text, .officename = txt_office.Text,
+            .occupatn = txt_occu.Text, .income = Val(txt_mnth_incm.Text), .befMemb = If(rad_oldmemb.Checked, "Yes", "No"), .befMembNo = Val(txt_old_memb.Text),
+            .befCancelReason = txt_reason.Text, .nomName = txt_nom_name.Text, .nomRelatn = txt_nom_relatn.Text, .nomFather = txt_nom_fathr.Text,
+            .applyShare = Val(txt_apply_share.Text), .shareAmnt = Val(txt_share_amnt.Text), .applFee = Val(txt_appl_fee.Text),
+            .proprtyName = txt_prop_name.Text, .proArea = txt_pro_area.Text, .pro_amsom = txt_pro_amsom.Text, .pro_desom = txt_pro_desom.Text,
+            .proSurvey = txt_survy_no.Text, .Resurveyno = txt_resurvey_no.Text, .approxValue = Val(txt_est_price.Text),
+            .othrSoc_memb = If(rad_othrsociety.Checked, "Yes", "No"), .othrsocName = txt_othrsociety.Text, .othrSocshare = Val(txt_othrsociety_share.Text)}
+        Dim tid = m.SaveMember()
+        If tid = 0 Then
+            MsgBox("Save failed.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        txt_tid.Text = tid
+        MsgBox("Saved.", MsgBoxStyle.OkOnly, title)
+        clean()
+    End Sub
+
+    Private Sub btn_clear_Click(sender As Object, e As EventArgs) Handles btn_clear.Click
+        clean()
+    End Sub
+
+    ''' <summary>Saves the shown member again in place of its earlier record (txt_dmid).</summary>
+    Private Sub btn_edit_Click(sender As Object, e As EventArgs) Handles btn_edit.Click
+        btn_save_memb.PerformClick()
+    End Sub
+
+    Private Sub btn_delete_Click(sender As Object, e As EventArgs) Handles btn_delete.Click
+        If Val(txt_dmid.Text) > 0 AndAlso New class_entity().UpdateDmStatus(Val(txt_dmid.Text), 91) Then clean()
+    End Sub
+
+    Private Sub check_same_add_CheckedChanged(sender As Object, e As EventArgs) Handles check_same_add.CheckedChanged
+        If Not check_same_add.Checked Then Exit Sub
+        txt_per_add1.Text = txt_res_add1.Text
+        txt_per_add2.Text = txt_rsd_add2.Text
+        txt_per_add3.Text = txt_res_add3.Text
+        per_pin.Text = res_pin.Text
+        cmb_state2.SelectedValue = cmb_state.SelectedValue
+        cmb_per_dist.SelectedValue = cmb_dist.SelectedValue
+    End Sub
+
+    Private Sub rad_othrsociety_CheckedChanged(sender As Object, e As EventArgs) Handles rad_othrsociety.CheckedChanged, rad_no_othrsociety.CheckedChanged
+        pnl_othr_socity.Visible = rad_othrsociety.Checked
+    End Sub
+
+    Private Sub rad_oldmemb_CheckedChanged(sender As Object, e As EventArgs) Handles rad_oldmemb.CheckedChanged, rad_no_oldmemb.CheckedChanged
+        pnl_oldmember.Visible = rad_oldmemb.Checked
+    End Sub
+
+    ''' <summary>Each share costs 50 rupees, as on the additional-share screen.</summary>
+    Private Sub txt_apply_share_TextChanged(sender As Object, e As EventArgs) Handles txt_apply_share.TextChanged
+        txt_share_amnt.Text = Val(txt_apply_share.Text) * 50
+    End Sub
 End Class

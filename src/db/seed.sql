@@ -244,3 +244,5 @@ insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 38);
 insert into main_menu (main_id, main_menu, top_id) values (14, N'Books', 8);
 insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (39, 14, N'Day books', 'report_daybooks', 0);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 39);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (40, 7, N'RBS opening balances', 'frm_rbs_settup', 0);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 40);

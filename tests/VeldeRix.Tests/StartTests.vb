@@ -9,7 +9,7 @@ Public Class StartTests
         Assert.Equal({"Enter the user name and the password."}, Ui.Shown(Sub() login.btn_login.PerformClick()))
         login.txt_pass.Text = "wrong"
         Assert.Equal({"Wrong user name or password."}, Ui.Shown(Sub() login.btn_login.PerformClick()))
-        Assert.False(Forms.frm_main.Visible)
+        Assert.True(login.Visible)
     End Sub
 
     <Fact>

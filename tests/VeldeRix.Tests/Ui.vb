@@ -20,6 +20,8 @@ Friend Module Ui
         ' A timer ticks on the thread that made it, and each test may run on its own thread.
         Watcher = New Timer With {.Interval = 30}
         Messages.Clear()
+        RemoveHandler Application.ThreadException, AddressOf Failed
+        AddHandler Application.ThreadException, AddressOf Failed
         Watcher.Start()
         Try
             act()
@@ -28,6 +30,11 @@ Friend Module Ui
         End Try
         Return New List(Of String)(Messages)
     End Function
+
+    ''' <summary>An exception that an event handler let out, as the program would show it.</summary>
+    Private Sub Failed(sender As Object, e As Threading.ThreadExceptionEventArgs)
+        Messages.Add(e.Exception.GetType().Name & ": " & e.Exception.Message)
+    End Sub
 
     Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
@@ -43,13 +50,22 @@ Friend Module Ui
 
     ''' <summary>Logs in as the first user, as the login window does.</summary>
     Public Sub LogIn()
-        If uid <> 0 Then Return
+        ' Default form instances belong to the thread that asks, and tests run on several threads.
+        If Forms.frm_main.Visible Then Return
         Forms.loginform.Show()
         Forms.loginform.txt_usr.Text = "admin"
         Forms.loginform.txt_pass.Text = "admin"
         Forms.loginform.btn_login.PerformClick()
     End Sub
 
+    ''' <summary>Logs in and opens a screen from the main window's menu by the item's text.</summary>
+    Public Sub OpenMenu(item As String)
+        LogIn()
+        Dim items = From t In Forms.frm_main.MenuStrip1.Items.OfType(Of ToolStripMenuItem)()
+                    From m In t.DropDownItems.OfType(Of ToolStripMenuItem)()
+                    From s In m.DropDownItems.OfType(Of ToolStripMenuItem)() Where s.Text = item Select s
+        items.Single().PerformClick()
+    End Sub
     ''' <summary>The first cell of a query's first row.</summary>
     Public Function Scalar(sql As String) As Object
         Return oDb.selectdata(sql)(0)(0)

@@ -1,0 +1,64 @@
+''' <summary>Members and shares, through the screens as a user works them.</summary>
+Public Class MemberTests
+    ''' <summary>Fills frm_memb with a new applicant and saves, as the menu's mode sets it.</summary>
+    Friend Shared Function Apply(mode As String, name As String, empCode As Integer, Optional membNo As String = "") As List(Of String)
+        Ui.OpenMenu(mode)
+        Dim f = Forms.frm_memb
+        f.txt_memb_name.Text = name
+        f.txt_fathr.Text = "Father of " & name
+        f.emp_code.Text = empCode
+        f.txt_membno.Text = membNo
+        f.txt_res_add1.Text = "House 1"
+        f.txt_apply_share.Text = "4"
+        f.txt_appl_fee.Text = "10"
+        f.rd_cash.Checked = True
+        Return Ui.Shown(Sub() f.btn_save_memb.PerformClick())
+    End Function
+
+    <Fact>
+    Public Sub ApplyingForMembershipSavesTheMemberAndItsReceipt()
+        Assert.Equal({"Saved."}, Apply("New member", "Anitha K", 501))
+        Dim m As DataTable = oDb.selectdata("select memb_id, memb_father, res_add1 from memb_profile where emp_code=501")
+        Dim id As String = m(0)("memb_id")
+        Assert.Equal(1L, Scalar("select count(*) from entities where ent_id='" & id & "' and ent_name='Anitha K'"))
+        Dim sa As DataTable = oDb.selectdata("select shares, share_value, application_fee, approve_id, t_type from shares_applied s inner join t_master t on t.t_id=s.t_id where member_id='" & id & "'")
+        Assert.Equal(4, sa(0)("shares"))
+        Assert.Equal(200D, CDec(sa(0)("share_value")))
+        Assert.Equal(0, sa(0)("approve_id"))
+        Assert.Equal(16, sa(0)("t_type"))
+        ' cash is debited with share and fee, share application and fee credited
+        Dim tid = Forms.frm_memb.txt_tid.Text
+        Assert.Equal(210D, CDec(Scalar("select sum(amount) from t_details where debit=1 and a_code=10001001 and t_id=" & tid)))
+        Assert.Equal(1L, Scalar("select count(*) from receipts where t_id=" & tid))
+    End Sub
+
+    <Fact>
+    Public Sub MembershipChecksItsFields()
+        Assert.Equal({"Enter the name, the employee code and the shares applied."}, Apply("New member", "", 502))
+        Assert.Equal(0L, Scalar("select count(*) from memb_profile where emp_code=502"))
+        Apply("New member", "Babu P", 503)
+        Assert.Equal({"Already Exist.", "Save failed."}, Apply("New member", "Babu Q", 503))
+    End Sub
+
+    <Fact>
+    Public Sub AMemberFromBeforeTheSystemIsApprovedWithOpeningShares()
+        Assert.Equal({"Saved."}, Apply("Member before the system", "Chandran M", 504, "17"))
+        Dim m As DataTable = oDb.selectdata("select memb_id, memb_no, approv_id from memb_profile where emp_code=504")
+        Assert.Equal(17, m(0)("memb_no"))
+        Assert.True(m(0)("approv_id") > 0)
+        Assert.Equal(1000, Scalar("select t_type from t_master where t_id=" & m(0)("approv_id")))
+        Assert.Equal(200D, CDec(Scalar("select share_value from memb_share where memb_id='" & m(0)("memb_id") & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub DistrictsFollowTheStateAndTheAddressCopies()
+        Ui.OpenMenu("New member")
+        Dim f = Forms.frm_memb
+        f.cmb_state.SelectedValue = "Tamil Nadu"
+        Assert.Equal(6, f.cmb_dist.Items.Count)
+        f.txt_res_add1.Text = "Street 9"
+        f.check_same_add.Checked = True
+        Assert.Equal("Street 9", f.txt_per_add1.Text)
+        Assert.Equal("Tamil Nadu", f.cmb_state2.SelectedValue)
+    End Sub
+End Class
