@@ -20,8 +20,9 @@ Public Class ShareAdd
         Dim trans As New class_trans
         Dim dtTrans As DataTable = trans.GetMemberShareValue(dtmember(0)("memb_id"))
 
-        txt_share_held.Text = dtTrans(0)("tot_share")
-        txt_share_held_value.Text = dtTrans(0)("share_value")
+        ' A member with no share rows gets empty sums (DBNull), which & turns into "".
+        txt_share_held.Text = "" & dtTrans(0)("tot_share")
+        txt_share_held_value.Text = "" & dtTrans(0)("share_value")
         ' The hidden id is filled last; saving refuses to run while it is empty and posts the
         ' member row against it.
         txt_memb_id.Text = dtmember(0)("memb_id")
@@ -39,7 +40,8 @@ Public Class ShareAdd
 
     Private Sub txt_new_share_TextChanged(sender As Object, e As EventArgs) Handles txt_new_share.TextChanged
         ' Each share costs 50 rupees, so 3 shares give 150; text Val cannot read counts as 0.
-        txt_share_value.Text = Val(txt_new_share.Text) * 50
+        ' The value of the whole shares that the save records (CInt), so 2.5 counts as 2.
+        txt_share_value.Text = CInt(Val(txt_new_share.Text)) * 50
     End Sub
 
     Private Sub rad_cash_CheckedChanged(sender As Object, e As EventArgs) Handles rad_cash.CheckedChanged

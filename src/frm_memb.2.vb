@@ -420,7 +420,7 @@ Partial Public Class frm_memb
     End Sub
 
     Private Sub btn_print_Click(sender As Object, e As EventArgs) Handles btn_print.Click
-        ' The receipt of the last save (it printed the fixed tid 1000168).
+        ' The receipt being edited (it printed the fixed tid 1000168).
         PrintReceipt(Val(txt_tid.Text), 0)
     End Sub
 

@@ -106,8 +106,8 @@ Partial Public Class frm_memb
             MsgBox("Save failed.", MsgBoxStyle.OkOnly, title)
             Exit Sub
         End If
-        txt_tid.Text = tid
         MsgBox("Saved.", MsgBoxStyle.OkOnly, title)
+        If t_type = TRANSACTION_TYPE.RECEIPT_PAYMENT Then PrintReceipt(tid)
         clean()
     End Sub
 

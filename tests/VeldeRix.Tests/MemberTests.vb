@@ -17,7 +17,7 @@ Public Class MemberTests
 
     <Fact>
     Public Sub ApplyingForMembershipSavesTheMemberAndItsReceipt()
-        Assert.Equal({"Saved."}, Apply("New member", "Anitha K", 501))
+        Assert.Equal({"Saved.", "preview"}, Apply("New member", "Anitha K", 501))
         Dim m As DataTable = oDb.selectdata("select memb_id, memb_father, res_add1 from memb_profile where emp_code=501")
         Dim id As String = m(0)("memb_id")
         Assert.Equal(1L, Scalar("select count(*) from entities where ent_id='" & id & "' and ent_name='Anitha K'"))
@@ -27,7 +27,7 @@ Public Class MemberTests
         Assert.Equal(0, sa(0)("approve_id"))
         Assert.Equal(16, sa(0)("t_type"))
         ' cash is debited with share and fee, share application and fee credited
-        Dim tid = Forms.frm_memb.txt_tid.Text
+        Dim tid = Scalar("select t_id from shares_applied where member_id='" & id & "'")
         Assert.Equal(210D, CDec(Scalar("select sum(amount) from t_details where debit=1 and a_code=10001001 and t_id=" & tid)))
         Assert.Equal(1L, Scalar("select count(*) from receipts where t_id=" & tid))
     End Sub
@@ -48,6 +48,44 @@ Public Class MemberTests
         Assert.True(m(0)("approv_id") > 0)
         Assert.Equal(1000, Scalar("select t_type from t_master where t_id=" & m(0)("approv_id")))
         Assert.Equal(200D, CDec(Scalar("select share_value from memb_share where memb_id='" & m(0)("memb_id") & "'")))
+    End Sub
+
+    <Fact>
+    Public Sub ApprovingTickedApplicantsGivesMemberNumbersAndShares()
+        Apply("New member", "Deepa R", 505)
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=505")
+        Ui.OpenMenu("Membership approval")
+        Dim f = Forms.frm_memb_approval
+        Assert.Equal({"Please enter the resolution Number"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.txt_res_no.Text = "R-12"
+        Assert.Equal({"Didn't select anything"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
+        row.Cells("chk_bx").Value = True
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Dim m As DataTable = oDb.selectdata("select memb_no, approv_id from memb_profile where memb_id='" & id & "'")
+        Assert.True(m(0)("memb_no") > 0 AndAlso m(0)("memb_no") < 9999)
+        Assert.Equal("R-12", Scalar("select approval_resl from memb_share where memb_id='" & id & "'"))
+        Assert.Equal(17, Scalar("select t_type from t_master where t_id=" & m(0)("approv_id")))
+        Assert.Equal(0L, Scalar("select count(*) from shares_applied where approve_id=0 and member_id='" & id & "'"))
+    End Sub
+    <Fact>
+    Public Sub AMemberBuysMoreSharesForCash()
+        Apply("Member before the system", "Eapen J", 506, "41")
+        Ui.OpenMenu("Additional shares")
+        Dim f = Forms.ShareAdd
+        f.txt_m_no.Text = "x"
+        Assert.Equal({"Enter valid member number"}, Ui.Shown(Sub() f.btn_search.PerformClick()))
+        f.txt_m_no.Text = "41"
+        Assert.Empty(Ui.Shown(Sub() f.btn_search.PerformClick()))
+        Assert.Equal("Eapen J", f.txt_name.Text)
+        Assert.Equal("4", f.txt_share_held.Text)
+        f.txt_new_share.Text = "2.5"
+        f.rad_cash.Checked = True
+        Assert.Empty(Ui.Shown(Sub() f.Button1.PerformClick()))
+        Dim id = f.txt_memb_id.Text
+        Dim s As DataTable = oDb.selectdata("select sum(no_of_shares) as n, sum(share_value) as v from memb_share where memb_id='" & id & "'")
+        Assert.Equal(6L, s(0)("n"))
+        Assert.Equal(300D, CDec(s(0)("v")))
     End Sub
 
     <Fact>

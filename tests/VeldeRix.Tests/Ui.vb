@@ -38,6 +38,10 @@ Friend Module Ui
 
     Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If TypeOf f Is PrintPreviewDialog AndAlso f.Visible Then
+                Messages.Add("preview")
+                f.Close()
+            End If
             If f.GetType().Name <> "MessageBoxForm" Then Continue For
             Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
             Messages.Add(f.GetType().GetField("msgbox_text", flags).GetValue(f))
