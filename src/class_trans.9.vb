@@ -409,13 +409,13 @@ where (dr_sub_code='" & Replace(ent_id, "'", "''") & "' or cr_sub_code='" & Repl
         Return dt
     End Function
     ''' <summary>
-    ''' Posts a member's opening RBS deposit and records it in rbs. t_id holds the entry it
+    ''' Posts a member's opening RBS deposit and records it, with its amount, in rbs. t_id holds the entry it
     ''' replaces, or -1.
     ''' </summary>
     Public Function SaveRBSsettup() As Boolean
         oDb.transbegin()
         old_tid = t_id
-        If Not TransSave() OrElse oDb.execqry("insert into rbs(t_id,ent_id) values(@p0,@p1)", t_id, entity_id) < 1 Then
+        If Not TransSave() OrElse oDb.execqry("insert into rbs(t_id,ent_id,amount) values(@p0,@p1,@p2)", t_id, entity_id, amount) < 1 Then
             oDb.transrollback()
             Return False
         End If

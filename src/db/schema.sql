@@ -99,7 +99,7 @@ create table fd_int_master (dm_id int, int_id int, min_days int, max_days int, i
 create table rd_receives (t_id int, ent_id varchar(20), dep_id int, rd_acc_no int, amount numeric(18,2), interest numeric(6,2), tenure int,
   encash_id int default 0, start_date date, due_date date, interest_adjusted_id int default 0);
 create table rd_interest (t_id int, dep_id int, ent_id varchar(20), paid_upto date, amount numeric(18,2), month_count int, adjusted_id int default 0);
-create table rbs (t_id int, ent_id varchar(20));
+create table rbs (t_id int, ent_id varchar(20), amount numeric(18,2));
 create table rbs_members (dm_id int, ent_id varchar(20), memb_no int, start_date date, remove_id int default 0);
 create table rbs_interest (t_id int, ent_id varchar(20), interest_upto date, interest_amt numeric(18,2), refund_approve_id int default 0, transfered_id int default 0);
 

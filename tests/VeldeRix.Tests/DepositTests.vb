@@ -1,0 +1,26 @@
+''' <summary>Deposits: the RBS opening entries, through their screen.</summary>
+Public Class DepositTests
+    <Fact>
+    Public Sub RbsOpeningDepositAndInterestArePostedAndReplacedOnResave()
+        MemberTests.Apply("Member before the system", "Fathima S", 601, "61")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=601")
+        For Each amt In {1500, 1800}
+            Ui.OpenMenu("RBS opening balances")
+            Dim f = Forms.frm_rbs_settup
+            Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
+            row.Cells("amnt").Value = amt
+            row.Cells("rbs_int").Value = amt / 10
+            ' each save first asks whether to post on the back date 01-04-2025
+            Ui.Answer = "Yes"
+            Assert.Equal("Success.", Ui.Shown(Sub() f.Button3.PerformClick()).Last())
+            Assert.Equal("Success.", Ui.Shown(Sub() f.Button1.PerformClick()).Last())
+            Ui.Answer = "OK"
+            f.Close()
+        Next
+        ' only the last entries stay live, on the RBS deposit and the interest payable
+        Assert.Equal(1800D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=41001004 and cr_sub_code='" & id & "'")))
+        Assert.Equal(180D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=42001004 and cr_sub_code='" & id & "'")))
+        Assert.Equal(180D, CDec(Scalar("select interest_amt from rbs_interest ri inner join t_master t on t.t_id=ri.t_id where t_status=11 and ent_id='" & id & "'")))
+        Assert.Equal(#3/31/2025#, Scalar("select interest_upto from rbs_interest ri inner join t_master t on t.t_id=ri.t_id where t_status=11 and ent_id='" & id & "'"))
+    End Sub
+End Class
