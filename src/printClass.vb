@@ -69,7 +69,8 @@ Public Class printClass
         ' Only the first size whose Kind matches is taken, so duplicate kinds reported by the
         ' driver resolve to the earliest one.
         For i As Integer = 0 To PrintDocument1.PrinterSettings.PaperSizes.Count - 1
-            If PrintDocument1.PrinterSettings.PaperSizes(i).Kind = pk Then
+            ' Mono's CUPS sizes come with Kind Custom, so a size is also known by its name ("A4").
+            If PrintDocument1.PrinterSettings.PaperSizes(i).Kind = pk OrElse PrintDocument1.PrinterSettings.PaperSizes(i).PaperName = ps Then
                 pSize = PrintDocument1.PrinterSettings.PaperSizes(i)
                 Exit For
             End If

@@ -187,6 +187,9 @@ Partial Public Class report_daybooks
         ' Replaces the preview's stock print button with one that runs PrintPreview_PrintClick, so
         ' printing goes through a page-range dialog instead of printing straight away. It assumes
         ' Controls(1) is the preview's ToolStrip and that item 0 and image 0 are its print button.
+        ' Mono's preview has its own tool bar, not a ToolStrip: there its print button prints the
+        ' whole book, which each page routine restarts from the first row.
+        If TypeOf PrintPreviewDialog1.Controls(1) Is ToolStrip Then
         newb.Image = CType(PrintPreviewDialog1.Controls(1), ToolStrip).ImageList.Images(0)
         newb.ToolTipText = "Print"
         newb.DisplayStyle = ToolStripItemDisplayStyle.Image
@@ -194,6 +197,7 @@ Partial Public Class report_daybooks
 
         CType(PrintPreviewDialog1.Controls(1), ToolStrip).Items.RemoveAt(0)
         CType(PrintPreviewDialog1.Controls(1), ToolStrip).Items.Insert(0, newb)
+        End If
         PrintPreviewDialog1.Document = PrintDocument1
         ' With this False, drawing coordinates start at the printable area's top-left corner, not
         ' at the margins.
@@ -229,6 +233,84 @@ Partial Public Class report_daybooks
             ConsolidatedStockPrint()
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Draws one page of the chosen book. Each page routine keeps its place and totals in fields
+    ''' and asks for the next page through e.HasMorePages.
+    ''' </summary>
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Select Case Report
+            Case "Cashbook" : Print_casbook_new(e)
+            Case "Daybook" : Print_daybook_new(e)
+            Case "Salesbook" : Print_sales_Journal(e)
+            Case "Purchasebook" : Print_purchase_Journal(e)
+            Case "Stock_consol" : Print_Stock_consol(e)
+            Case "GD_sub_journal" : Print_GD_Sub_Journal(e)
+            Case Else : PrintRows(e)
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' The plainest page, for the books with no page routine of their own (cheques issued, general
+    ''' journal, stock register): the book's name and page, the column names, then the rows from
+    ''' rowCount to lastRow.
+    ''' </summary>
+    Private Sub PrintRows(ByVal e As Printing.PrintPageEventArgs)
+        Dim g = e.Graphics
+        Dim f As New Font("Arial", 8)
+        Dim y = 40
+        g.DrawString(lbldb.Text & "   Page " & pageCount, New Font("Arial", 10, FontStyle.Bold), Brushes.Black, 40, y)
+        y += 30
+        Dim w = (e.PageBounds.Width - 80) \ Math.Max(1, out.Columns.Count)
+        For c = 0 To out.Columns.Count - 1
+            g.DrawString(out.Columns(c).ColumnName, f, Brushes.Black, 40 + c * w, y)
+        Next
+        y += 20
+        Do While rowCount <= lastRow AndAlso y < e.PageBounds.Height - 40
+            For c = 0 To out.Columns.Count - 1
+                g.DrawString(out(rowCount)(c).ToString(), f, Brushes.Black, 40 + c * w, y)
+            Next
+            y += 18
+            rowCount += 1
+        Loop
+        e.HasMorePages = rowCount <= lastRow
+        If e.HasMorePages Then pageCount += 1 Else rowCount = 0 : pageCount = 1
+    End Sub
+
+    ''' <summary>
+    ''' Prints the whole book as the preview shows it. These books keep no page map for
+    ''' ChequeIssuePrint's page range, so printing starts again at the first row.
+    ''' </summary>
+    Private Sub PrintWholeBook()
+        PrintDialog1.Document = PrintDocument1
+        If PrintDialog1.ShowDialog() = DialogResult.OK Then
+            rowCount = 0
+            pageCount = 1
+            lastRow = out.Rows.Count - 1
+            noprint = True
+            PrintDocument1.Print()
+            noprint = False
+        End If
+    End Sub
+    Private Sub CashPrint()
+        PrintWholeBook()
+    End Sub
+    Private Sub DBPrint()
+        PrintWholeBook()
+    End Sub
+    Private Sub SalesPrint()
+        PrintWholeBook()
+    End Sub
+    Private Sub StockPrint()
+        PrintWholeBook()
+    End Sub
+    Private Sub ConsolidatedStockPrint()
+        PrintWholeBook()
+    End Sub
+    ''' <summary>The GD journal keeps the page map (Gd_print_array) that ChequeIssuePrint reads.</summary>
+    Private Sub GDPrint()
+        ChequeIssuePrint()
     End Sub
 
     ''' <summary>

@@ -3,7 +3,7 @@
 # database (velderix_test), runs the tests on Mono under Xvfb and prints 'N passed, N failed'.
 set -e
 root=$(cd "$(dirname "$0")/.." && pwd)
-dotnet build -v q -nologo "$root/tests/VeldeRix.Tests" -o "$root/tests/bin" >/dev/null
+dotnet build -v q -nologo "$root/tests/VeldeRix.Tests" -o "$root/tests/bin" | grep -E " error |rror\(s\)" | sort -u
 bash "$root/start.sh" services velderix_test 14331 "$root/tests/bin"
 cd "$root/tests/bin"
 export LANG=en_IN.UTF-8

@@ -58,6 +58,7 @@ create function dbo.txt_add(text, integer) returns bigint immutable language sql
 create operator dbo.+ (leftarg = text, rightarg = integer, function = dbo.txt_add);
 create function dbo.substring(integer, integer, integer) returns text immutable language sql as $$ select substring($1::text, $2, $3) $$;
 create function dbo.substring(bigint, integer, integer) returns text immutable language sql as $$ select substring($1::text, $2, $3) $$;
+create function dbo.tsql_blank(v anyelement) returns anyelement immutable language plpgsql as $$ declare r alias for $0; begin begin r := ''; exception when others then r := 0; end; return r; end $$;
 create function dbo.datediff(text, timestamp, timestamp) returns integer immutable language sql as $$
   select case upper($1)
     when 'YEAR' then extract(year from $3)::int - extract(year from $2)::int

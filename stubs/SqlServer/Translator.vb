@@ -10,6 +10,7 @@ Public Module Translator
         s = Top(s)
         s = UpdateFromSelf(s)
         s = UnionOrderBy(s)
+        s = EmptyCaseBranch(s)
         Return Ddl(s)
     End Function
 
@@ -144,6 +145,14 @@ Public Module Translator
         Next
         If orderAt < 0 Then Return s
         Return s.Substring(0, orderAt) & Regex.Replace(s.Substring(orderAt), "\b\w+\.(\w+)", "$1")
+    End Function
+
+    ''' <summary>
+    ''' CASE .. THEN '' ELSE column END: SQL Server converts '' to the column's type (0 for a
+    ''' number); dbo.tsql_blank does the same for the column's PostgreSQL type.
+    ''' </summary>
+    Private Function EmptyCaseBranch(s As String) As String
+        Return Regex.Replace(s, "\bthen\s*''\s*else\s+([\w.]+)\s+end\b", "then dbo.tsql_blank($1) else $1 end", RegexOptions.IgnoreCase)
     End Function
 
     ''' <summary>Column types of CREATE TABLE: text columns compare without case, as SQL Server's collation.</summary>

@@ -15,6 +15,15 @@ Public Class MemberTests
         Return Ui.Shown(Sub() f.btn_save_memb.PerformClick())
     End Function
 
+    ''' <summary>Approves the applicant id on the approval screen with resolution res.</summary>
+    Friend Shared Function Approve(id As String, res As String) As List(Of String)
+        Ui.OpenMenu("Membership approval")
+        Dim f = Forms.frm_memb_approval
+        f.txt_res_no.Text = res
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
+        row.Cells("chk_bx").Value = True
+        Return Ui.Shown(Sub() f.btn_save.PerformClick())
+    End Function
     <Fact>
     Public Sub ApplyingForMembershipSavesTheMemberAndItsReceipt()
         Assert.Equal({"Saved.", "preview"}, Apply("New member", "Anitha K", 501))
@@ -59,9 +68,7 @@ Public Class MemberTests
         Assert.Equal({"Please enter the resolution Number"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         f.txt_res_no.Text = "R-12"
         Assert.Equal({"Didn't select anything"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
-        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
-        row.Cells("chk_bx").Value = True
-        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Assert.Equal({"Success."}, Approve(id, "R-12"))
         Dim m As DataTable = oDb.selectdata("select memb_no, approv_id from memb_profile where memb_id='" & id & "'")
         Assert.True(m(0)("memb_no") > 0 AndAlso m(0)("memb_no") < 9999)
         Assert.Equal("R-12", Scalar("select approval_resl from memb_share where memb_id='" & id & "'"))

@@ -82,6 +82,8 @@ Public Class StandInTests
         ' ORDER BY a qualified column after a top-level UNION
         Dim dt As DataTable = oDb.selectdata("select acc_code from coa t1 where acc_code=10002001 union all select acc_code from coa t2 where acc_code=10001001 order by t1.acc_code")
         Assert.Equal(10001001, dt(0)(0))
+        ' CASE mixing '' with a number column
+        Assert.Equal(0, Scalar("select case when is_subacc = 0 then '' else acc_code end from coa where acc_code=10001001"))
         ' UPDATE t SET .. FROM t INNER JOIN x
         oDb.execqry("insert into test(id,name) values('10001001','join')")
         Assert.Equal(1, oDb.execqry("update test set name='joined' from test inner join coa on cast(coa.acc_code as varchar)=test.id where test.name='join'"))

@@ -8,6 +8,7 @@ Friend Module Ui
     ''' <summary>The text of the button that answers the next message boxes.</summary>
     Public Answer As String = "OK"
     Private WithEvents Watcher As Timer
+    Private PreviewTicks As Integer
 
     Public ReadOnly Property Forms As VeldeRix.My.MyProject.MyForms
         Get
@@ -38,7 +39,11 @@ Friend Module Ui
 
     Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            ' A preview stays up a moment, so that its pages are drawn, then is closed.
             If TypeOf f Is PrintPreviewDialog AndAlso f.Visible Then
+                PreviewTicks += 1
+                If PreviewTicks < 15 Then Continue For
+                PreviewTicks = 0
                 Messages.Add("preview")
                 f.Close()
             End If
