@@ -70,6 +70,10 @@ Friend Module Ui
     ''' <summary>Logs in and opens a screen from the main window's menu by the item's text.</summary>
     Public Sub OpenMenu(item As String)
         LogIn()
+        ' A user closes the screens that are open, so the new one loads afresh.
+        For Each c In Forms.frm_main.MdiChildren
+            c.Close()
+        Next
         Dim items = From t In Forms.frm_main.MenuStrip1.Items.OfType(Of ToolStripMenuItem)()
                     From m In t.DropDownItems.OfType(Of ToolStripMenuItem)()
                     From s In m.DropDownItems.OfType(Of ToolStripMenuItem)() Where s.Text = item Select s
