@@ -22,6 +22,7 @@ Partial Class frm_stock_item
         Me.txt_reorder = New System.Windows.Forms.TextBox()
         Me.lbl_7 = New System.Windows.Forms.Label()
         Me.txt_sale_prft = New System.Windows.Forms.TextBox()
+        Me.btn_save = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'lbl_1
@@ -121,6 +122,14 @@ Partial Class frm_stock_item
         Me.txt_sale_prft.Name = "txt_sale_prft"
         Me.txt_sale_prft.Size = New System.Drawing.Size(180, 20)
         Me.txt_sale_prft.TabIndex = 6
+        '
+        'btn_save
+        '
+        Me.btn_save.Location = New System.Drawing.Point(12, 208)
+        Me.btn_save.Name = "btn_save"
+        Me.btn_save.Size = New System.Drawing.Size(90, 26)
+        Me.btn_save.Text = "Save"
+        Me.btn_save.TabIndex = 7
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.cmb_grp)
         Me.Controls.Add(Me.lbl_2)
@@ -135,8 +144,9 @@ Partial Class frm_stock_item
         Me.Controls.Add(Me.txt_reorder)
         Me.Controls.Add(Me.lbl_7)
         Me.Controls.Add(Me.txt_sale_prft)
+        Me.Controls.Add(Me.btn_save)
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(360, 256)
+        Me.ClientSize = New System.Drawing.Size(360, 290)
         Me.Name = "frm_stock_item"
         Me.Text = "Stock item"
         Me.ResumeLayout(False)
@@ -156,4 +166,19 @@ Partial Class frm_stock_item
     Friend WithEvents txt_reorder As System.Windows.Forms.TextBox
     Friend WithEvents lbl_7 As System.Windows.Forms.Label
     Friend WithEvents txt_sale_prft As System.Windows.Forms.TextBox
+    Friend WithEvents btn_save As System.Windows.Forms.Button
+
+    Private Sub frm_stock_item_Load(sender As Object, e As EventArgs) Handles Me.Load
+        CreateCombo(New class_dm().GetStockGroup(), cmb_grp, "group_id", "group_name", "0")
+    End Sub
+
+    Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
+        If cmb_grp.SelectedIndex < 1 Or txt_item.Text = "" Then
+            MsgBox("Choose the group and enter the item name.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        Dim msg = New class_dm With {.dm_type = 31, .dm_date = Now}.SaveStockItem()
+        MsgBox(If(msg = "", "Saved.", msg), MsgBoxStyle.OkOnly, title)
+        If msg = "" Then txt_item.Text = ""
+    End Sub
 End Class

@@ -246,3 +246,9 @@ insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values 
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 39);
 insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (40, 7, N'RBS opening balances', 'frm_rbs_settup', 0);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 40);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (41, 10, N'Stock groups', 'frm_stock_group', 0);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (42, 10, N'Stock items', 'frm_stock_item', 0);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (43, 10, N'Suppliers', 'frm_supplier', 0);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 41);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 42);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 43);
