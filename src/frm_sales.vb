@@ -100,4 +100,188 @@ Partial Public Class frm_sales
             MyBase.Dispose(disposing)
         End Try
     End Sub
+    Private Sub frm_sales_Load(sender As Object, e As EventArgs) Handles Me.Load
+        txt_dt.Format = DateTimePickerFormat.Custom
+        txt_dt.CustomFormat = "dd-MM-yyyy"
+        CreateCombo(New class_entity().GetBank(""), cmb_bank, "bnk_id", "bnk_name", "0")
+        Clear()
+        Payment_panel()
+        fillGrid2()
+    End Sub
+
+    ''' <summary>Empties the item being entered and the payment fields; payment goes back to cash.</summary>
+    Private Sub Clear()
+        For Each t In {txt_itm_name, txt_item_id, txt_stock_id, txt_uni, txt_batch, txt_rt, txt_mrp, txt_avail_qty, txt_qty, txt_amnt, txt_recvd, txt_balnc, txt_chqueno}
+            t.Text = ""
+        Next
+        rd_cash.Checked = True
+    End Sub
+
+    ''' <summary>
+    ''' The account the sale debits: cash (also for a cheque, as the other receipts do), the bank
+    ''' with its id for bank and UPI, or the member's sales receivable for credit.
+    ''' </summary>
+    Private Sub Payment_panel()
+        pnl_paybnk.Visible = rd_bank.Checked Or rd_upi.Checked
+        pnl_cheque.Visible = rd_cheque.Checked Or rd_bank.Checked Or rd_upi.Checked
+        txt_pay_acc.Text = If(rad_credit.Checked, 21001000, If(pnl_paybnk.Visible, 10002001, 10001001))
+    End Sub
+    Private Sub rd_cash_CheckedChanged(sender As Object, e As EventArgs) Handles rd_cash.CheckedChanged, rd_bank.CheckedChanged, rd_cheque.CheckedChanged, rd_upi.CheckedChanged, rad_credit.CheckedChanged
+        Payment_panel()
+    End Sub
+
+    ''' <summary>Enter on an item name fills the item fields from its first lot in stock.</summary>
+    Private Sub txt_itm_name_KeyUp(sender As Object, e As KeyEventArgs) Handles txt_itm_name.KeyUp
+        If e.KeyCode <> Keys.Enter Then Exit Sub
+        For Each r As DataRow In New class_trans().GetStockForSale().Rows
+            If String.Compare(r("item_name"), txt_itm_name.Text, True) <> 0 Then Continue For
+            txt_itm_name.Text = r("item_name")
+            txt_item_id.Text = r("item_id")
+            txt_stock_id.Text = r("stock_id")
+            txt_uni.Text = "" & r("item_unit")
+            txt_batch.Text = "" & r("batch_no")
+            If Not IsDBNull(r("exp_dt")) Then txt_exp_dt.Value = r("exp_dt")
+            txt_rt.Text = r("rate")
+            txt_mrp.Text = "" & r("mrp")
+            txt_avail_qty.Text = r("stock")
+            txt_qty.Select()
+            Exit Sub
+        Next
+        MsgBox("Not in stock.", MsgBoxStyle.OkOnly, title)
+    End Sub
+    Private Sub txt_rt_TextChanged(sender As Object, e As EventArgs) Handles txt_rt.TextChanged, txt_qty.KeyUp
+        txt_amnt.Text = Val(txt_rt.Text) * Val(txt_qty.Text)
+    End Sub
+    Private Sub txt_recvd_TextChanged(sender As Object, e As EventArgs) Handles txt_recvd.TextChanged, txt_rpt_tot.TextChanged
+        txt_balnc.Text = Val(txt_recvd.Text) - Val(txt_rpt_tot.Text)
+    End Sub
+
+    ''' <summary>Parks the typed item on the pending bill (stock goes out), then lists the bill.</summary>
+    Private Sub TempSave()
+        Dim bill = New class_trans With {.t_type = 18}.SaveTemporaryBill(Val(txt_bill_id.Text))
+        If bill = 0 Then Exit Sub
+        txt_bill_id.Text = bill
+        ListItems()
+        AmntTotal()
+        Clear()
+        fillGrid2()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the bill's items: while a saved receipt is edited, the typed item joins the grid;
+    ''' otherwise the pending bill's rows are read back.
+    ''' </summary>
+    Private Sub ListItems()
+        If txt_tid.Text <> "" Then
+            Dim n = grid_view.Rows.Add()
+            For Each c In {"itm_name", "itm_id", "stock_id", "unit", "batch_no", "rate", "qty", "mrp", "amnt"}
+                grid_view.Rows(n).Cells(c).Value = {txt_itm_name, txt_item_id, txt_stock_id, txt_uni, txt_batch, txt_rt, txt_qty, txt_mrp, txt_amnt}(Array.IndexOf({"itm_name", "itm_id", "stock_id", "unit", "batch_no", "rate", "qty", "mrp", "amnt"}, c)).Text
+            Next
+            grid_view.Rows(n).Cells("exp_dt").Value = Format(txt_exp_dt.Value, "dd-MM-yyyy")
+            Exit Sub
+        End If
+        grid_view.Rows.Clear()
+        ' Pending bills are numbered below 100 until the sale is saved.
+        For Each r As DataRow In New class_trans().GetTempBillItem(" where sd.bill_id<100").Rows
+            If r("bill_id") <> Val(txt_bill_id.Text) Then Continue For
+            Dim n = grid_view.Rows.Add()
+            grid_view.Rows(n).Cells("sl_no").Value = r("sl")
+            grid_view.Rows(n).Cells("itm_name").Value = r("item_name")
+            grid_view.Rows(n).Cells("itm_id").Value = r("item_id")
+            grid_view.Rows(n).Cells("stock_id").Value = r("stock_id")
+            grid_view.Rows(n).Cells("unit").Value = r("item_unit")
+            grid_view.Rows(n).Cells("batch_no").Value = r("batch_no")
+            grid_view.Rows(n).Cells("exp_dt").Value = Format(r("exp_dt"), "dd-MM-yyyy")
+            grid_view.Rows(n).Cells("rate").Value = r("rate")
+            grid_view.Rows(n).Cells("qty").Value = r("qty")
+            grid_view.Rows(n).Cells("mrp").Value = r("mrp")
+            grid_view.Rows(n).Cells("amnt").Value = r("amount")
+            grid_view.Rows(n).Cells("btn_dlt").Value = "X"
+        Next
+    End Sub
+
+    Private Sub AmntTotal()
+        Dim sum As Double = 0
+        For Each r As DataGridViewRow In grid_view.Rows
+            sum += Val(r.Cells("amnt").Value)
+        Next
+        txt_rpt_tot.Text = sum
+    End Sub
+
+    ''' <summary>The pending bills, with their customer.</summary>
+    Private Sub fillGrid2()
+        grid_view2.Rows.Clear()
+        For Each r As DataRow In New class_trans().GetDistinctTempBill().Rows
+            grid_view2.Rows.Add(r("customer"), r("bill_id"), r("emp_code"), "X")
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Posts the bill (tid: the receipt it replaces, or 0): Dr the payment account, Cr sales for
+    ''' the member, then prints the receipt and starts a new bill.
+    ''' </summary>
+    Private Sub Save(Optional tid As Long = 0)
+        If Val(txt_bill_id.Text) = 0 Or txt_entid.Text = "" Then
+            MsgBox("Nothing to save.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        Dim obj As New class_trans With {.t_type = 18, .t_date = txt_dt.Value, .old_tid = tid, .description = "Sales", .doc_type = "rpt",
+            .entity_id = txt_entid.Text, .Payee = txt_emp_name.Text, .pay_ref = txt_chqueno.Text}
+        For Each r As DataGridViewRow In grid_view.Rows
+            obj.arrayGoods.Rows.Add(r.Cells("itm_id").Value, r.Cells("stock_id").Value, 18, r.Cells("qty").Value)
+        Next
+        Dim DrAcc As String = "0"
+        obj.pay_mode = If(rd_cash.Checked, 1, If(rd_bank.Checked, 2, If(rd_cheque.Checked, 3, If(rd_upi.Checked, 4, 5))))
+        If rd_bank.Checked Or rd_upi.Checked Then DrAcc = cmb_bank.SelectedValue
+        If rad_credit.Checked Then DrAcc = txt_entid.Text
+        Dim tot = Val(txt_rpt_tot.Text)
+        obj.arrayTrans.Rows.Add(Val(txt_pay_acc.Text), DrAcc, 0, 1, tot, 1)
+        obj.arrayTrans.Rows.Add(50001001, txt_entid.Text, 0, 0, tot, 2)
+        obj.arrayTransDetails.Rows.Add(Val(txt_pay_acc.Text), DrAcc, 50001001, txt_entid.Text, 0, tot, 1)
+        Dim t_id = obj.SaleMainSave(Val(txt_bill_id.Text))
+        If t_id = 0 Then
+            MsgBox("Error", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        PrintReceipt(t_id, 0)
+        Clear()
+        For Each t In {txt_emp_code, txt_emp_name, txt_entid, txt_tid, txt_rpt_tot, txt_bill_id}
+            t.Text = ""
+        Next
+        grid_view.Rows.Clear()
+        fillGrid2()
+    End Sub
+    Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
+        Save()
+    End Sub
+    Private Sub btn_close_Click(sender As Object, e As EventArgs) Handles btn_close.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>Previews the receipt of transaction tid.</summary>
+    Private Sub PrintReceipt(tid As Long, Optional dupl As Integer = 0)
+        out = New class_trans().GetTransForReeiptPrinting(tid)
+        If out.Rows.Count = 0 Then Exit Sub
+        psz.Width = 800
+        psz.Height = 400
+        PrintDocument1.DefaultPageSettings.PaperSize = psz
+        PrintPreviewDialog1.Document = PrintDocument1
+        PrintPreviewDialog1.ShowDialog()
+    End Sub
+    ''' <summary>The receipt: heading, number, date and payee, its lines, and the total in words.</summary>
+    Private Sub PrintDocument1_PrintPage(sender As Object, e As Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim g = e.Graphics
+        Dim f As New Font("Arial", 9)
+        prnt.Heading(g, 100, 10, 500, 40, 10, "Blue", "")
+        g.DrawString("Receipt No: " & out(0)("receipt_no") & "     Date: " & Format(out(0)("t_date"), "dd-MM-yyyy"), f, Brushes.Black, 110, 60)
+        g.DrawString("Name: " & out(0)("payee"), f, Brushes.Black, 110, 80)
+        Dim y = 110, sum As Double = 0
+        For i = 0 To out.Rows.Count - 1
+            g.DrawString((i + 1) & "  " & out(i)("description"), f, Brushes.Black, 110, y)
+            g.DrawString(FormatNumber(out(i)("amount"), 2), f, Brushes.Black, 560, y)
+            sum += out(i)("amount")
+            y += 20
+        Next
+        g.DrawString("Total  " & FormatNumber(sum, 2) & "  (" & AmountInWords(sum) & " only)", f, Brushes.Black, 110, y + 10)
+    End Sub
 End Class

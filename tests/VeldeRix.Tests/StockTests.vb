@@ -15,6 +15,47 @@ Public Class StockTests
         Return Scalar("select item_id from stock_items where item_name='" & item & "'")
     End Function
 
+    ''' <summary>Enters an item's opening stock on its screen.</summary>
+    Friend Shared Sub OpeningStock(group As String, item As String, qty As Integer, rate As Double)
+        Ui.OpenMenu("Opening stock")
+        Dim f = Forms.frm_Op_stocks1
+        f.cmb_group.SelectedIndex = f.cmb_group.FindStringExact(group)
+        f.txt_item.Text = item
+        Ui.Key(f, "txt_item_KeyUp", f.txt_item, New KeyEventArgs(Keys.Enter))
+        f.txt_batch.Text = "B1"
+        f.txt_rt.Text = rate
+        f.txt_mrp.Text = rate * 1.2
+        f.txt_qty.Text = qty
+        Ui.Key(f, "txt_qty_KeyUp", f.txt_qty, New KeyEventArgs(Keys.D0))
+        Assert.Equal("Success.", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+    End Sub
+
+    <Fact>
+    Public Sub ASaleOnCreditTakesStockAndBooksTheMembersDue()
+        StockTests.NewItem("Stationery", "Notebook")
+        OpeningStock("Stationery", "Notebook", 50, 20)
+        MemberTests.Apply("Member before the system", "Indira K", 801, "81")
+        Ui.OpenMenu("Sales")
+        Dim f = Forms.frm_sales
+        f.txt_emp_code.Text = "801"
+        Ui.Key(f, "txt_emp_code_Leave", f.txt_emp_code, EventArgs.Empty)
+        Assert.Equal("Indira K", f.txt_emp_name.Text)
+        f.txt_itm_name.Text = "notebook"
+        Ui.Key(f, "txt_itm_name_KeyUp", f.txt_itm_name, New KeyEventArgs(Keys.Enter))
+        Assert.Equal("50", f.txt_avail_qty.Text.Split("."c)(0))
+        f.txt_qty.Text = "3"
+        Ui.Key(f, "txt_rt_TextChanged", f.txt_qty, New KeyEventArgs(Keys.D3))
+        Ui.Key(f, "txt_qty_KeyPress", f.txt_qty, New KeyPressEventArgs(Chr(13)))
+        Assert.Equal(1, f.grid_view.Rows.Count)
+        Assert.Equal("60", f.txt_rpt_tot.Text)
+        f.rad_credit.Checked = True
+        Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=801")
+        Assert.Equal(3D, CDec(Scalar("select stock_out from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id where item_name='Notebook'")))
+        Assert.Equal(60D, CDec(Scalar("select amount from member_dues where acc_code=21001000 and ent_id='" & id & "'")))
+        Assert.Equal(60D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=50001001 and cr_sub_code='" & id & "'")))
+        Assert.Equal(0L, Scalar("select count(*) from sales_details where bill_id<100"))
+    End Sub
     <Fact>
     Public Sub GroupsItemsAndSuppliersAreMade()
         Dim id = NewItem("Grocery", "Rice 5kg")

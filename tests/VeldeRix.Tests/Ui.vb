@@ -79,6 +79,10 @@ Friend Module Ui
                     From s In m.DropDownItems.OfType(Of ToolStripMenuItem)() Where s.Text = item Select s
         items.Single().PerformClick()
     End Sub
+    ''' <summary>Runs a screen's own key or focus handler, as the key or the focus change would.</summary>
+    Public Sub Key(f As Form, handler As String, sender As Control, e As EventArgs)
+        f.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {sender, e})
+    End Sub
     ''' <summary>The first cell of a query's first row.</summary>
     Public Function Scalar(sql As String) As Object
         Return oDb.selectdata(sql)(0)(0)
