@@ -1,13 +1,14 @@
 #!/usr/bin/env bash
 # Builds the program, the SQL Server stand-in and the tests, starts the services on a fresh
 # database (velderix_test), runs the tests on Mono under Xvfb and prints 'N passed, N failed'.
-set -e
+set -eo pipefail
 root=$(cd "$(dirname "$0")/.." && pwd)
 dotnet build -v q -nologo "$root/tests/VeldeRix.Tests" -o "$root/tests/bin" | grep -E " error |rror\(s\)" | sort -u
 bash "$root/start.sh" services velderix_test 14331 "$root/tests/bin"
 cd "$root/tests/bin"
 export LANG=en_IN.UTF-8
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
+runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 set +e
 xvfb-run -a -s "-screen 0 1400x900x24" mono "$runner" VeldeRix.Tests.dll -noappdomain -parallel none -xml results.xml "$@"
 python3 - <<'PY'
