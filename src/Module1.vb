@@ -158,19 +158,21 @@ Public Module Module1
         Dim dt As New DataTable
         Dim vtype = tbl.Columns(valueMember).DataType
         If vtype Is GetType(Date) Then vtype = GetType(Object)
+        ' The text has its own column, so that the placeholder's value stays 0 when both are one.
+        Dim text = displayMember & "_text"
         dt.Columns.Add(valueMember, vtype)
-        If displayMember <> valueMember Then dt.Columns.Add(displayMember, GetType(String))
+        dt.Columns.Add(text, GetType(String))
         dt.Rows.Add(dt.NewRow())
         dt(0)(valueMember) = 0
-        dt(0)(displayMember) = "--Select--"
+        dt(0)(text) = "--Select--"
         For Each r As DataRow In tbl.Rows
             Dim n = dt.NewRow()
             n(valueMember) = r(valueMember)
-            n(displayMember) = r(displayMember)
+            n(text) = r(displayMember)
             dt.Rows.Add(n)
         Next
         cmb.DataSource = Nothing
-        cmb.DisplayMember = displayMember
+        cmb.DisplayMember = text
         cmb.ValueMember = valueMember
         cmb.DataSource = dt
         cmb.SelectedIndex = 0

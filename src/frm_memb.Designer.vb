@@ -379,6 +379,7 @@ Partial Class frm_memb
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(130, 20)
         Me.Label10.Text = "Pay acc"
+        Me.Label10.Visible = False
         '
         'txt_pay_acc
         '
@@ -394,6 +395,7 @@ Partial Class frm_memb
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(130, 20)
         Me.Label11.Text = "Due"
+        Me.Label11.Visible = False
         '
         'txt_due
         '
@@ -409,6 +411,7 @@ Partial Class frm_memb
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(130, 20)
         Me.Label12.Text = "Entid"
+        Me.Label12.Visible = False
         '
         'txt_entid
         '
@@ -424,6 +427,7 @@ Partial Class frm_memb
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(130, 20)
         Me.Label13.Text = "Dmid"
+        Me.Label13.Visible = False
         '
         'txt_dmid
         '
@@ -439,6 +443,7 @@ Partial Class frm_memb
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(130, 20)
         Me.Label14.Text = "Tid"
+        Me.Label14.Visible = False
         '
         'txt_tid
         '
