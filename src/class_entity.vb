@@ -609,7 +609,7 @@ Public Class class_entity
         End If
         Dim qr As String = "insert into memb_profile(dm_id,memb_id,memb_no,emp_code,memb_father,res_add1,res_add2,res_add3,res_pin,res_distid,amsom,desom, per_add1,per_add2,per_add3" &
                                      ",per_pin,per_distid,phn_no,office_name,designation,month_income,old_memb_no,can_reason) values  (" & dm_id & ",'" & SqlStr(entid) & "'," &
-        membcode & "," & empcode & ",' " & SqlStr(membFather) & "',' " & SqlStr(add1) & "',' " & SqlStr(add2) & "',' " & SqlStr(add3) & "'," & pincode & "," & distid & ",   '" & SqlStr(amsom) & "','" & SqlStr(desom) & "','" &
+        membcode & "," & empcode & ",'" & SqlStr(membFather) & "','" & SqlStr(add1) & "','" & SqlStr(add2) & "','" & SqlStr(add3) & "'," & pincode & "," & distid & ",   '" & SqlStr(amsom) & "','" & SqlStr(desom) & "','" &
         SqlStr(peradd_1) & "','" & SqlStr(peradd_2) & "','" & SqlStr(peradd_3) & "'," & per_pin & "," & perDistId & ",   '" & SqlStr(phnno) & "','" & SqlStr(officename) & "','" & SqlStr(occupatn) & "'," & income & "," &
         befMembNo & ", '" & SqlStr(bef_cancel_reasn) & "' )"
 

@@ -115,7 +115,8 @@ Public Class frm_memb_cancel
     Private Sub frm_memb_cancel_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         txt_dt.Format = DateTimePickerFormat.Custom
         txt_dt.CustomFormat = "dd-MM-yyyy"
-
+        ' The designer leaves " " in the fields, which would pass the empty-field checks.
+        Clear()
         FillGrid()
 
     End Sub

@@ -29,6 +29,7 @@ Public Class MemberTests
         Assert.Equal({"Saved.", "preview"}, Apply("New member", "Anitha K", 501))
         Dim m As DataTable = oDb.selectdata("select memb_id, memb_father, res_add1 from memb_profile where emp_code=501")
         Dim id As String = m(0)("memb_id")
+        Assert.Equal("Father of Anitha K", m(0)("memb_father"))
         Assert.Equal(1L, Scalar("select count(*) from entities where ent_id='" & id & "' and ent_name='Anitha K'"))
         Dim sa As DataTable = oDb.selectdata("select shares, share_value, application_fee, approve_id, t_type from shares_applied s inner join t_master t on t.t_id=s.t_id where member_id='" & id & "'")
         Assert.Equal(4, sa(0)("shares"))
@@ -93,6 +94,30 @@ Public Class MemberTests
         Dim s As DataTable = oDb.selectdata("select sum(no_of_shares) as n, sum(share_value) as v from memb_share where memb_id='" & id & "'")
         Assert.Equal(6L, s(0)("n"))
         Assert.Equal(300D, CDec(s(0)("v")))
+    End Sub
+
+    <Fact>
+    Public Sub AMemberIsCancelledAndTheCancellationApproved()
+        Apply("Member before the system", "Jayan T", 507, "57")
+        Ui.OpenMenu("Cancellation request")
+        Dim f = Forms.frm_memb_cancel
+        Assert.Equal({"Please enter the employee code" & vbCrLf}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.txt_memb_no.Text = "57"
+        Ui.Key(f, "txt_memb_no_Leave", f.txt_memb_no, EventArgs.Empty)
+        Assert.Equal("Jayan T", f.txt_empname.Text)
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=507")
+        Assert.Equal("0", Scalar("select approv_resl from memb_cancell where memb_id='" & id & "'"))
+        Ui.OpenMenu("Cancellation approval")
+        Dim a = Forms.frm_membCancel_approv
+        a.txt_res_no.Text = "C-5"
+        a.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id).Cells("chk_bx").Value = True
+        Ui.Answer = "Yes"
+        Assert.Equal("Cancellation approved.", Ui.Shown(Sub() a.btn_save.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal("C-5", Scalar("select approv_resl from memb_cancell where memb_id='" & id & "'"))
+        ' the share capital goes to the refund payable
+        Assert.Equal(200D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=40001002 and dr_sub_code='" & id & "' and cr_code=43001002")))
     End Sub
 
     <Fact>
