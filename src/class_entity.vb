@@ -535,7 +535,6 @@ Public Class class_entity
         End If
 
         Dim qry2 As String
-        resl_no = "0"
         qry2 = "insert into employees(dm_id,memb_code,emp_id,emp_code,desig_id,office_id,resl_no)values(" & dm_id & ",'" & membcode & "','" & SqlStr(entid) & "','" & _
            emp_code & "','" & desig & "','" & SqlStr(office_id) & "','" & SqlStr(resl_no) & "')"
         If oDb.execqry(qry2) < 1 Then

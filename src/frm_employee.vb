@@ -76,6 +76,8 @@ Public Class frm_employee
         If txt_emp_name.Text = "" Then
             msg = msg & "Please enter the name." & vbNewLine
         End If
+        ' An employee without a designation would be saved but never listed.
+        If cmb_desig.SelectedIndex < 1 Then msg = msg & "Please select the designation." & vbNewLine
 
         If msg <> "" Then
             MsgBox(msg)
@@ -190,6 +192,8 @@ Public Class frm_employee
         Else
             ' Save returns no result, so the reset below runs whether or not Save showed an error.
             Call Save(old_dmid)
+            ' Save empties txt_dmid only when it saved; a failed save keeps the form.
+            If txt_dmid.Text <> "" Then Exit Sub
             btn_edit.Enabled = False
             btn_edit.Visible = False
             btn_delete.Enabled = False

@@ -121,6 +121,23 @@ Public Class MemberTests
     End Sub
 
     <Fact>
+    Public Sub EmployeesAreSavedWithTheirDesignationAndResolution()
+        ' an employee is a member first
+        Apply("Member before the system", "Kavya L", 9001, "91")
+        Ui.OpenMenu("Employees")
+        Dim f = Forms.frm_employee
+        f.txt_memb_code.Text = "91"
+        Ui.Key(f, "txt_memb_code_Leave", f.txt_memb_code, EventArgs.Empty)
+        f.txt_emp_code.Text = "9001"
+        f.txt_emp_name.Text = "Kavya L"
+        Assert.Equal({"Please select the designation." & vbNewLine}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.cmb_desig.SelectedValue = 3
+        f.cmb_office.SelectedValue = 1
+        f.txt_resl_no.Text = "E-9"
+        Assert.Equal({"Success"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Assert.Equal("E-9", Scalar("select resl_no from employees where emp_code=9001"))
+        Assert.Contains(f.datagrid_emp.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("emp_name").Value = "Kavya L")
+    End Sub
     Public Sub DistrictsFollowTheStateAndTheAddressCopies()
         Ui.OpenMenu("New member")
         Dim f = Forms.frm_memb
