@@ -138,6 +138,8 @@ Public Class MemberTests
         Assert.Equal("E-9", Scalar("select resl_no from employees where emp_code=9001"))
         Assert.Contains(f.datagrid_emp.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("emp_name").Value = "Kavya L")
     End Sub
+
+    <Fact>
     Public Sub DistrictsFollowTheStateAndTheAddressCopies()
         Ui.OpenMenu("New member")
         Dim f = Forms.frm_memb
