@@ -1,0 +1,24 @@
+''' <summary>Banks and statutory payees, through their screens.</summary>
+Public Class BankTests
+    ''' <summary>Makes a bank account of the society; returns its id.</summary>
+    Friend Shared Function NewBank(name As String) As String
+        Ui.OpenMenu("Banks")
+        Dim f = Forms.frm_bank
+        f.txt_bnk_name.Text = name
+        f.txt_acc_no.Text = "1234567"
+        f.txt_ifsc.Text = "SBIN0001"
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Return Scalar("select bnk_id from bank b inner join dm on dm.dm_id=b.dm_id where dm_status=11 and bnk_name='" & name & "'")
+    End Function
+
+    <Fact>
+    Public Sub BankAccountsAreMadeAndListed()
+        Ui.OpenMenu("Banks")
+        Assert.Equal({"please enter bank name." & vbCrLf & "Please enter the account no." & vbCrLf & "Please enter the ifsc code." & vbCrLf},
+                     Ui.Shown(Sub() Forms.frm_bank.btn_save.PerformClick()))
+        Dim id = NewBank("State Bank Thrissur")
+        Assert.StartsWith("B", id)
+        Assert.Equal(8, Scalar("select ent_type from entity_ent_type where ent_id='" & id & "'"))
+        Assert.Equal("1234567", Scalar("select acc_no from bank where bnk_id='" & id & "'"))
+    End Sub
+End Class
