@@ -156,19 +156,19 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
             loan_date_1 = value
         End Set
     End Property
-    Public Property intrstRate As Integer
+    Public Property intrstRate As Double
         Get
             Return intrst_rate
         End Get
-        Set(value As Integer)
+        Set(value As Double)
             intrst_rate = value
         End Set
     End Property
-    Public Property penaltyIntrst As Integer
+    Public Property penaltyIntrst As Double
         Get
             Return penalty_intrst
         End Get
-        Set(value As Integer)
+        Set(value As Double)
             penalty_intrst = value
         End Set
     End Property
@@ -207,8 +207,8 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
     Dim loan_type As String
     Dim loan_rec_mode As String
     Dim max_no_install As String
-    Dim intrst_rate As Integer
-    Dim penalty_intrst As Integer
+    Dim intrst_rate As Double
+    Dim penalty_intrst As Double
     Dim emi_due_dt As Integer
     Dim loan_date_1 As Date
     Dim emp_code_1 As Integer
@@ -393,9 +393,11 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
 
         If old_dm_id < 1 Then
             Dim aa1 As String = "select * from loan_application where emp_code='" & emp_code & "' and acc_code=" & acc_code & " and status='Active' "
-            If oDb.selectdata(aa1).Rows.Count > 1 Then
+            ' One active loan is already one too many (it let a second through with > 1).
+            If oDb.selectdata(aa1).Rows.Count > 0 Then
                 MsgBox("This employee is already having a loan. 
  To get additional loan please top up the same loan or close the existing loan")
+                oDb.transrollback()
                 Return False
 
             End If
