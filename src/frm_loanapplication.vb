@@ -42,6 +42,7 @@ Partial Class frm_loanapplication
         Me.txt_guarantor2 = New System.Windows.Forms.TextBox()
         Me.lbl_18 = New System.Windows.Forms.Label()
         Me.txt_guar_no2 = New System.Windows.Forms.TextBox()
+        Me.btn_save = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'lbl_1
@@ -295,6 +296,14 @@ Partial Class frm_loanapplication
         Me.txt_guar_no2.Name = "txt_guar_no2"
         Me.txt_guar_no2.Size = New System.Drawing.Size(180, 20)
         Me.txt_guar_no2.TabIndex = 17
+        '
+        'btn_save
+        '
+        Me.btn_save.Location = New System.Drawing.Point(12, 516)
+        Me.btn_save.Name = "btn_save"
+        Me.btn_save.Size = New System.Drawing.Size(90, 26)
+        Me.btn_save.Text = "Save"
+        Me.btn_save.TabIndex = 18
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.cmb_loantype)
         Me.Controls.Add(Me.lbl_2)
@@ -331,8 +340,9 @@ Partial Class frm_loanapplication
         Me.Controls.Add(Me.txt_guarantor2)
         Me.Controls.Add(Me.lbl_18)
         Me.Controls.Add(Me.txt_guar_no2)
+        Me.Controls.Add(Me.btn_save)
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(360, 564)
+        Me.ClientSize = New System.Drawing.Size(360, 598)
         Me.Name = "frm_loanapplication"
         Me.Text = "Loan application"
         Me.ResumeLayout(False)
@@ -374,4 +384,42 @@ Partial Class frm_loanapplication
     Friend WithEvents txt_guarantor2 As System.Windows.Forms.TextBox
     Friend WithEvents lbl_18 As System.Windows.Forms.Label
     Friend WithEvents txt_guar_no2 As System.Windows.Forms.TextBox
+    Friend WithEvents btn_save As System.Windows.Forms.Button
+
+    Private Sub frm_loanapplication_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Dim cl As New class_loan
+        CreateCombo(cl.GetLoansetup(""), cmb_loantype, "type_id", "loan_type", "0")
+        For Each c In {cmb_month1, cmb_month2, cmb_month3}
+            CreateCombo(cl.GetMonths(), c, "id", "month", "0")
+        Next
+    End Sub
+
+    ''' <summary>The loan type gives the loan's account and its rate.</summary>
+    Private Sub cmb_loantype_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmb_loantype.SelectedValueChanged
+        For Each r As DataRow In New class_loan().GetLoansetup("").Rows
+            If r("type_id").ToString() = CStr(cmb_loantype.SelectedValue) Then
+                txt_acc_code.Text = r("acc_code")
+                txt_interst.Text = r("rate_intrest_annum")
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Saves the application of the member whose number is given.</summary>
+    Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
+        Dim memb As DataRow = Nothing
+        For Each r As DataRow In New class_entity().GetActiveMembers().Rows
+            If r("memb_no").ToString() = txt_memb_code.Text.Trim() Then memb = r
+        Next
+        If memb Is Nothing Or cmb_loantype.SelectedIndex < 1 Or Val(txt_apply_amnt.Text) = 0 Then
+            MsgBox("Enter a member number, the loan type and the amount.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        Dim cl As New class_loan With {.dm_type = 6, .dm_date = Now}
+        If cl.SaveLoanApplication(memb("memb_id"), memb("emp_code"), Now) Then
+            MsgBox("Saved.", MsgBoxStyle.OkOnly, title)
+        Else
+            MsgBox("Save failed.", MsgBoxStyle.OkOnly, title)
+        End If
+    End Sub
+
 End Class

@@ -252,3 +252,7 @@ insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values 
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 41);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 42);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 43);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (44, 4, N'Loan application', 'frm_loanapplication', 0);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (45, 4, N'Loan approval', 'frm_loanApproval', 0);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 44);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 45);

@@ -1,6 +1,49 @@
 ''' <summary>Loans, through their screens.</summary>
 Public Class LoanTests
     <Fact>
+    Public Sub AnApplicationIsSavedAndApprovedWithALoanNumber()
+        Ui.OpenMenu("Loan types")
+        Dim s = Forms.frm_loansettup
+        s.txt_loan_type.Text = "Housing loan"
+        s.txt_max_installment.Text = "60"
+        s.txt_rate_intrst.Text = "9"
+        s.txt_penalty_intrst.Text = "1"
+        s.txt_emi_due_dt.Text = "10"
+        s.txt_loan_code.Text = "HSL"
+        Ui.Shown(Sub() s.btn_save.PerformClick())
+        MemberTests.Apply("Member before the system", "Latha M", 1101, "111")
+        Ui.OpenMenu("Loan application")
+        Dim f = Forms.frm_loanapplication
+        f.txt_memb_code.Text = "999"
+        Assert.Equal({"Enter a member number, the loan type and the amount."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.txt_memb_code.Text = "111"
+        f.cmb_loantype.SelectedIndex = f.cmb_loantype.FindStringExact("Housing loan")
+        Assert.Equal("9", f.txt_interst.Text.Split("."c)(0))
+        f.txt_apply_amnt.Text = "100000"
+        f.txt_loan_period.Text = "50"
+        f.txt_emi.Text = "2000"
+        f.txt_desc.Text = "House repair"
+        For Each c In {f.cmb_month1, f.cmb_month2, f.cmb_month3}
+            c.SelectedIndex = 1
+        Next
+        For Each t In {f.txt_sal1, f.txt_sal2, f.txt_sal3}
+            t.Text = "30000"
+        Next
+        Assert.Equal({"Saved."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1101")
+        Assert.Equal(3L, Scalar("select count(*) from loan_salary_details sd inner join loan_application la on la.loan_id=sd.loan_id where la.ent_id='" & id & "'"))
+        Ui.OpenMenu("Loan approval")
+        Dim a = Forms.frm_loanApproval
+        Dim row = a.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
+        a.grid_view.CurrentCell = row.Cells("ent_name")
+        a.txt_desc.Text = "L-7"
+        Assert.Equal({"Approved."}, Ui.Shown(Sub() a.btn_save.PerformClick()))
+        Dim la As DataTable = oDb.selectdata("select loan_no, resolution_no, status from loan_application where ent_id='" & id & "'")
+        Assert.Equal(1, la(0)("loan_no"))
+        Assert.Equal("L-7", la(0)("resolution_no"))
+        Assert.Equal("Payment Pending", la(0)("status"))
+    End Sub
+    <Fact>
     Public Sub ALoanTypeKeepsItsFractionalRatesAndGetsItsAccounts()
         Ui.OpenMenu("Loan types")
         Dim f = Forms.frm_loansettup
