@@ -509,7 +509,8 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
         Dim tr As New class_trans
         tr.t_type = 39
 
-        tr.t_date = frm_loan_topup.txt_dt.Value
+        ' The schedule is dated by the loan's own date (it read frm_loan_topup.txt_dt).
+        tr.t_date = dt
         tr.t_status = 11
         If frm_existing_loan.txt_tid.Text <> "" Then
             tr.old_tid = Val(frm_existing_loan.txt_tid.Text)

@@ -256,3 +256,5 @@ insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values 
 insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (45, 4, N'Loan approval', 'frm_loanApproval', 0);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 44);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 45);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (46, 4, N'Loan disbursement', 'loan_disburse', 0);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 46);

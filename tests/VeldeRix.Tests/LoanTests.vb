@@ -1,7 +1,7 @@
 ''' <summary>Loans, through their screens.</summary>
 Public Class LoanTests
     <Fact>
-    Public Sub AnApplicationIsSavedAndApprovedWithALoanNumber()
+    Public Sub ALoanIsAppliedForApprovedAndPaidOutWithItsSchedule()
         Ui.OpenMenu("Loan types")
         Dim s = Forms.frm_loansettup
         s.txt_loan_type.Text = "Housing loan"
@@ -19,8 +19,8 @@ Public Class LoanTests
         f.txt_memb_code.Text = "111"
         f.cmb_loantype.SelectedIndex = f.cmb_loantype.FindStringExact("Housing loan")
         Assert.Equal("9", f.txt_interst.Text.Split("."c)(0))
-        f.txt_apply_amnt.Text = "100000"
-        f.txt_loan_period.Text = "50"
+        f.txt_apply_amnt.Text = "10000"
+        f.txt_loan_period.Text = "5"
         f.txt_emi.Text = "2000"
         f.txt_desc.Text = "House repair"
         For Each c In {f.cmb_month1, f.cmb_month2, f.cmb_month3}
@@ -42,6 +42,21 @@ Public Class LoanTests
         Assert.Equal(1, la(0)("loan_no"))
         Assert.Equal("L-7", la(0)("resolution_no"))
         Assert.Equal("Payment Pending", la(0)("status"))
+        Ui.OpenMenu("Loan disbursement")
+        Dim d = Forms.loan_disburse
+        Assert.Equal({"Choose an approved loan with its amount and EMI."}, Ui.Shown(Sub() d.btn_save.PerformClick()))
+        Dim pr = d.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
+        Ui.Key(d, "grid_view_CellClick", d.grid_view, New DataGridViewCellEventArgs(0, pr.Index))
+        d.txt_paydt.Value = Now.Date
+        Ui.Answer = "Yes"
+        Assert.Equal("Paid.", Ui.Shown(Sub() d.btn_save.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal("Active", Scalar("select status from loan_application where ent_id='" & id & "'"))
+        Assert.Equal(10000D, CDec(Scalar("select principal from loan_payment lp inner join loan_application la on la.loan_id=lp.loan_id where la.ent_id='" & id & "'")))
+        ' 10000 at 2000 a month: five instalments, each due at a month end
+        Dim sch As DataTable = oDb.selectdata("select count(*) as n, sum(principal) as p from loan_repayment_schedule where ent_id='" & id & "'")
+        Assert.Equal(5L, sch(0)("n"))
+        Assert.Equal(10000D, CDec(sch(0)("p")))
     End Sub
     <Fact>
     Public Sub ALoanTypeKeepsItsFractionalRatesAndGetsItsAccounts()
