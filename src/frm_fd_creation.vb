@@ -16,6 +16,7 @@ Partial Class frm_fd_creation
         Me.txt_tenure = New System.Windows.Forms.TextBox()
         Me.lbl_5 = New System.Windows.Forms.Label()
         Me.txt_intrst = New System.Windows.Forms.TextBox()
+        Me.btn_save = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'lbl_1
@@ -89,6 +90,14 @@ Partial Class frm_fd_creation
         Me.txt_intrst.Name = "txt_intrst"
         Me.txt_intrst.Size = New System.Drawing.Size(180, 20)
         Me.txt_intrst.TabIndex = 4
+        '
+        'btn_save
+        '
+        Me.btn_save.Location = New System.Drawing.Point(12, 152)
+        Me.btn_save.Name = "btn_save"
+        Me.btn_save.Size = New System.Drawing.Size(90, 26)
+        Me.btn_save.Text = "Save"
+        Me.btn_save.TabIndex = 5
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_entid)
         Me.Controls.Add(Me.lbl_2)
@@ -99,8 +108,9 @@ Partial Class frm_fd_creation
         Me.Controls.Add(Me.txt_tenure)
         Me.Controls.Add(Me.lbl_5)
         Me.Controls.Add(Me.txt_intrst)
+        Me.Controls.Add(Me.btn_save)
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(360, 200)
+        Me.ClientSize = New System.Drawing.Size(360, 234)
         Me.Name = "frm_fd_creation"
         Me.Text = "FD opening"
         Me.ResumeLayout(False)
@@ -116,4 +126,28 @@ Partial Class frm_fd_creation
     Friend WithEvents txt_tenure As System.Windows.Forms.TextBox
     Friend WithEvents lbl_5 As System.Windows.Forms.Label
     Friend WithEvents txt_intrst As System.Windows.Forms.TextBox
+    Friend WithEvents btn_save As System.Windows.Forms.Button
+
+    ''' <summary>
+    ''' Opens the member's FD (txt_entid) in cash: Dr cash, Cr member FD 41001001 with the deposit
+    ''' id from CreateFDBorrowingsId.
+    ''' </summary>
+    Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
+        If txt_entid.Text = "" Or Val(txt_amnt.Text) = 0 Or Val(txt_tenure.Text) = 0 Then
+            MsgBox("Enter the member's id, the amount and the tenure.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        Dim tr As New class_trans With {.t_type = 44, .t_date = txt_dt.Value, .description = "FD received", .doc_type = "rpt",
+            .pay_mode = 1, .entity_id = txt_entid.Text}
+        Dim dep_id = tr.CreateFDBorrowingsId()
+        tr.arrayTrans.Rows.Add(10001001, 0, 0, 1, Val(txt_amnt.Text), 1)
+        tr.arrayTrans.Rows.Add(41001001, txt_entid.Text, dep_id, 0, Val(txt_amnt.Text), 2)
+        tr.arrayTransDetails.Rows.Add(10001001, 0, 41001001, txt_entid.Text, dep_id, Val(txt_amnt.Text), 1)
+        If tr.SaveFD(dep_id) Then
+            MsgBox("Saved.", MsgBoxStyle.OkOnly, title)
+        Else
+            MsgBox("Save failed.", MsgBoxStyle.OkOnly, title)
+        End If
+    End Sub
+
 End Class

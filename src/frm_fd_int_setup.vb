@@ -14,6 +14,8 @@ Partial Class frm_fd_int_setup
         Me.txt_day_to = New System.Windows.Forms.TextBox()
         Me.lbl_4 = New System.Windows.Forms.Label()
         Me.txt_int_rate = New System.Windows.Forms.TextBox()
+        Me.btn_save = New System.Windows.Forms.Button()
+        Me.grid_view = New System.Windows.Forms.DataGridView()
         Me.SuspendLayout()
         '
         'lbl_1
@@ -73,6 +75,22 @@ Partial Class frm_fd_int_setup
         Me.txt_int_rate.Name = "txt_int_rate"
         Me.txt_int_rate.Size = New System.Drawing.Size(180, 20)
         Me.txt_int_rate.TabIndex = 3
+        '
+        'btn_save
+        '
+        Me.btn_save.Location = New System.Drawing.Point(12, 124)
+        Me.btn_save.Name = "btn_save"
+        Me.btn_save.Size = New System.Drawing.Size(90, 26)
+        Me.btn_save.Text = "Save"
+        Me.btn_save.TabIndex = 4
+        '
+        'grid_view
+        '
+        Me.grid_view.Location = New System.Drawing.Point(12, 158)
+        Me.grid_view.Name = "grid_view"
+        Me.grid_view.Size = New System.Drawing.Size(620, 260)
+        Me.grid_view.AllowUserToAddRows = False
+        Me.grid_view.TabIndex = 5
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.eff_dt)
         Me.Controls.Add(Me.lbl_2)
@@ -81,8 +99,10 @@ Partial Class frm_fd_int_setup
         Me.Controls.Add(Me.txt_day_to)
         Me.Controls.Add(Me.lbl_4)
         Me.Controls.Add(Me.txt_int_rate)
+        Me.Controls.Add(Me.btn_save)
+        Me.Controls.Add(Me.grid_view)
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(360, 172)
+        Me.ClientSize = New System.Drawing.Size(660, 474)
         Me.Name = "frm_fd_int_setup"
         Me.Text = "FD interest setup"
         Me.ResumeLayout(False)
@@ -96,4 +116,25 @@ Partial Class frm_fd_int_setup
     Friend WithEvents txt_day_to As System.Windows.Forms.TextBox
     Friend WithEvents lbl_4 As System.Windows.Forms.Label
     Friend WithEvents txt_int_rate As System.Windows.Forms.TextBox
+    Friend WithEvents btn_save As System.Windows.Forms.Button
+    Friend WithEvents grid_view As System.Windows.Forms.DataGridView
+
+    Private Sub frm_fd_int_setup_Load(sender As Object, e As EventArgs) Handles Me.Load
+        grid_view.DataSource = New class_dm().GetFdInterestMaster()
+    End Sub
+
+    ''' <summary>Saves a slab: days from, days to and the rate (seniors get half a percent more).</summary>
+    Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
+        If Val(txt_day_to.Text) = 0 Or Val(txt_int_rate.Text) = 0 Then
+            MsgBox("Enter the days and the rate.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        If New class_dm With {.dm_type = 40, .dm_date = Now}.SaveFDinterestSetup() = 0 Then
+            MsgBox("Save failed.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        MsgBox("Saved.", MsgBoxStyle.OkOnly, title)
+        grid_view.DataSource = New class_dm().GetFdInterestMaster()
+    End Sub
+
 End Class

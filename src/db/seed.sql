@@ -258,3 +258,8 @@ insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 44);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 45);
 insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (46, 4, N'Loan disbursement', 'loan_disburse', 0);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 46);
+insert into main_menu (main_id, main_menu, top_id) values (15, N'FD', 4);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (47, 15, N'FD interest slabs', 'frm_fd_int_setup', 0);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (48, 15, N'FD opening', 'frm_fd_creation', 0);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 47);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 48);

@@ -1,6 +1,30 @@
 ''' <summary>Deposits: the RBS opening entries, through their screen.</summary>
 Public Class DepositTests
     <Fact>
+    Public Sub AnFdSlabIsSetAndAMembersFdOpened()
+        Ui.OpenMenu("FD interest slabs")
+        Dim s = Forms.frm_fd_int_setup
+        s.txt_day_frm.Text = "1"
+        s.txt_day_to.Text = "365"
+        s.txt_int_rate.Text = "7.25"
+        Assert.Equal({"Saved."}, Ui.Shown(Sub() s.btn_save.PerformClick()))
+        Assert.Equal(7.75D, CDec(Scalar("select senior_int_rate from fd_int_master where max_days=365")))
+        MemberTests.Apply("Member before the system", "Mini P", 602, "62")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=602")
+        Ui.OpenMenu("FD opening")
+        Dim f = Forms.frm_fd_creation
+        Assert.Equal({"Enter the member's id, the amount and the tenure."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.txt_entid.Text = id
+        f.txt_amnt.Text = "25000"
+        f.txt_tenure.Text = "12"
+        f.txt_intrst.Text = "7.25"
+        Assert.Equal({"Saved."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Dim fd As DataTable = oDb.selectdata("select amount, tenure, maturity_date, start_date from fd_receives where ent_id='" & id & "'")
+        Assert.Equal(25000D, CDec(fd(0)("amount")))
+        Assert.Equal(CDate(fd(0)("start_date")).AddMonths(12), fd(0)("maturity_date"))
+        Assert.Equal(25000D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=41001001 and cr_sub_code='" & id & "'")))
+    End Sub
+    <Fact>
     Public Sub RbsOpeningDepositAndInterestArePostedAndReplacedOnResave()
         MemberTests.Apply("Member before the system", "Fathima S", 601, "61")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=601")
