@@ -241,7 +241,8 @@ Public Class class_dm
         Dim lot_deductn = frm_gd_setup.txt_lot_deductn.Text
 
         Dim chit_id = ""
-        Dim acc_code = AddChitCoa(chit_name) 'saveing the chit plan in coa & returns back acc_code
+        ' An edit keeps the scheme's accounts (and their postings); only a new scheme makes them.
+        Dim acc_code = If(old_dm_id > 1, oDb.selectdata("select acc_code from chitt_setup where dm_id=@p0", old_dm_id)(0)(0), AddChitCoa(chit_name)) 'saveing the chit plan in coa & returns back acc_code
         If acc_code = 0 Then
             Return 0
         End If

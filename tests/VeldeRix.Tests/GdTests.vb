@@ -1,0 +1,35 @@
+''' <summary>GD (group deposit) schemes, through their screens.</summary>
+Public Class GdTests
+    <Fact>
+    Public Sub ASchemeIsMadeEditedWithoutNewAccountsAndAMemberAdmitted()
+        Ui.OpenMenu("GD schemes")
+        Dim f = Forms.frm_gd_setup
+        f.txt_chit_name.Text = "Onam 2026"
+        f.txt_chitcode.Text = "ON26"
+        f.txt_tot_amnt.Text = "100000"
+        f.txt_mnth_amnt.Text = "5000"
+        f.txt_no_of_members.Text = "20"
+        f.txt_period.Text = "20"
+        f.txt_admin_charge.Text = "500"
+        f.txt_lot_deductn.Text = "1000"
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Dim accounts = Scalar("select count(*) from coa")
+        ' the scheme's Select in the list fills the form for an edit
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("chit_name").Value = "Onam 2026")
+        f.grid_view.CurrentCell = row.Cells("btn_slct")
+        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_slct").ColumnIndex, row.Index))
+        f.txt_admin_charge.Text = "600"
+        f.txt_lot_deductn.Text = "1000"
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
+        Assert.Equal(accounts, Scalar("select count(*) from coa"))
+        Assert.Equal(600D, CDec(Scalar("select admin_charge from chitt_setup cs inner join dm on dm.dm_id=cs.dm_id where dm_status=11 and chit_name='Onam 2026'")))
+        MemberTests.Apply("Member before the system", "Nisha R", 1201, "121")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1201")
+        Ui.OpenMenu("GD admission")
+        Dim a = Forms.frm_gd_admission
+        a.cmb_chit.SelectedIndex = a.cmb_chit.FindStringExact("Onam 2026")
+        a.txt_entid.Text = id
+        Assert.Equal({"Success"}, Ui.Shown(Sub() a.btn_save.PerformClick()))
+        Assert.Equal(1L, Scalar("select count(*) from chit_members where memb_id='" & id & "'"))
+    End Sub
+End Class
