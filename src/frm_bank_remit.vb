@@ -133,8 +133,8 @@ Public Class frm_bank_remit
             creditAc = 40001003
             fy.t_type = 1000
         Else
+            ' The type chosen by the account stays (19 savings, 120 fixed, 121 recurring).
             creditAc = 10001001
-            fy.t_type = 120
         End If
         Dim chk_as As String = "0"
         ' Paying by bank replaces the credit account chosen above with 10002001 and records the
@@ -148,7 +148,8 @@ Public Class frm_bank_remit
         fy.arrayTrans.Rows.Add(New Object() {creditAc, "0", 0, 0, Val(tbamount.Text), 2})
         fy.arrayTransDetails.Rows.Add(New Object() {acctype, bankac, creditAc, chk_as, 0, Val(tbamount.Text), 1})
 
-        If accttype = "s" Then
+        ' A recurring-deposit remittance is saved as the savings one is (it had no save).
+        If accttype = "s" Or accttype = "r" Then
             If fy.SaveSBRemittance() = True Then
                 MsgBox("Success....")
             Else

@@ -12,6 +12,22 @@ Public Class BankTests
     End Function
 
     <Fact>
+    Public Sub CashIsPaidIntoSavingsAndRecurringAccountsUnderTheirTypes()
+        Dim bank = NewBank("Canara Chalakudy")
+        For Each kind In {"savings", "recurring"}
+            Ui.OpenMenu("Bank remittance")
+            Dim f = Forms.frm_bank_remit
+            f.cbbank.SelectedValue = bank
+            f.tbamount.Text = "5000"
+            f.tbdescri.Text = "Cash to " & kind
+            f.rbcash.Checked = True
+            If kind = "savings" Then f.rbsavings.Checked = True Else f.rbrec.Checked = True
+            Assert.Equal("Success....", Ui.Shown(Sub() f.btsave.PerformClick()).Last())
+        Next
+        Assert.Equal(19, Scalar("select t_type from vw_trans where description='Cash to savings' and dr_code=10002001 and cr_code=10001001"))
+        Assert.Equal(121, Scalar("select t_type from vw_trans where description='Cash to recurring' and dr_code=10002002 and dr_sub_code='" & bank & "'"))
+    End Sub
+    <Fact>
     Public Sub BankAccountsAreMadeAndListed()
         Ui.OpenMenu("Banks")
         Assert.Equal({"please enter bank name." & vbCrLf & "Please enter the account no." & vbCrLf & "Please enter the ifsc code." & vbCrLf},
