@@ -123,7 +123,8 @@ Public Class frm_closing
             End If
         Next
         If Val(txt_tot.Text) < 0 Then
-            l_trans.arrayTrans.Rows.Add(a_code.NetProfit, "0", 0, 1, Val(txt_tot.Text) * -1, sr_no + 1)
+            ' A loss goes to NetLoss in both ledgers (t_details had NetProfit).
+            l_trans.arrayTrans.Rows.Add(a_code.NetLoss, "0", 0, 1, Val(txt_tot.Text) * -1, sr_no + 1)
             l_trans.arrayTransDetails.Rows.Add(a_code.NetLoss, "0", l_acc, "0", 0, Val(txt_tot.Text) * -1,
                             sr_no + 1)
             s_trans_total += (Val(txt_tot.Text) * -1)

@@ -57,6 +57,35 @@ Public Class StockTests
         Assert.Equal(0L, Scalar("select count(*) from sales_details where bill_id<100"))
     End Sub
     <Fact>
+    Public Sub ACreditPurchaseBringsStockInAndOwesTheSupplier()
+        StockTests.NewItem("Oils", "Coconut oil")
+        Ui.OpenMenu("Suppliers")
+        Forms.frm_supplier.txt_name.Text = "Malabar Oils"
+        Ui.Shown(Sub() Forms.frm_supplier.btn_save.PerformClick())
+        Dim supplier As String = Scalar("select supplier_id from suppliers s inner join entities e on e.ent_id=s.supplier_id where ent_name='Malabar Oils'")
+        Ui.OpenMenu("Stock purchase")
+        Dim f = Forms.frm_item_puchase
+        Assert.Equal({"please enter the invoice no." & vbCrLf}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.cmb_supplier.SelectedValue = supplier
+        f.txt_invoice.Text = "INV-77"
+        f.txt_item.Text = "Coconut oil"
+        Ui.Key(f, "txt_item_KeyUp", f.txt_item, New KeyEventArgs(Keys.Enter))
+        f.txt_batch.Text = "C1"
+        f.txt_qty.Text = "10"
+        f.txt_rt.Text = "150"
+        f.txt_amnt.Text = "1500"
+        f.txt_mrp.Text = "180"
+        Ui.Key(f, "txt_amnt_KeyPress", f.txt_amnt, New KeyPressEventArgs(Chr(13)))
+        Assert.Equal(1, f.grid_view.Rows.Count)
+        f.rad_credit.Checked = True
+        Ui.Answer = "Yes"
+        Ui.Shown(Sub() f.btn_save.PerformClick())
+        Ui.Answer = "OK"
+        Assert.Equal(10D, CDec(Scalar("select sum(stock_in) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id where item_name='Coconut oil'")))
+        Assert.Equal(1500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and cr_code=44001001 and cr_sub_code='" & supplier & "'")))
+    End Sub
+
+    <Fact>
     Public Sub GroupsItemsAndSuppliersAreMade()
         Dim id = NewItem("Grocery", "Rice 5kg")
         Assert.Equal("Grocery", Scalar("select group_name from stock_items si inner join stock_group sg on sg.group_id=si.group_id where item_id=" & id))
