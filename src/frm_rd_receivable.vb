@@ -18,6 +18,7 @@ Partial Class frm_rd_receivable
         Me.txt_intrst = New System.Windows.Forms.TextBox()
         Me.lbl_6 = New System.Windows.Forms.Label()
         Me.txt_col_insta = New System.Windows.Forms.TextBox()
+        Me.btn_save = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'lbl_1
@@ -105,6 +106,14 @@ Partial Class frm_rd_receivable
         Me.txt_col_insta.Name = "txt_col_insta"
         Me.txt_col_insta.Size = New System.Drawing.Size(180, 20)
         Me.txt_col_insta.TabIndex = 5
+        '
+        'btn_save
+        '
+        Me.btn_save.Location = New System.Drawing.Point(12, 180)
+        Me.btn_save.Name = "btn_save"
+        Me.btn_save.Size = New System.Drawing.Size(90, 26)
+        Me.btn_save.Text = "Save"
+        Me.btn_save.TabIndex = 6
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_emp_code)
         Me.Controls.Add(Me.lbl_2)
@@ -117,8 +126,9 @@ Partial Class frm_rd_receivable
         Me.Controls.Add(Me.txt_intrst)
         Me.Controls.Add(Me.lbl_6)
         Me.Controls.Add(Me.txt_col_insta)
+        Me.Controls.Add(Me.btn_save)
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(360, 228)
+        Me.ClientSize = New System.Drawing.Size(360, 262)
         Me.Name = "frm_rd_receivable"
         Me.Text = "RD opening"
         Me.ResumeLayout(False)
@@ -136,4 +146,24 @@ Partial Class frm_rd_receivable
     Friend WithEvents txt_intrst As System.Windows.Forms.TextBox
     Friend WithEvents lbl_6 As System.Windows.Forms.Label
     Friend WithEvents txt_col_insta As System.Windows.Forms.TextBox
+    Friend WithEvents btn_save As System.Windows.Forms.Button
+
+    ''' <summary>Opens an RD for the member with the employee code: its account and monthly dues.</summary>
+    Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
+        Dim memb As DataRow = Nothing
+        For Each r As DataRow In New class_entity().GetActiveMembers().Rows
+            If r("emp_code").ToString() = txt_emp_code.Text.Trim() Then memb = r
+        Next
+        If memb Is Nothing Or Val(txt_mnth_amnt.Text) = 0 Or Val(txt_mnths.Text) = 0 Then
+            MsgBox("Enter a member's employee code, the monthly amount and the months.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        Dim tr As New class_trans With {.t_type = 43, .t_date = txt_dt.Value, .description = "RD opening", .entity_id = memb("memb_id"), .Payee = memb("member_name")}
+        If tr.SaveRDreceivables(tr.GetRDDepId(), 0) Then
+            MsgBox("Saved.", MsgBoxStyle.OkOnly, title)
+        Else
+            MsgBox("Save failed.", MsgBoxStyle.OkOnly, title)
+        End If
+    End Sub
+
 End Class

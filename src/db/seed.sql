@@ -265,3 +265,5 @@ insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 47);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 48);
 insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (49, 9, N'GD admission', 'frm_gd_admission', 0);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 49);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (50, 6, N'RD opening', 'frm_rd_receivable', 0);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 50);

@@ -12,6 +12,19 @@ Public Class BankTests
     End Function
 
     <Fact>
+    Public Sub StatutoryPayeesAreAddedWithTheirOffice()
+        Ui.OpenMenu("Statutory payees")
+        Dim f = Forms.statutary_payee
+        f.txt_name.Text = "Income Tax"
+        Assert.Equal({"Please enter Office." & vbNewLine}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.txt_office.Text = "ITO Thrissur"
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Dim id As String = Scalar("select ent_id from entities e inner join dm on dm.dm_id=e.dm_id where dm_status=11 and ent_name='Income Tax'")
+        Assert.StartsWith("G", id)
+        Assert.Equal("ITO Thrissur", Scalar("select office_name from statutary_payee where ent_id='" & id & "'"))
+        Assert.Equal(17, Scalar("select ent_type from entity_ent_type where ent_id='" & id & "'"))
+    End Sub
+    <Fact>
     Public Sub CashIsPaidIntoSavingsAndRecurringAccountsUnderTheirTypes()
         Dim bank = NewBank("Canara Chalakudy")
         For Each kind In {"savings", "recurring"}

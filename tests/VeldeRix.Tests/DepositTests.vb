@@ -1,6 +1,30 @@
 ''' <summary>Deposits: the RBS opening entries, through their screen.</summary>
 Public Class DepositTests
     <Fact>
+    Public Sub AnRdIsOpenedWithItsMonthlyDues()
+        MemberTests.Apply("Member before the system", "Omana V", 603, "63")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=603")
+        Ui.OpenMenu("RD opening")
+        Dim f = Forms.frm_rd_receivable
+        Assert.Equal({"Enter a member's employee code, the monthly amount and the months."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.txt_emp_code.Text = "603"
+        f.txt_dt.Value = #11/10/2026#
+        f.txt_mnth_amnt.Text = "500"
+        f.txt_mnths.Text = "12"
+        f.txt_intrst.Text = "6.5"
+        Ui.Answer = "Yes"
+        Assert.Equal("Saved.", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Dim rd As DataTable = oDb.selectdata("select start_date, due_date, amount from rd_receives where ent_id='" & id & "'")
+        Assert.Equal(#12/1/2026#, rd(0)("start_date"))
+        Assert.Equal(#12/1/2027#, rd(0)("due_date"))
+        ' twelve monthly dues of 500 on the member's RD account, the first at November's end
+        Dim d As DataTable = oDb.selectdata("select count(*) as n, sum(amount) as s, min(due_date) as f from member_dues where acc_code=41001002 and ent_id='" & id & "'")
+        Assert.Equal(12L, d(0)("n"))
+        Assert.Equal(6000D, CDec(d(0)("s")))
+        Assert.Equal(#11/30/2026#, d(0)("f"))
+    End Sub
+    <Fact>
     Public Sub AnFdSlabIsSetAndAMembersFdOpened()
         Ui.OpenMenu("FD interest slabs")
         Dim s = Forms.frm_fd_int_setup
