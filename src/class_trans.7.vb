@@ -349,7 +349,8 @@ inner join vw_entities ve on ve.ent_id=fr.ent_id
         Return oDb.selectdata(que)
     End Function
     Public Function GetRDcollectionAll(Optional ByVal co As String = "") As DataTable
-        Dim que = "select f.*,vw.*,mp.emp_code,t.t_date,memb_no,ri.amount as last_amnt from rd_receives f inner join t_master t on t.t_id=f.t_id inner join 
+        ' t1's last payment is returned as the paid_upto its screen reads (it was joined, not selected).
+        Dim que = "select f.*,vw.*,mp.emp_code,t.t_date,memb_no,ri.amount as last_amnt,t1.last_paid as paid_upto from rd_receives f inner join t_master t on t.t_id=f.t_id inner join 
              vw_entities vw on vw.ent_id =f.ent_id inner join memb_profile mp on mp.memb_id =f.ent_id left join (select  sum( amount) as amount,dep_id from rd_interest r inner join 
 			 t_master t on t.t_id=r.t_id where t_status=11 group by dep_id) ri on ri.dep_id=f.dep_id
               left join (select max(paid_upto) as last_paid,ent_id ,dep_id from rd_interest inner join t_master t on

@@ -23,6 +23,9 @@ Public Class DepositTests
         Assert.Equal(12L, d(0)("n"))
         Assert.Equal(6000D, CDec(d(0)("s")))
         Assert.Equal(#11/30/2026#, d(0)("f"))
+        ' the account is listed among the instalments due
+        Assert.Empty(Ui.Shown(Sub() Ui.OpenMenu("RD instalments due")))
+        Assert.Contains(Forms.frm_rd_payment_all.grid_view.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("depositor").Value = "Omana V")
     End Sub
     <Fact>
     Public Sub AnFdSlabIsSetAndAMembersFdOpened()
