@@ -367,6 +367,8 @@ Public Class class_dm
                 Dim tbl As DataTable = oDb.selectdata(qry1)
                 If (tbl.Rows.Count > 0) Then
                     oDb.transrollback()
+                    ' The member is in the draw already; it rolled back and then inserted anyway.
+                    Return "Error"
                 End If
                 If Not DmSave() Then
                     oDb.transrollback()

@@ -26,6 +26,7 @@ Partial Public Class class_trans
             Return msg
         End If
 
+        msg = ""
         oDb.transcommit()
         Return msg
 
@@ -115,6 +116,8 @@ Partial Public Class class_trans
             End If
 
         End If
+        ' Success leaves no message (it returned whatever an earlier failure had left in msg).
+        msg = ""
         oDb.transcommit()
         Return msg
     End Function

@@ -29,11 +29,12 @@ Public Class frm_chit_draw
         If cmb_chit.SelectedIndex > 0 Then
             Dim objMemb As New class_dm
             Dim dt As DataTable = objMemb.GetChitMembersForDraw(cmb_chit.SelectedValue)
+            ' Cleared also when no rows come back, so a member cannot be listed and saved twice.
+            grid_view.Rows.Clear()
             If dt.Rows.Count > 0 Then
                 ' The chit amount is read from the first returned row only.
                 txt_chit_amnt.Text = dt(0)("total_amnt")
 
-                grid_view.Rows.Clear()
                 grid_view.RowTemplate.Height = 30
                 For i As Integer = 0 To dt.Rows.Count - 1
                     Dim n As Integer = grid_view.Rows.Add

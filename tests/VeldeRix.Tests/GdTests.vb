@@ -1,5 +1,53 @@
 ''' <summary>GD (group deposit) schemes, through their screens.</summary>
 Public Class GdTests
+    ''' <summary>Makes a GD scheme on its screen.</summary>
+    Friend Shared Sub NewScheme(name As String)
+        Ui.OpenMenu("GD schemes")
+        Dim f = Forms.frm_gd_setup
+        f.txt_chit_name.Text = name
+        f.txt_chitcode.Text = Left(name, 4)
+        f.txt_tot_amnt.Text = "100000"
+        f.txt_mnth_amnt.Text = "5000"
+        f.txt_no_of_members.Text = "20"
+        f.txt_period.Text = "20"
+        f.txt_admin_charge.Text = "500"
+        f.txt_lot_deductn.Text = "1000"
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+    End Sub
+
+    ''' <summary>Admits a new pre-system member to the scheme; returns the member's id.</summary>
+    Friend Shared Function Admit(scheme As String, name As String, empCode As Integer) As String
+        MemberTests.Apply("Member before the system", name, empCode, CStr(empCode))
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=" & empCode)
+        Ui.OpenMenu("GD admission")
+        Dim a = Forms.frm_gd_admission
+        a.cmb_chit.SelectedIndex = a.cmb_chit.FindStringExact(scheme)
+        a.txt_entid.Text = id
+        Assert.Equal({"Success"}, Ui.Shown(Sub() a.btn_save.PerformClick()))
+        Return id
+    End Function
+
+    <Fact>
+    Public Sub TickedMembersJoinTheDrawOnce()
+        NewScheme("Vishu 2027")
+        Dim p = Admit("Vishu 2027", "Prakash K", 1301)
+        Dim r2 = Admit("Vishu 2027", "Rani K", 1302)
+        Ui.OpenMenu("Draw members")
+        Dim f = Forms.frm_chit_draw
+        f.cmb_chit.SelectedIndex = f.cmb_chit.FindStringExact("Vishu 2027")
+        Assert.Equal(2, f.grid_view.Rows.Count)
+        For Each row As DataGridViewRow In f.grid_view.Rows
+            row.Cells("chk_bx").Value = True
+        Next
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        ' the list now leaves out the members who joined the draw, so nobody can be saved twice
+        f.cmb_chit.SelectedIndex = 0
+        f.cmb_chit.SelectedIndex = f.cmb_chit.FindStringExact("Vishu 2027")
+        Assert.Equal(0, f.grid_view.Rows.Count)
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Assert.Equal(1L, Scalar("select count(*) from chit_draw_members where ent_id='" & p & "'"))
+        Assert.Equal(1L, Scalar("select count(*) from chit_draw_members where ent_id='" & r2 & "'"))
+    End Sub
     <Fact>
     Public Sub ASchemeIsMadeEditedWithoutNewAccountsAndAMemberAdmitted()
         Ui.OpenMenu("GD schemes")
