@@ -173,7 +173,6 @@ Public Class Ob_setup_others
                 oTrans.t_type = ENUM_TRANSACTION.JOURNAL
                 oTrans.description = txt_descri.Text
             End If
-            oTrans.t_type = ENUM_TRANSACTION.OPENING_BALANCE
             oTrans.t_date = dt1.Value
             Dim c_dr = 0
             Dim c_cr = 0
@@ -183,7 +182,7 @@ Public Class Ob_setup_others
 
 
             oTrans.t_id = -1
-            Dim amt As Integer
+            Dim amt As Double
 
 
             oTrans.arrayTransDetails.Rows.Clear()

@@ -362,7 +362,7 @@ loan_id=" & loan_id & ")," & amt * -1 & "," & t_id & ")"
         Return upto
     End Function
     Function rbsInterestCharged(ent_id As String, dt1 As Date) As Double
-        Dim amount As Integer = 0
+        Dim amount As Double = 0
         Dim frDt As Date = GetAccountStartDate
         Dim str = "select sum( case when cr_code=" & 42001004 & "then amount else 0 end)-
 sum(case when dr_code=" & 42001004 & " then amount else 0 end) as interest from vw_trans

@@ -237,7 +237,7 @@ Public Class frm_purchase_returs
         End If
         ' The total is summed here too, so txt_tot follows the grid whenever the user moves
         ' between cells.
-        Dim t_tot As Integer = 0
+        Dim t_tot As Double = 0
         For rw As Integer = 0 To grid_view2.Rows.Count - 1
             If Val(grid_view2.Rows(rw).Cells("return_qty").Value) > 0 Then
                 t_tot = t_tot + Val(grid_view2.Rows(rw).Cells("amount").Value)

@@ -255,7 +255,7 @@ Partial Public Class frm_sales
         Dim obj As New class_trans
 
         Dim k As Integer = 0
-        Dim l As Integer = 0
+        Dim l As Double = 0
 
         Dim allDeleted As Boolean = True
         Dim rtnvalue As Boolean
@@ -352,6 +352,10 @@ Partial Public Class frm_sales
             ElseIf rd_cheque.Checked = True Then
                 obj.pay_mode = 3
                 DrAcc = 0
+            ElseIf rd_upi.Checked = True Then
+                ' UPI goes to the bank like a bank payment (it had no branch).
+                obj.pay_mode = 4
+                DrAcc = cmb_bank.SelectedValue
             ElseIf rad_credit.Checked = True Then
                 obj.pay_mode = 5
                 DrAcc = txt_entid.Text
