@@ -1,6 +1,25 @@
 ''' <summary>Deposits: the RBS opening entries, through their screen.</summary>
 Public Class DepositTests
     <Fact>
+    Public Sub AJournalPostsAsAJournalAndKeepsItsPaise()
+        Ui.OpenMenu("Journal and opening balances")
+        Dim f = Forms.Ob_setup_others
+        f.dt1.Value = #6/15/2026#
+        f.txt_descri.Text = "Expense adjusted"
+        For Each line In {(80002001, "250.75", True), (10001001, "250.75", False)}
+            f.cmb_acc.SelectedValue = line.Item1
+            f.txt_amt.Text = line.Item2
+            If line.Item3 Then f.rad_debit.Checked = True Else f.rad_credit.Checked = True
+            f.btn_add.PerformClick()
+        Next
+        Ui.Answer = "Yes"
+        Ui.Shown(Sub() f.btn_save.PerformClick())
+        Ui.Answer = "OK"
+        Dim t As DataTable = oDb.selectdata("select t_type, amount from vw_trans where description='Expense adjusted'")
+        Assert.Equal(ENUM_TRANSACTION.JOURNAL, CType(t(0)("t_type"), ENUM_TRANSACTION))
+        Assert.Equal(250.75D, CDec(t(0)("amount")))
+    End Sub
+    <Fact>
     Public Sub AnRdIsOpenedWithItsMonthlyDues()
         MemberTests.Apply("Member before the system", "Omana V", 603, "63")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=603")
