@@ -51,7 +51,7 @@ Public Class frm_itm_purchase
             txt_pay_acc.Text = 10002001
             pnl_paybnk.Enabled = True
             pnl_paybnk.Visible = True
-            txt_sub_code.Text = Val(cmb_bank.SelectedValue)
+            txt_sub_code.Text = cmb_bank.SelectedValue
         Else
             pnl_cheque.Enabled = False
             pnl_cheque.Visible = False
@@ -59,7 +59,7 @@ Public Class frm_itm_purchase
             pnl_paybnk.Enabled = True
             pnl_paybnk.Visible = True
             txt_chqueno.Text = ""
-            txt_sub_code.Text = Val(cmb_bank.SelectedValue)
+            txt_sub_code.Text = cmb_bank.SelectedValue
         End If
     End Sub
 
@@ -154,6 +154,14 @@ Public Class frm_itm_purchase
         txt_pay_acc.Text = ""
         txt_sub_code.Text = ""
         cmb_bank.SelectedValue = "0"
+        ' The payment account goes back to the mode still chosen (it stayed empty, so the next
+        ' save in that mode failed).
+        Payment_panel()
+    End Sub
+
+    ''' <summary>The bank's id ("B1") is the sub code of a bank payment, whenever the bank is chosen.</summary>
+    Private Sub cmb_bank_SelectedValueChanged(sender As Object, e As EventArgs) Handles cmb_bank.SelectedValueChanged
+        Payment_panel()
     End Sub
     ''' <summary>
     ''' The grid is cleared before each refill, so repeated searches never duplicate rows. The range

@@ -31,6 +31,27 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub LumpSumPurchasesArePaidFromTheChosenBankTwiceInARow()
+        Ui.OpenMenu("Suppliers")
+        Forms.frm_supplier.txt_name.Text = "Thrissur Stores"
+        Ui.Shown(Sub() Forms.frm_supplier.btn_save.PerformClick())
+        Dim bank = BankTests.NewBank("Federal Bank Irinjalakuda")
+        Ui.OpenMenu("Purchase voucher")
+        Dim f = Forms.frm_itm_purchase
+        f.rd_bank.Checked = True
+        ' the second voucher is entered on the same screen after the first one's save
+        For Each amount In {"1200", "800"}
+            f.cmb_supplier.SelectedIndex = f.cmb_supplier.FindStringExact("Thrissur Stores")
+            f.cmb_bank.SelectedValue = bank
+            f.txt_amnt.Text = amount
+            f.txt_desc.Text = "Stationery bulk"
+            Ui.Answer = "Yes"
+            Assert.Equal("Success.", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+            Ui.Answer = "OK"
+        Next
+        Assert.Equal(2000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and cr_code=10002001 and cr_sub_code='" & bank & "'")))
+    End Sub
+    <Fact>
     Public Sub ASaleOnCreditTakesStockAndBooksTheMembersDue()
         StockTests.NewItem("Stationery", "Notebook")
         OpeningStock("Stationery", "Notebook", 50, 20)
