@@ -901,6 +901,8 @@ Public Class class_entity
         Dim tbl As DataTable = oDb.selectdata(qry)
         entid = tbl(0)("bnkid")
         entid = "B" & entid
+        ' An edit keeps the bank's id, and so its postings (it took the next id every time).
+        If old_dm_id > 1 Then entid = oDb.selectdata("select bnk_id from bank where dm_id=@p0", old_dm_id)(0)(0)
 
         Dim bnk_name As String = frm_bank.txt_bnk_name.Text
         Dim acc_no As String = frm_bank.txt_acc_no.Text

@@ -138,7 +138,7 @@ Partial Public Class report_daybooks
             Dim rowcnt As Integer = 1
             prnt.Heading(oGraphics, 10, currenty, 700, 30, 15, "Black", "")
             currenty = currenty + 30
-            prnt.WriteString(oGraphics, newx + 10, currenty + 5, 700, 30, FheaderFontName, 12, "b", "center", " - Sales Book   - " + Format(dt_from.Value, "dd-MM-yyyy") + " TO " + Format(dt_to.Value, "dd-MM-yyyy"), "black")
+            prnt.WriteString(oGraphics, newx + 10, currenty + 5, 700, 30, FheaderFontName, 12, "b", "center", " - Purchase Book   - " + Format(dt_from.Value, "dd-MM-yyyy") + " TO " + Format(dt_to.Value, "dd-MM-yyyy"), "black")
             currenty = currenty + 30
             prnt.Drline(oGraphics, newx, currenty, 1150, currenty)
             currenty = currenty + 10

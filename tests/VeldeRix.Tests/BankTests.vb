@@ -49,5 +49,15 @@ Public Class BankTests
         Assert.StartsWith("B", id)
         Assert.Equal(8, Scalar("select ent_type from entity_ent_type where ent_id='" & id & "'"))
         Assert.Equal("1234567", Scalar("select acc_no from bank where bnk_id='" & id & "'"))
+        ' an edit from the list keeps the bank's id
+        Ui.OpenMenu("Banks")
+        Dim f = Forms.frm_bank
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("grid_dmid").Value IsNot Nothing AndAlso
+            Scalar("select bnk_id from bank where dm_id=" & r.Cells("grid_dmid").Value) = id)
+        f.grid_view.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) "" & c.Value = "Select")
+        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(f.grid_view.CurrentCell.ColumnIndex, row.Index))
+        f.txt_acc_no.Text = "7654321"
+        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
+        Assert.Equal("7654321", Scalar("select acc_no from bank b inner join dm on dm.dm_id=b.dm_id where dm_status=11 and bnk_id='" & id & "'"))
     End Sub
 End Class
