@@ -140,6 +140,21 @@ Public Class MemberTests
     End Sub
 
     <Fact>
+    Public Sub AMemberIsMappedToAnOfficeAndLeavesTheList()
+        Apply("Member before the system", "Suma G", 508, "58")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=508")
+        Ui.OpenMenu("Office mapping")
+        Dim f = Forms.office_mapping
+        Assert.Equal({"Please select office"}, Ui.Shown(Sub() f.Button1.PerformClick()))
+        f.cmb_office.SelectedValue = 1
+        f.cmb_memb.SelectedValue = id
+        Assert.Equal({"Success"}, Ui.Shown(Sub() f.Button1.PerformClick()))
+        Assert.Equal(1, Scalar("select office_id from member_office mo inner join dm on dm.dm_id=mo.dm_id where dm_status=11 and ent_id='" & id & "'"))
+        Assert.Contains(f.grid_office.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("ent_id").Value = id)
+        Assert.Equal(-1, f.cmb_memb.FindStringExact("Suma G"))
+    End Sub
+
+    <Fact>
     Public Sub DistrictsFollowTheStateAndTheAddressCopies()
         Ui.OpenMenu("New member")
         Dim f = Forms.frm_memb
