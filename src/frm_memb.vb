@@ -86,6 +86,9 @@ Partial Public Class frm_memb
     ''' member with the opening share capital.
     ''' </summary>
     Private Sub btn_save_memb_Click(sender As Object, e As EventArgs) Handles btn_save_memb.Click
+        SaveApplication()
+    End Sub
+    Private Sub SaveApplication()
         If txt_memb_name.Text = "" Or Val(emp_code.Text) = 0 Or (t_type = TRANSACTION_TYPE.RECEIPT_PAYMENT And Val(txt_apply_share.Text) = 0) Then
             MsgBox("Enter the name, the employee code and the shares applied.", MsgBoxStyle.OkOnly, title)
             Exit Sub
@@ -117,7 +120,7 @@ Partial Public Class frm_memb
 
     ''' <summary>Saves the shown member again in place of its earlier record (txt_dmid).</summary>
     Private Sub btn_edit_Click(sender As Object, e As EventArgs) Handles btn_edit.Click
-        btn_save_memb.PerformClick()
+        SaveApplication()
     End Sub
 
     Private Sub btn_delete_Click(sender As Object, e As EventArgs) Handles btn_delete.Click
@@ -145,5 +148,34 @@ Partial Public Class frm_memb
     ''' <summary>Each share costs 50 rupees, as on the additional-share screen.</summary>
     Private Sub txt_apply_share_TextChanged(sender As Object, e As EventArgs) Handles txt_apply_share.TextChanged
         txt_share_amnt.Text = Val(txt_apply_share.Text) * 50
+    End Sub
+    ''' <summary>Enter on an employee code loads that member's application for an edit or a delete.</summary>
+    Private Sub emp_code_KeyUp(sender As Object, e As KeyEventArgs) Handles emp_code.KeyUp
+        If e.KeyCode <> Keys.Enter Then Exit Sub
+        For Each r As DataRow In New class_entity().GetMembers().Rows
+            If r("emp_code").ToString() <> emp_code.Text.Trim() Then Continue For
+            txt_dmid.Text = r("dm_id")
+            txt_membno.Text = "" & r("memb_no")
+            txt_memb_name.Text = r("ent_name")
+            If Not IsDBNull(r("dob")) Then dt_dob.Value = r("dob")
+            txt_mnth_incm.Text = "" & r("month_income")
+            For Each f In {(txt_fathr, "memb_father"), (txt_res_add1, "res_add1"), (txt_rsd_add2, "res_add2"), (txt_res_add3, "res_add3"), (res_pin, "res_pin"),
+                           (txt_res_amsom, "amsom"), (txt_res_desm, "desom"), (txt_per_add1, "per_add1"), (txt_per_add2, "per_add2"), (txt_per_add3, "per_add3"),
+                           (per_pin, "per_pin"), (txt_mobno, "phn_no"), (txt_office, "office_name"), (txt_occu, "designation")}
+                f.Item1.Text = "" & r(f.Item2)
+            Next
+            ' The receipt it came with, which an edit replaces, and the shares applied on it.
+            For Each s As DataRow In oDb.selectdata("select l.share_tid, s.shares, s.application_fee from memb_share_link l inner join shares_applied s on s.t_id=l.share_tid where l.memb_dmid=@p0", r("dm_id")).Rows
+                txt_tid.Text = s("share_tid")
+                txt_apply_share.Text = s("shares")
+                txt_appl_fee.Text = s("application_fee")
+            Next
+            btn_edit.Visible = True : btn_edit.Enabled = True
+            btn_delete.Visible = True : btn_delete.Enabled = True
+            btn_clear.Visible = True : btn_clear.Enabled = True
+            btn_save_memb.Visible = False
+            Exit Sub
+        Next
+        MsgBox("No member with that employee code.", MsgBoxStyle.OkOnly, title)
     End Sub
 End Class

@@ -155,6 +155,29 @@ Public Class MemberTests
     End Sub
 
     <Fact>
+    Public Sub AnApplicationIsLoadedByEmployeeCodeEditedAndDeleted()
+        Apply("New member", "Tomy A", 509)
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=509")
+        Ui.OpenMenu("New member")
+        Dim f = Forms.frm_memb
+        f.emp_code.Text = "509"
+        Ui.Key(f, "emp_code_KeyUp", f.emp_code, New KeyEventArgs(Keys.Enter))
+        Assert.Equal("Tomy A", f.txt_memb_name.Text)
+        Assert.Equal("4", f.txt_apply_share.Text)
+        f.txt_fathr.Text = "Antony"
+        Assert.Equal({"Saved.", "preview"}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
+        Dim live = "select {0} from memb_profile mp inner join dm on dm.dm_id=mp.dm_id where dm_status=11 and emp_code=509"
+        Assert.Equal("Antony", Scalar(String.Format(live, "memb_father")))
+        Assert.Equal(id, Scalar(String.Format(live, "memb_id")))
+        ' the edit replaced the receipt, keeping one live receipt for the member
+        Assert.Equal(1L, Scalar("select count(*) from shares_applied s inner join t_master t on t.t_id=s.t_id where t_status=11 and member_id='" & id & "'"))
+        f.emp_code.Text = "509"
+        Ui.Key(f, "emp_code_KeyUp", f.emp_code, New KeyEventArgs(Keys.Enter))
+        f.btn_delete.PerformClick()
+        Assert.Equal(0L, Scalar(String.Format(live, "count(*)")))
+    End Sub
+
+    <Fact>
     Public Sub DistrictsFollowTheStateAndTheAddressCopies()
         Ui.OpenMenu("New member")
         Dim f = Forms.frm_memb
