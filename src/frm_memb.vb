@@ -178,4 +178,12 @@ Partial Public Class frm_memb
         Next
         MsgBox("No member with that employee code.", MsgBoxStyle.OkOnly, title)
     End Sub
+    ''' <summary>Digits only in the residential PIN and the shares applied, as per_pin_KeyUp checks the other PIN.</summary>
+    Private Sub res_pin_KeyUp(sender As Object, e As KeyEventArgs) Handles res_pin.KeyUp, txt_apply_share.KeyUp
+        If ((e.KeyValue >= 48 And e.KeyValue <= 57) Or (e.KeyValue >= 96 And e.KeyValue <= 105) _
+                Or (e.KeyValue = 9 Or e.KeyValue = 8 Or e.KeyValue = 46 Or e.KeyValue = 37 Or e.KeyValue = 39)) = False Then
+            MsgBox("Numbers only")
+            sender.Text = ""
+        End If
+    End Sub
 End Class

@@ -45,6 +45,9 @@ Public Class MemberTests
     <Fact>
     Public Sub MembershipChecksItsFields()
         Assert.Equal({"Enter the name, the employee code and the shares applied."}, Apply("New member", "", 502))
+        Forms.frm_memb.res_pin.Text = "68a"
+        Assert.Equal({"Numbers only"}, Ui.Shown(Sub() Ui.Key(Forms.frm_memb, "res_pin_KeyUp", Forms.frm_memb.res_pin, New KeyEventArgs(Keys.A))))
+        Assert.Equal("", Forms.frm_memb.res_pin.Text)
         Assert.Equal(0L, Scalar("select count(*) from memb_profile where emp_code=502"))
         Apply("New member", "Babu P", 503)
         Assert.Equal({"Already Exist.", "Save failed."}, Apply("New member", "Babu Q", 503))
