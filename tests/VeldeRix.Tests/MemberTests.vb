@@ -181,6 +181,32 @@ Public Class MemberTests
     End Sub
 
     <Fact>
+    Public Sub APendingCancellationAndAnOfficeMappingAreRemovedFromTheirLists()
+        Apply("Member before the system", "Usha D", 510, "60")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=510")
+        Ui.OpenMenu("Cancellation request")
+        Dim f = Forms.frm_memb_cancel
+        f.txt_memb_no.Text = "60"
+        Ui.Key(f, "txt_memb_no_Leave", f.txt_memb_no, EventArgs.Empty)
+        Ui.Shown(Sub() f.btn_save.PerformClick())
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
+        f.grid_view.CurrentCell = row.Cells("btn_delete")
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted.", Ui.Shown(Sub() Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_delete").ColumnIndex, row.Index))).Last())
+        Assert.Equal(0L, Scalar("select count(*) from memb_cancell mc inner join dm on dm.dm_id=mc.dm_id where dm_status=11 and memb_id='" & id & "'"))
+        Ui.OpenMenu("Office mapping")
+        Dim o = Forms.office_mapping
+        o.cmb_office.SelectedValue = 1
+        o.cmb_memb.SelectedValue = id
+        Ui.Shown(Sub() o.Button1.PerformClick())
+        Dim orow = o.grid_office.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
+        o.grid_office.CurrentCell = orow.Cells("del")
+        Assert.Equal("Deleted", Ui.Shown(Sub() Ui.Key(o, "grid_office_CellClick", o.grid_office, New DataGridViewCellEventArgs(orow.Cells("del").ColumnIndex, orow.Index))).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from member_office mo inner join dm on dm.dm_id=mo.dm_id where dm_status=11 and ent_id='" & id & "'"))
+    End Sub
+
+    <Fact>
     Public Sub DistrictsFollowTheStateAndTheAddressCopies()
         Ui.OpenMenu("New member")
         Dim f = Forms.frm_memb
