@@ -371,9 +371,9 @@ Public Class frm_existing_loan
                 txt_guar1.Text = tb(0)("gurantor")
                 ' Rows 0 and 1 hold the two guarantors, so a second row is expected whenever the
                 ' first has a guarantor.
-                txt_guartr2.Text = tb(1)("gurantor")
                 txt_guarno_1.Text = tb(0)("guar_memb_no")
-                txt_guar_no2.Text = tb(1)("guar_memb_no")
+                ' A loan with one guarantor has no second row.
+                If tb.Rows.Count > 1 Then txt_guartr2.Text = tb(1)("gurantor") : txt_guar_no2.Text = tb(1)("guar_memb_no")
             End If
 
             txt_acc_code.Text = tb(0)("acc_code")
@@ -483,7 +483,8 @@ Public Class frm_existing_loan
         If cmb_loantype.SelectedValue = 2 Then
 
         Else
-            If (txt_empcode.Text = txt_guarno_1.Text) Then
+            ' The guarantor's member number is compared with the borrower's (it was the employee code).
+            If (txt_mem_no.Text = txt_guarno_1.Text) Then
                 MsgBox("Borrower and guarentor is same")
                 txt_guarno_1.Text = ""
                 Exit Sub
@@ -505,7 +506,7 @@ Public Class frm_existing_loan
         Dim ce As New class_entity
         Dim tb As DataTable
 
-        If (txt_empcode.Text = txt_guar_no2.Text) Then
+        If (txt_mem_no.Text = txt_guar_no2.Text) Then
             MsgBox("Borrower and guarentor is same")
             txt_guar_no2.Text = ""
             Exit Sub

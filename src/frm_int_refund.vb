@@ -69,6 +69,8 @@ Public Class frm_int_refund
             Dim dt1 As DataTable = dsloan.GetMemberLoanSetup(Val(txt_emp_code.Text), cmb_loan.SelectedValue, loan_no)
             If dt1.Rows.Count = 0 Then
                 MsgBox("No Loan")
+                ' The previous member's loan must not stay chosen.
+                txt_loan_id.Text = ""
                 Exit Sub
             Else
                 txt_loan_id.Text = dt1(0)("loan_id")
