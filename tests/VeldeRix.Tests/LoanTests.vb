@@ -1,6 +1,18 @@
 ''' <summary>Loans, through their screens.</summary>
 Public Class LoanTests
     <Fact>
+    Public Sub AnExistingLoansGuarantorMayNotBeTheBorrower()
+        Ui.OpenMenu("Existing loan")
+        Dim f = Forms.frm_existing_loan
+        f.txt_empcode.Text = "1401"
+        f.txt_mem_no.Text = "131"
+        f.txt_guarno_1.Text = "131"
+        Assert.Equal({"Borrower and guarentor is same"}, Ui.Shown(Sub() Ui.Key(f, "txt_guarno_1_Leave", f.txt_guarno_1, EventArgs.Empty)))
+        Assert.Equal("", f.txt_guarno_1.Text)
+        f.txt_guar_no2.Text = "131"
+        Assert.Equal({"Borrower and guarentor is same"}, Ui.Shown(Sub() Ui.Key(f, "txt_guar_no2_Leave", f.txt_guar_no2, EventArgs.Empty)))
+    End Sub
+    <Fact>
     Public Sub ALoanIsAppliedForApprovedAndPaidOutWithItsSchedule()
         Ui.OpenMenu("Loan types")
         Dim s = Forms.frm_loansettup
