@@ -2,7 +2,8 @@ Partial Public Class class_trans
 
     Function SaveStockReturns(pur_tid) As Boolean
         oDb.transbegin()
-        entity_id = frm_item_puchase.cmb_supplier.SelectedValue
+        ' The supplier is the returns screen's own (it read the purchase screen's).
+        entity_id = frm_purchase_returs.cmb_supplier.SelectedValue
         Dim i As Integer
         If TransSave() = False Then
             oDb.transrollback()

@@ -38,11 +38,13 @@ Public Class frm_sales_return_popup
     End Sub
 
     Private Sub grid_sold_items_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_sold_items.CellClick
+        ' A click toggles the row (both branches cleared it) and the total follows.
         If (grid_sold_items.CurrentRow.Cells("sel").Value = 1) Then
             grid_sold_items.CurrentRow.Cells("sel").Value = 0
         Else
-            grid_sold_items.CurrentRow.Cells("sel").Value = 0
+            grid_sold_items.CurrentRow.Cells("sel").Value = 1
         End If
+        fillTotal()
     End Sub
 
     Private Sub fillTotal()
