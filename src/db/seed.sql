@@ -267,3 +267,5 @@ insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values 
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 49);
 insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (50, 6, N'RD opening', 'frm_rd_receivable', 0);
 insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 50);
+insert into sub_menu1 (submenu_id, main_id, sub_menu, form_name, t_type) values (51, 15, N'FD withdrawal', 'frm_fd_withdrawal', 0);
+insert into user_menu (dm_id, desig_id, menu_id) values (100015, 1, 51);

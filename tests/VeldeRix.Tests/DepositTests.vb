@@ -47,7 +47,7 @@ Public Class DepositTests
         Assert.Contains(Forms.frm_rd_payment_all.grid_view.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("depositor").Value = "Omana V")
     End Sub
     <Fact>
-    Public Sub AnFdSlabIsSetAndAMembersFdOpened()
+    Public Sub AnFdSlabIsSetAndAMembersFdOpenedAndWithdrawn()
         Ui.OpenMenu("FD interest slabs")
         Dim s = Forms.frm_fd_int_setup
         s.txt_day_frm.Text = "1"
@@ -69,6 +69,16 @@ Public Class DepositTests
         Assert.Equal(25000D, CDec(fd(0)("amount")))
         Assert.Equal(CDate(fd(0)("start_date")).AddMonths(12), fd(0)("maturity_date"))
         Assert.Equal(25000D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=41001001 and cr_sub_code='" & id & "'")))
+        ' the FD is then paid back, and listed among the withdrawals
+        Dim dep = Scalar("select dep_id from fd_receives where ent_id='" & id & "'")
+        Ui.OpenMenu("FD withdrawal")
+        Dim w = Forms.frm_fd_withdrawal
+        w.txt_dep_id.Text = "999"
+        Assert.Equal({"Enter the deposit id of a live FD."}, Ui.Shown(Sub() w.btn_save.PerformClick()))
+        w.txt_dep_id.Text = dep
+        Assert.Equal({"Paid."}, Ui.Shown(Sub() w.btn_save.PerformClick()))
+        Assert.True(Scalar("select encash_id from fd_receives where ent_id='" & id & "'") > 0)
+        Assert.Equal(1, New class_trans().GetFDWithdrawals(Now.AddDays(-1), Now.AddDays(1), " and fr.ent_id='" & id & "'").Rows.Count)
     End Sub
     <Fact>
     Public Sub RbsOpeningDepositAndInterestArePostedAndReplacedOnResave()
