@@ -174,8 +174,9 @@ Partial Public Class frm_sales
     Private Sub ListItems()
         If txt_tid.Text <> "" Then
             Dim n = grid_view.Rows.Add()
-            For Each c In {"itm_name", "itm_id", "stock_id", "unit", "batch_no", "rate", "qty", "mrp", "amnt"}
-                grid_view.Rows(n).Cells(c).Value = {txt_itm_name, txt_item_id, txt_stock_id, txt_uni, txt_batch, txt_rt, txt_qty, txt_mrp, txt_amnt}(Array.IndexOf({"itm_name", "itm_id", "stock_id", "unit", "batch_no", "rate", "qty", "mrp", "amnt"}, c)).Text
+            For Each c In {("itm_name", txt_itm_name), ("itm_id", txt_item_id), ("stock_id", txt_stock_id), ("unit", txt_uni), ("batch_no", txt_batch),
+                           ("rate", txt_rt), ("qty", txt_qty), ("mrp", txt_mrp), ("amnt", txt_amnt)}
+                grid_view.Rows(n).Cells(c.Item1).Value = c.Item2.Text
             Next
             grid_view.Rows(n).Cells("exp_dt").Value = Format(txt_exp_dt.Value, "dd-MM-yyyy")
             Exit Sub
