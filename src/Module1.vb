@@ -156,11 +156,9 @@ Public Module Module1
     ''' </summary>
     Public Sub CreateCombo(ByVal tbl As DataTable, ByVal cmb As ComboBox, ByVal valueMember As String, ByVal displayMember As String, ByVal selected As Object)
         Dim dt As New DataTable
-        Dim vtype = tbl.Columns(valueMember).DataType
-        If vtype Is GetType(Date) Then vtype = GetType(Object)
         ' The text has its own column, so that the placeholder's value stays 0 when both are one.
         Dim text = displayMember & "_text"
-        dt.Columns.Add(valueMember, vtype)
+        dt.Columns.Add(valueMember, tbl.Columns(valueMember).DataType)
         dt.Columns.Add(text, GetType(String))
         dt.Rows.Add(dt.NewRow())
         dt(0)(valueMember) = 0
