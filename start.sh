@@ -22,7 +22,7 @@ services() {
   if ! (exec 3<>/dev/tcp/127.0.0.1/$port) 2>/dev/null; then
     dotnet build -v q -nologo "$root/stubs/SqlServer" -o "$root/stubs/SqlServer/bin/out" >/dev/null
     setsid nohup dotnet "$root/stubs/SqlServer/bin/out/SqlServer.dll" $port \
-      "Host=127.0.0.1;Username=velderix;Password=velderix;Database=$db;Search Path=dbo,public" \
+      "Host=127.0.0.1;Username=velderix;Password=velderix;Database=$db;Search Path=dbo,public;Options=-c DateStyle=ISO,DMY" \
       "$root/src/db/schema.sql" "$root/src/db/seed.sql" > "$dir/sqlserver-$port.log" 2>&1 &
     for _ in $(seq 60); do (exec 3<>/dev/tcp/127.0.0.1/$port) 2>/dev/null && break; sleep 1; done
   fi

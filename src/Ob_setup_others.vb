@@ -69,8 +69,9 @@ Public Class Ob_setup_others
             ent_id = cmb_payee.SelectedValue
         End If
 
-        If txt_sub_id.Text = "" Then
-            sub_id = 0
+        ' The typed sub id goes with the line; without one it stays 0.
+        If txt_sub_id.Text <> "" Then
+            sub_id = Val(txt_sub_id.Text)
         End If
 
 
@@ -316,6 +317,9 @@ Public Class Ob_setup_others
 
                 MsgBox("Success")
                 grid_items.Rows.Clear()
+                ' The next entry starts its debit and credit counts afresh.
+                dr_count = 0
+                cr_count = 0
 
                 txt_amt.Text = ""
                 txt_cr_tot.Text = ""

@@ -348,7 +348,8 @@ inner join vw_active_members vm on vm.emp_code=t1.emp_code inner join coa on coa
                         Dim emp_code = gr.Rows(i).Cells("emp_code").Value
                         Dim loan_no = gr.Rows(i).Cells("loan_no").Value
                         Dim amnt = gr.Rows(i).Cells("refund").Value
-                        If MemeberDuesSaveWithoutSalaryrecoveryUpdate(duedate, t_id, bill_id, loan_id, entity_id, emp_code, loan_no, a_code, amnt, 1, -1) = False Then
+                        ' Each row's own member (ent_id), not the voucher's entity_id.
+                        If MemeberDuesSaveWithoutSalaryrecoveryUpdate(duedate, t_id, bill_id, loan_id, ent_id, emp_code, loan_no, a_code, amnt, 1, -1) = False Then
                             oDb.transrollback()
                             Return False
                         End If

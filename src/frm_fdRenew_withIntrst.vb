@@ -16,6 +16,9 @@ Partial Class frm_fdRenew_withIntrst
         Me.txt_tenure = New System.Windows.Forms.TextBox()
         Me.lbl_5 = New System.Windows.Forms.Label()
         Me.txt_intrst = New System.Windows.Forms.TextBox()
+        Me.lbl_6 = New System.Windows.Forms.Label()
+        Me.txt_dep_id = New System.Windows.Forms.TextBox()
+        Me.btn_save = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'lbl_1
@@ -99,8 +102,33 @@ Partial Class frm_fdRenew_withIntrst
         Me.Controls.Add(Me.txt_tenure)
         Me.Controls.Add(Me.lbl_5)
         Me.Controls.Add(Me.txt_intrst)
+        '
+        'lbl_6
+        '
+        Me.lbl_6.Location = New System.Drawing.Point(12, 172)
+        Me.lbl_6.Name = "lbl_6"
+        Me.lbl_6.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_6.Text = "Old dep id"
+        '
+        'txt_dep_id
+        '
+        Me.txt_dep_id.Location = New System.Drawing.Point(147, 172)
+        Me.txt_dep_id.Name = "txt_dep_id"
+        Me.txt_dep_id.Size = New System.Drawing.Size(180, 20)
+        Me.txt_dep_id.TabIndex = 5
+        '
+        'btn_save
+        '
+        Me.btn_save.Location = New System.Drawing.Point(147, 200)
+        Me.btn_save.Name = "btn_save"
+        Me.btn_save.Size = New System.Drawing.Size(90, 25)
+        Me.btn_save.TabIndex = 6
+        Me.btn_save.Text = "Save"
+        Me.Controls.Add(Me.lbl_6)
+        Me.Controls.Add(Me.txt_dep_id)
+        Me.Controls.Add(Me.btn_save)
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(360, 200)
+        Me.ClientSize = New System.Drawing.Size(360, 256)
         Me.Name = "frm_fdRenew_withIntrst"
         Me.Text = "FD renewal with interest"
         Me.ResumeLayout(False)
@@ -116,4 +144,33 @@ Partial Class frm_fdRenew_withIntrst
     Friend WithEvents txt_tenure As System.Windows.Forms.TextBox
     Friend WithEvents lbl_5 As System.Windows.Forms.Label
     Friend WithEvents txt_intrst As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_6 As System.Windows.Forms.Label
+    Friend WithEvents txt_dep_id As System.Windows.Forms.TextBox
+    Friend WithEvents btn_save As System.Windows.Forms.Button
+
+    ''' <summary>Renews the live FD txt_dep_id for txt_amnt (principal and interest): the old deposit and the interest (the difference) go into a new one.</summary>
+    Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
+        Dim fd As DataRow = Nothing
+        For Each r As DataRow In New class_trans().GetFDreceivable(" and encash_id=0 and renewed_id=0 ").Rows
+            If r("dep_id").ToString() = txt_dep_id.Text.Trim() Then fd = r
+        Next
+        If fd Is Nothing OrElse Val(txt_amnt.Text) < fd("amount") OrElse Val(txt_tenure.Text) = 0 Then
+            MsgBox("Enter the deposit id of a live FD, the renewed amount (not less than the deposit) and the tenure.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        txt_entid.Text = fd("ent_id")
+        Dim tr As New class_trans With {.t_type = 45, .t_date = txt_dt.Value, .description = "FD renewal with interest", .doc_type = "vr",
+            .pay_mode = 1, .entity_id = fd("ent_id"), .Payee = fd("ent_name")}
+        Dim dep_id = tr.CreateFDBorrowingsId()
+        tr.arrayTrans.Rows.Add(41001001, fd("ent_id"), fd("dep_id"), 1, fd("amount"), 1)
+        tr.arrayTrans.Rows.Add(a_code.FDInterest, fd("ent_id"), fd("dep_id"), 1, Val(txt_amnt.Text) - fd("amount"), 2)
+        tr.arrayTrans.Rows.Add(41001001, fd("ent_id"), dep_id, 0, Val(txt_amnt.Text), 3)
+        tr.arrayTransDetails.Rows.Add(41001001, fd("ent_id"), 41001001, fd("ent_id"), dep_id, fd("amount"), 1)
+        tr.arrayTransDetails.Rows.Add(a_code.FDInterest, fd("ent_id"), 41001001, fd("ent_id"), dep_id, Val(txt_amnt.Text) - fd("amount"), 2)
+        If tr.SaveFDINRenewal(dep_id, fd("fd_acc_no"), fd("dep_id")) Then
+            MsgBox("Renewed.", MsgBoxStyle.OkOnly, title)
+        Else
+            MsgBox("Renewal failed.", MsgBoxStyle.OkOnly, title)
+        End If
+    End Sub
 End Class

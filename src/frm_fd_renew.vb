@@ -49,7 +49,8 @@ Public Class frm_fd_renew
         ' This already-accounted interest is what SaveWithdrwals subtracts from the total
         ' interest.
         txt_int_charged.Text = oTrans.GetBankFDTotalInterestReceivable(CLng(txt_tid.Text))
-        CreateCombo(oEntity.GetLiveEntities(EnumEntType.bank), cmb_bank, "ent_id", "ent_name", "0")
+        ' The FD's own bank is chosen, as the renew-with-interest mode hides the combo.
+        CreateCombo(oEntity.GetLiveEntities(EnumEntType.bank), cmb_bank, "ent_id", "ent_name", txt_bank_id.Text)
     End Sub
 
     ''' <summary>
@@ -79,7 +80,7 @@ Public Class frm_fd_renew
 
     Private Sub btn_save_Click(sender As Object, e As EventArgs)
     End Sub
-    Private Sub SaveWithdrwals()
+    Private Function SaveWithdrwals() As Boolean
         Dim oTrans As New class_trans
         oTrans.bank_id = txt_bank_id.Text
         oTrans.t_date = dt_withdraw.Value
@@ -128,7 +129,7 @@ Public Class frm_fd_renew
             If oTrans.SaveFDinterest(lgTransId, dbForInt) = False Then
                 oDb.transrollback()
                 MsgBox("Error")
-                Exit Sub
+                Return False
             End If
         End If
 
@@ -165,7 +166,7 @@ Public Class frm_fd_renew
         If oTrans.BankFDWithdrawal(lgTransId) = False Then
             oDb.transrollback()
             MsgBox("Error")
-            Exit Sub
+            Return False
         End If
         oTrans.arrayTrans.Rows.Clear()
         oTrans.arrayTransDetails.Rows.Clear()
@@ -206,12 +207,13 @@ Public Class frm_fd_renew
             If oTrans.FDRenewalSave(Val(txt_tid.Text), txt_bank_id.Text, dbAmount, txt_fd_no.Text, dt_fd_renew.Value, txt_int_rate.Text, txt_ac_no.Text, imNewFdId) = False Then
                 oDb.transrollback()
                 MsgBox("Error....")
-                Exit Sub
+                Return False
             End If
         End If
         oDb.transcommit()
         MsgBox("Success....")
-    End Sub
+        Return True
+    End Function
 
     Private Sub rd_cash_CheckedChanged(sender As Object, e As EventArgs) Handles rd_cash.CheckedChanged
         If rd_cash.Checked Then
@@ -239,7 +241,8 @@ Public Class frm_fd_renew
 
         ' After saving, the calling withdrawal form is cleared and its lists are refilled before
         ' this form closes.
-        SaveWithdrwals()
+        ' A failed save leaves the calling form as it was.
+        If Not SaveWithdrwals() Then Exit Sub
         frm_bank_withdraw.txt_fd_no.Text = ""
         frm_bank_withdraw.txt_int.Text = ""
         frm_bank_withdraw.txt_principal.Text = ""

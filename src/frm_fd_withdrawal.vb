@@ -58,13 +58,13 @@ Partial Class frm_fd_withdrawal
     Friend WithEvents btn_save As System.Windows.Forms.Button
 
     Private Sub frm_fd_withdrawal_Load(sender As Object, e As EventArgs) Handles Me.Load
-        grid_view.DataSource = New class_trans().GetFDreceivable(" and encash_id=0 ")
+        grid_view.DataSource = New class_trans().GetFDreceivable(" and encash_id=0 and renewed_id=0 ")
     End Sub
 
     ''' <summary>Pays the deposit (txt_dep_id) back in cash: Dr the member's FD, Cr cash.</summary>
     Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
         Dim fd As DataRow = Nothing
-        For Each r As DataRow In New class_trans().GetFDreceivable(" and encash_id=0 ").Rows
+        For Each r As DataRow In New class_trans().GetFDreceivable(" and encash_id=0 and renewed_id=0 ").Rows
             If r("dep_id").ToString() = txt_dep_id.Text.Trim() Then fd = r
         Next
         If fd Is Nothing Then
@@ -78,7 +78,7 @@ Partial Class frm_fd_withdrawal
         tr.arrayTransDetails.Rows.Add(41001001, fd("ent_id"), 10001001, 0, fd("dep_id"), fd("amount"), 1)
         If tr.SaveFDwithdrawal(Now) Then
             MsgBox("Paid.", MsgBoxStyle.OkOnly, title)
-            grid_view.DataSource = New class_trans().GetFDreceivable(" and encash_id=0 ")
+            grid_view.DataSource = New class_trans().GetFDreceivable(" and encash_id=0 and renewed_id=0 ")
         Else
             MsgBox("Payment failed.", MsgBoxStyle.OkOnly, title)
         End If

@@ -12,6 +12,7 @@ Partial Class frm_rd_install_individual
         Me.txt_dt = New System.Windows.Forms.DateTimePicker()
         Me.lbl_3 = New System.Windows.Forms.Label()
         Me.txt_mnth_amnt = New System.Windows.Forms.TextBox()
+        Me.btn_save = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'lbl_1
@@ -63,8 +64,17 @@ Partial Class frm_rd_install_individual
         Me.Controls.Add(Me.txt_dt)
         Me.Controls.Add(Me.lbl_3)
         Me.Controls.Add(Me.txt_mnth_amnt)
+        '
+        'btn_save
+        '
+        Me.btn_save.Location = New System.Drawing.Point(147, 116)
+        Me.btn_save.Name = "btn_save"
+        Me.btn_save.Size = New System.Drawing.Size(90, 25)
+        Me.btn_save.TabIndex = 3
+        Me.btn_save.Text = "Save"
+        Me.Controls.Add(Me.btn_save)
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(360, 144)
+        Me.ClientSize = New System.Drawing.Size(360, 172)
         Me.Name = "frm_rd_install_individual"
         Me.Text = "RD instalment"
         Me.ResumeLayout(False)
@@ -76,4 +86,27 @@ Partial Class frm_rd_install_individual
     Friend WithEvents txt_dt As System.Windows.Forms.DateTimePicker
     Friend WithEvents lbl_3 As System.Windows.Forms.Label
     Friend WithEvents txt_mnth_amnt As System.Windows.Forms.TextBox
+    Friend WithEvents btn_save As System.Windows.Forms.Button
+
+    ''' <summary>Takes one RD instalment in cash for the deposit txt_depid: Dr cash, Cr the member's RD.</summary>
+    Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
+        Dim rd As DataRow = Nothing
+        For Each r As DataRow In New class_trans().GetRDreceivable(" and f.encash_id=0").Rows
+            If r("dep_id").ToString() = txt_depid.Text.Trim() Then rd = r
+        Next
+        If rd Is Nothing Or Val(txt_mnth_amnt.Text) <= 0 Then
+            MsgBox("Enter the deposit id of a live RD and the amount.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
+        Dim tr As New class_trans With {.t_type = TRANSACTION_TYPE.RECEIPT_PAYMENT, .t_date = txt_dt.Value, .description = "RD instalment", .doc_type = "rpt",
+            .pay_mode = 1, .entity_id = rd("ent_id"), .Payee = rd("ent_name")}
+        tr.arrayTrans.Rows.Add(10001001, 0, 0, 1, Val(txt_mnth_amnt.Text), 1)
+        tr.arrayTrans.Rows.Add(41001002, rd("ent_id"), rd("dep_id"), 0, Val(txt_mnth_amnt.Text), 2)
+        tr.arrayTransDetails.Rows.Add(10001001, 0, 41001002, rd("ent_id"), rd("dep_id"), Val(txt_mnth_amnt.Text), 1)
+        If tr.SaveRDpaymentIndividual() Then
+            MsgBox("Saved.", MsgBoxStyle.OkOnly, title)
+        Else
+            MsgBox("Save failed.", MsgBoxStyle.OkOnly, title)
+        End If
+    End Sub
 End Class

@@ -8,6 +8,7 @@ Partial Class item_list
     Private Sub InitializeComponent()
         Me.lbl_1 = New System.Windows.Forms.Label()
         Me.txt_itm_name = New System.Windows.Forms.TextBox()
+        Me.grid_items = New System.Windows.Forms.DataGridView()
         Me.SuspendLayout()
         '
         'lbl_1
@@ -25,8 +26,17 @@ Partial Class item_list
         Me.txt_itm_name.TabIndex = 0
         Me.Controls.Add(Me.lbl_1)
         Me.Controls.Add(Me.txt_itm_name)
+        '
+        'grid_items
+        '
+        Me.grid_items.Location = New System.Drawing.Point(12, 60)
+        Me.grid_items.Name = "grid_items"
+        Me.grid_items.Size = New System.Drawing.Size(620, 200)
+        Me.grid_items.TabIndex = 1
+        Me.grid_items.AllowUserToAddRows = False
+        Me.Controls.Add(Me.grid_items)
         Me.AutoScroll = True
-        Me.ClientSize = New System.Drawing.Size(360, 88)
+        Me.ClientSize = New System.Drawing.Size(660, 294)
         Me.Name = "item_list"
         Me.Text = "Items"
         Me.ResumeLayout(False)
@@ -34,4 +44,19 @@ Partial Class item_list
     End Sub
     Friend WithEvents lbl_1 As System.Windows.Forms.Label
     Friend WithEvents txt_itm_name As System.Windows.Forms.TextBox
+    Friend WithEvents grid_items As System.Windows.Forms.DataGridView
+
+    ''' <summary>Lists the items whose names hold what frm_bill_item has typed (class_trans.GetItem).</summary>
+    Private Sub txt_itm_name_TextChanged(sender As Object, e As EventArgs) Handles txt_itm_name.TextChanged
+        grid_items.DataSource = New class_trans().GetItem()
+    End Sub
+
+    ''' <summary>Hands the picked item back to frm_bill_item and closes the list.</summary>
+    Private Sub grid_items_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_items.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
+        Dim r As DataGridViewRow = grid_items.Rows(e.RowIndex)
+        frm_bill_item.txt_itm_name.Text = r.Cells("item_name").Value
+        frm_bill_item.txt_item_code.Text = r.Cells("item_id").Value
+        Me.Close()
+    End Sub
 End Class

@@ -60,4 +60,90 @@ Public Class BankTests
         Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
         Assert.Equal("7654321", Scalar("select acc_no from bank b inner join dm on dm.dm_id=b.dm_id where dm_status=11 and bnk_id='" & id & "'"))
     End Sub
+    <Fact>
+    Public Sub AStatutoryBillFromAJournalIsPaid()
+        Ui.OpenMenu("Statutory payees")
+        Forms.statutary_payee.txt_name.Text = "Professional Tax"
+        Forms.statutary_payee.txt_office.Text = "Corporation Office"
+        Ui.Shown(Sub() Forms.statutary_payee.btn_save.PerformClick())
+        Dim payee As String = Scalar("select ent_id from entities where ent_name='Professional Tax'")
+        ' the bill: a journal crediting the payee, its line keeping the typed sub id
+        Ui.OpenMenu("Journal and opening balances")
+        Dim j = Forms.Ob_setup_others
+        j.txt_descri.Text = "Professional tax due"
+        j.cmb_acc.SelectedValue = 80002001
+        j.txt_amt.Text = "1200"
+        j.rad_debit.Checked = True
+        j.btn_add.PerformClick()
+        j.cmb_acc.SelectedValue = 44001001
+        j.cmb_payee.SelectedValue = payee
+        j.txt_sub_id.Text = "5"
+        j.rad_credit.Checked = True
+        j.btn_add.PerformClick()
+        Assert.Equal({"Success"}, Ui.Shown(Sub() j.btn_save.PerformClick()))
+        Assert.Equal(5, Scalar("select sub_id from t_details where a_code=44001001 and sub_code='" & payee & "'"))
+        Ui.OpenMenu("Statutory payments")
+        Dim f = Forms.frm_statutary_payments
+        f.txt_acc_code.Text = "44001001"
+        f.btn_list.PerformClick()
+        Dim row = f.grid_bills.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("cr_sub_code").Value = payee)
+        Assert.Equal(1200D, CDec(row.Cells("paying").Value))
+        Assert.Equal({"Paid."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Assert.Equal(1200D, CDec(Scalar("select sum(amount) from statutary_payments")))
+        Assert.Equal(1200D, CDec(Scalar("select sum(amount) from vw_trans where t_type=71 and dr_code=44001001 and dr_sub_code='" & payee & "' and cr_code=10001001")))
+        Assert.DoesNotContain(f.grid_bills.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("cr_sub_code").Value = payee)
+    End Sub
+    <Fact>
+    Public Sub CashIsDrawnFromABankAndABankFdRenewedWithItsInterest()
+        Dim bank = NewBank("Federal Bank Irinjalakuda")
+        Ui.OpenMenu("Bank remittance")
+        Dim r = Forms.frm_bank_remit
+        r.cbbank.SelectedValue = bank
+        r.tbamount.Text = "100000"
+        r.tbdescri.Text = "FD in Federal Bank"
+        r.rbcash.Checked = True
+        r.rbfixed.Checked = True
+        r.txt_ac.Text = "FD-9"
+        r.txt_int.Text = "7"
+        Assert.Equal("Success....", Ui.Shown(Sub() r.btsave.PerformClick()).Last())
+        Ui.OpenMenu("Bank withdrawal")
+        Dim f = Forms.frm_bank_withdraw
+        Assert.Equal({"Choose a bank and enter the amount."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.cmb_bank.SelectedValue = bank
+        f.txt_amnt.Text = "2500"
+        f.txt_chq.Text = "101"
+        Assert.Equal({"Saved."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Assert.Equal(2500D, CDec(Scalar("select amount from vw_trans where t_type=123 and dr_code=10001001 and cr_sub_code='" & bank & "'")))
+        Assert.Equal("101", Scalar("select cheque_no from cheque_issue where bank_id='" & bank & "'"))
+        ' the FD is renewed with 7,000 interest
+        Dim fd = f.grid_fd.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ac_no").Value = "FD-9")
+        Ui.Key(f, "grid_fd_CellClick", f.grid_fd, New DataGridViewCellEventArgs(0, fd.Index))
+        f.txt_int.Text = "7000"
+        f.btn_renew_int.PerformClick()
+        Dim n = Forms.frm_fd_renew
+        Assert.Equal("107000", n.txt_amt.Text)
+        Assert.Equal({"Success...."}, Ui.Shown(Sub() n.btn_save.PerformClick()))
+        Dim fds As DataTable = oDb.selectdata("select amt, encashed_id, renewal_id from bank_fd where bank_id=@p0 order by fd_id", bank)
+        Assert.True(fds(0)("encashed_id") > 0 And fds(0)("renewal_id") > 0)
+        Assert.Equal(107000D, CDec(fds(1)("amt")))
+        Assert.Equal(7000D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=60002003 and cr_sub_code='" & bank & "'")))
+        ' the money passes through the FD's own bank, which ends where it was
+        Assert.Equal(0D, CDec(Scalar("select coalesce(sum(amount),0) from vw_trans where t_type in (120,122) and (dr_code=10002001 or cr_code=10002001) and (dr_sub_code='0' or cr_sub_code='0')")))
+        Assert.Equal({"Choose an FD."}, Ui.Shown(Sub() f.btn_renew.PerformClick()))
+    End Sub
+    <Fact>
+    Public Sub AReceiptIsDeletedWithItsReason()
+        MemberTests.Apply("New member", "Rema T", 520)
+        Dim tid = Scalar("select s.t_id from shares_applied s inner join memb_profile m on m.memb_id=s.member_id where emp_code=520")
+        Ui.OpenMenu("Delete receipt")
+        Dim f = Forms.frm_delete
+        f.txt_tid.Text = tid
+        Assert.Equal({"Enter the voucher number of a receipt and the reason."}, Ui.Shown(Sub() f.btn_delete.PerformClick()))
+        f.txt_reason.Text = "Entered twice"
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted.", Ui.Shown(Sub() f.btn_delete.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(91, Scalar("select t_status from t_master where t_id=" & tid))
+        Assert.Equal("Entered twice", Scalar("select reason from altered_rpts where dm_id=" & tid))
+    End Sub
 End Class

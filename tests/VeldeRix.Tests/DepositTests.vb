@@ -45,6 +45,18 @@ Public Class DepositTests
         ' the account is listed among the instalments due
         Assert.Empty(Ui.Shown(Sub() Ui.OpenMenu("RD instalments due")))
         Assert.Contains(Forms.frm_rd_payment_all.grid_view.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("depositor").Value = "Omana V")
+        ' an instalment is taken in cash on the member's RD
+        Ui.OpenMenu("RD instalment")
+        Dim p = Forms.frm_rd_install_individual
+        p.txt_depid.Text = Scalar("select dep_id from rd_receives where ent_id='" & id & "'")
+        Assert.Equal({"Enter the deposit id of a live RD and the amount."}, Ui.Shown(Sub() p.btn_save.PerformClick()))
+        p.txt_mnth_amnt.Text = "500"
+        p.txt_dt.Value = #11/30/2026#
+        Ui.Answer = "Yes"
+        Assert.Equal("Saved.", Ui.Shown(Sub() p.btn_save.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(#11/30/2026#, Scalar("select paid_upto from rd_interest where ent_id='" & id & "'"))
+        Assert.Equal(500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=10001001 and cr_code=41001002 and cr_sub_code='" & id & "'")))
     End Sub
     <Fact>
     Public Sub AnFdSlabIsSetAndAMembersFdOpenedAndWithdrawn()
@@ -69,16 +81,50 @@ Public Class DepositTests
         Assert.Equal(25000D, CDec(fd(0)("amount")))
         Assert.Equal(CDate(fd(0)("start_date")).AddMonths(12), fd(0)("maturity_date"))
         Assert.Equal(25000D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=41001001 and cr_sub_code='" & id & "'")))
-        ' the FD is then paid back, and listed among the withdrawals
-        Dim dep = Scalar("select dep_id from fd_receives where ent_id='" & id & "'")
+        ' it is renewed with 1,800 interest into a new deposit of the same FD number
+        Ui.OpenMenu("FD renewal with interest")
+        Dim n = Forms.frm_fdRenew_withIntrst
+        n.txt_dep_id.Text = Scalar("select dep_id from fd_receives where ent_id='" & id & "'")
+        n.txt_amnt.Text = "24000"
+        n.txt_tenure.Text = "12"
+        n.txt_intrst.Text = "7.25"
+        Assert.Equal({"Enter the deposit id of a live FD, the renewed amount (not less than the deposit) and the tenure."}, Ui.Shown(Sub() n.btn_save.PerformClick()))
+        n.txt_amnt.Text = "26800"
+        Assert.Equal({"Renewed."}, Ui.Shown(Sub() n.btn_save.PerformClick()))
+        Dim fds As DataTable = oDb.selectdata("select amount, renewed_id, fd_acc_no from fd_receives where ent_id='" & id & "' order by dep_id")
+        Assert.True(fds(0)("renewed_id") > 0)
+        Assert.Equal(26800D, CDec(fds(1)("amount")))
+        Assert.Equal(fds(0)("fd_acc_no"), fds(1)("fd_acc_no"))
+        Assert.Equal(1800D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=80001001 and cr_sub_code='" & id & "'")))
+        Assert.Equal(26800D + 25000D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=41001001 and cr_sub_code='" & id & "'")))
+        ' the renewed FD is then paid back, and listed among the withdrawals
+        Dim dep = Scalar("select max(dep_id) from fd_receives where ent_id='" & id & "'")
         Ui.OpenMenu("FD withdrawal")
         Dim w = Forms.frm_fd_withdrawal
         w.txt_dep_id.Text = "999"
         Assert.Equal({"Enter the deposit id of a live FD."}, Ui.Shown(Sub() w.btn_save.PerformClick()))
         w.txt_dep_id.Text = dep
         Assert.Equal({"Paid."}, Ui.Shown(Sub() w.btn_save.PerformClick()))
-        Assert.True(Scalar("select encash_id from fd_receives where ent_id='" & id & "'") > 0)
+        Assert.True(Scalar("select encash_id from fd_receives where dep_id=" & dep) > 0)
         Assert.Equal(1, New class_trans().GetFDWithdrawals(Now.AddDays(-1), Now.AddDays(1), " and fr.ent_id='" & id & "'").Rows.Count)
+    End Sub
+    <Fact>
+    Public Sub AllottedDividendsArePaidInCash()
+        MemberTests.Apply("Member before the system", "Sali K", 604, "64")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=604")
+        Dim a As New class_trans With {.t_type = 69, .t_date = Now, .description = "Dividend", .entity_id = id}
+        a.arrayTrans.Rows.Add(49002001, 0, 0, 1, 350.5, 1)
+        a.arrayTrans.Rows.Add(43001005, id, 0, 0, 350.5, 2)
+        a.arrayTransDetails.Rows.Add(49002001, 0, 43001005, id, 0, 350.5, 1)
+        Assert.True(a.SaveDividendAllocation("2025-26", 12, 350.5))
+        Ui.OpenMenu("Dividend payment")
+        Dim f = Forms.frm_dividend_payment
+        Assert.Contains(f.grid_div.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("memb_id").Value = id)
+        Assert.Equal({"Paid."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Assert.True(Scalar("select paid_id from dividend where memb_id='" & id & "'") > 0)
+        Assert.Equal(350.5D, CDec(Scalar("select sum(amount) from vw_trans where t_type=70 and dr_code=43001005 and dr_sub_code='" & id & "'")))
+        Assert.Equal(0, f.grid_div.Rows.Count)
+        Assert.Equal({"No dividend is due."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
     End Sub
     <Fact>
     Public Sub RbsOpeningDepositAndInterestArePostedAndReplacedOnResave()
