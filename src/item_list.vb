@@ -55,8 +55,9 @@ Partial Class item_list
     Private Sub grid_items_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_items.CellDoubleClick
         If e.RowIndex < 0 Then Exit Sub
         Dim r As DataGridViewRow = grid_items.Rows(e.RowIndex)
+        Dim item_id = r.Cells("item_id").Value
         frm_bill_item.txt_itm_name.Text = r.Cells("item_name").Value
-        frm_bill_item.txt_item_code.Text = r.Cells("item_id").Value
+        frm_bill_item.txt_item_code.Text = item_id
         Me.Close()
     End Sub
 End Class

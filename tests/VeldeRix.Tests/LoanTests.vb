@@ -89,4 +89,34 @@ Public Class LoanTests
         Assert.Equal(2.5D, CDec(ls(0)("penalty_intrst")))
         Assert.Equal(1L, Scalar("select count(*) from coa where acc_code=" & ls(0)("acc_code")))
     End Sub
+    <Fact>
+    Public Sub SalaryRecoveredBeyondTheDuesIsRefundedToEachMember()
+        Dim ids As New List(Of String)
+        For Each m In {(1501, "151", 300), (1502, "152", 120)}
+            MemberTests.Apply("Member before the system", "Refund " & m.Item1, m.Item1, m.Item2)
+            Dim id As String = Scalar("select memb_id from memb_profile where emp_code=" & m.Item1)
+            ids.Add(id)
+            ' a GD due of 1,000 for November, and 1,000 plus the excess recovered from the salary
+            For Each d In {(1, 1000), (0, 1000 + m.Item3)}
+                Dim t = Scalar("select coalesce(max(t_id),0)+1 from t_master")
+                oDb.execqry("insert into t_master (t_id,t_type,t_date,t_status,description,u_id) values (@p0,64,'2026-11-30',11,'salary',10001)", t)
+                oDb.execqry("insert into member_dues (id,t_id,bill_id,loan_id,loan_no,due_date,acc_code,ent_id,emp_code,amount,dr) values (@p0,@p0,7,0,'0','2026-11-30',31000007,@p1,@p2,@p3,@p4)",
+                            t, id, m.Item1, d.Item2, d.Item1)
+            Next
+        Next
+        Ui.OpenMenu("Recovery refund")
+        Dim f = Forms.frm_recovery_refund
+        Assert.Equal({"List the refunds first."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.cmb_head.SelectedValue = 31000007
+        f.txt_due.Value = #11/30/2026#
+        f.btn_list.PerformClick()
+        Assert.Equal(2, f.grid_rec.Rows.Count)
+        Assert.Equal({"Refunded."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        ' each member's dues are squared with the own refund, and the cash paid to each
+        For Each x In {(ids(0), 300D), (ids(1), 120D)}
+            Assert.Equal(0D, CDec(Scalar("select sum(case when dr=1 then amount else -amount end) from member_dues where ent_id='" & x.Item1 & "'")))
+            Assert.Equal(x.Item2, CDec(Scalar("select sum(amount) from vw_trans where t_type=64 and dr_code=31000007 and dr_sub_code='" & x.Item1 & "'")))
+        Next
+        Assert.Equal(0, f.grid_rec.Rows.Count)
+    End Sub
 End Class

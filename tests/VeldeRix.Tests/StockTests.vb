@@ -104,6 +104,37 @@ Public Class StockTests
         Ui.Answer = "OK"
         Assert.Equal(10D, CDec(Scalar("select sum(stock_in) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id where item_name='Coconut oil'")))
         Assert.Equal(1500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and cr_code=44001001 and cr_sub_code='" & supplier & "'")))
+        ' the supplier's bill is then paid in cash
+        Ui.OpenMenu("Other payments")
+        Dim p = Forms.frm_other_payments
+        Assert.Equal({"List a payee's bills first."}, Ui.Shown(Sub() p.btn_save.PerformClick()))
+        p.cmb_payee.SelectedValue = supplier
+        p.btn_list.PerformClick()
+        Assert.Equal(1500D, CDec(p.grid_view.Rows(0).Cells("now_paying").Value))
+        Assert.Equal({"Paid."}, Ui.Shown(Sub() p.btn_save.PerformClick()))
+        Assert.Equal(1500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=44001001 and dr_sub_code='" & supplier & "' and cr_code=10001001")))
+        Assert.Equal(1500D, CDec(Scalar("select sum(amount) from repayment_trans")))
+        Assert.Equal(0, p.grid_view.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub AConsolidatedSaleIsRecoveredFromTheMonthsSalary()
+        MemberTests.Apply("Member before the system", "Girija N", 802, "82")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=802")
+        Ui.OpenMenu("Consolidated sale")
+        Dim f = Forms.frm_colsole_sale
+        f.txt_emp_code.Text = "802"
+        Assert.Equal({"Enter a member's employee code and the amount."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.txt_amnt.Text = "845.50"
+        f.txt_dt.Value = #12/10/2026#
+        Ui.Answer = "Yes"
+        Assert.Equal("Saved.", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(845.5D, CDec(Scalar("select amount from consol_sales where ent_id='" & id & "'")))
+        Dim d As DataTable = oDb.selectdata("select due_date, amount, emp_code from member_dues where acc_code=21001000 and ent_id=@p0", id)
+        Assert.Equal(#12/31/2026#, d(0)("due_date"))
+        Assert.Equal(845.5D, CDec(d(0)("amount")))
+        Assert.Equal(845.5D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=21001000 and cr_code=50001001 and dr_sub_code='" & id & "'")))
     End Sub
 
     <Fact>
@@ -124,5 +155,14 @@ Public Class StockTests
         Assert.Equal("32ABCDE", Scalar("select gst_no from suppliers s inner join entities e on e.ent_id=s.supplier_id where ent_name='Kerala Traders'"))
         s.txt_name.Text = "Kerala Traders"
         Assert.Equal({"Already exist."}, Ui.Shown(Sub() s.btn_save.PerformClick()))
+        ' a billing item is looked up by part of its name and picked from the list
+        Ui.OpenMenu("Billing items")
+        Forms.frm_bill_item.txt_itm_name.Text = "rice"
+        Dim l = Forms.item_list
+        Assert.True(l.Visible)
+        Dim row = l.grid_items.Rows.Cast(Of DataGridViewRow).Single()
+        Ui.Key(l, "grid_items_CellDoubleClick", l.grid_items, New DataGridViewCellEventArgs(0, row.Index))
+        Assert.Equal(CStr(id), Forms.frm_bill_item.txt_item_code.Text)
+        Assert.Equal("Rice 5kg", Forms.frm_bill_item.txt_itm_name.Text)
     End Sub
 End Class
