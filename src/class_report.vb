@@ -587,8 +587,8 @@ where t_status=11 and st.t_type=" & 1000 & " and t_date<='" & Format(dt, "yyyy-M
         op_dt = GetAccountStartDate()
         Dim str1 As String = ""
 
-        If Ymd(op_dt) = Ymd(dt1) Then
-            str1 = "select group_id,t.stock_id ,t.item_id ,item_name,t.rate ,case when opening is null then 0 else opening end as opening,
+        ' The query is built for any From date; before it, the opening is the stock carried in.
+        str1 = "select group_id,t.stock_id ,t.item_id ,item_name,t.rate ,case when opening is null then 0 else opening end as opening,
 case when purchase is null then 0 else purchase end as purchase,
 case when s_return is null then 0 else s_return end  as s_return,
 case when excess is null then 0 else excess end as excess,
@@ -601,8 +601,8 @@ from
 inner join (select item_id,item_name,group_id   from stock_items s inner join vw_dm on s.dm_id=vw_dm .dm_id )dm
 on t.item_id =dm.item_id 
 left join
-(select stock_id,item_id,sum(qty) as opening from stock_trans_details st inner join vw_t_master vt on st.t_id=vt.t_id  
-where st.t_type=" & 1000 & " and t_date='" & Ymd(dt1) & "' group by stock_id,item_id)t1
+(select stock_id,item_id,sum(case when st.t_type in (18,53,72,73) then -qty else qty end) as opening from stock_trans_details st inner join vw_t_master vt on st.t_id=vt.t_id  
+where (st.t_type=" & 1000 & " and t_date='" & Ymd(dt1) & "') or (st.t_type in (1000,14,54,75,18,53,72,73) and t_date<'" & Ymd(dt1) & "') group by stock_id,item_id)t1
 on t.stock_id=t1.stock_id and t.item_id =t1.item_id 
 left join
 (select stock_id,item_id,sum(qty) as purchase from stock_trans_details st inner join vw_t_master vt on st.t_id=vt.t_id  
@@ -633,7 +633,6 @@ left join
 where st.t_type=" & 73 & " and t_date between '" & Ymd(dt1) & "' and '" & Ymd(dt2) & "' group by stock_id,item_id)t8
 on t.stock_id =t8.stock_id  and t.item_id =t8.item_id 
 order by group_id ,item_id"
-        End If
         Return oDb.selectdata(str1)
     End Function
     Public Function GetLiveShareHolders(dt1 As Date, Optional con As String = "") As DataTable

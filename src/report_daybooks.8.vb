@@ -251,6 +251,8 @@ Partial Public Class report_daybooks
                     e.HasMorePages = True
                     i = 0
                     rowCount = item + 1
+                    ' The next page prints the next number.
+                    pageCount += 1
                     prnt.Drline(g, hpos, vpos, 1120, vpos)
                     Exit Sub
                 End If

@@ -30,4 +30,18 @@ Public Class BookTests
         RemoveHandler f.PrintDocument1.PrintPage, counter
         Assert.True(pages >= 1)
     End Sub
+
+    <Fact>
+    Public Sub TheConsolidatedStockFromALaterDateCarriesTheOpeningIn()
+        StockTests.NewItem("Soaps", "Bath soap")
+        StockTests.OpeningStock("Soaps", "Bath soap", 40, 25)
+        Ui.OpenMenu("Day books")
+        Dim f = Forms.report_daybooks
+        f.Button8.PerformClick()
+        f.dt_from.Value = #5/1/2025#
+        f.dt_to.Value = Now
+        Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_cash.PerformClick()))
+        Dim row = New class_report().GetConsolidatedStockTrans(#5/1/2025#, Now).Rows.Cast(Of DataRow).Single(Function(r) r("item_name") = "Bath soap")
+        Assert.Equal(40D, CDec(row("opening")))
+    End Sub
 End Class
