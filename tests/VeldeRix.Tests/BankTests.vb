@@ -146,4 +146,31 @@ Public Class BankTests
         Assert.Equal(91, Scalar("select t_status from t_master where t_id=" & tid))
         Assert.Equal("Entered twice", Scalar("select reason from altered_rpts where dm_id=" & tid))
     End Sub
+    <Fact>
+    Public Sub TheYearIsClosedWithItsLossOnTheNetLossAccount()
+        Ui.OpenMenu("Journal and opening balances")
+        Dim j = Forms.Ob_setup_others
+        j.dt1.Value = #6/15/2025#
+        j.txt_descri.Text = "Building repairs"
+        For Each line In {(80002001, True), (10001001, False)}
+            j.cmb_acc.SelectedValue = line.Item1
+            j.txt_amt.Text = "900000"
+            If line.Item2 Then j.rad_debit.Checked = True Else j.rad_credit.Checked = True
+            j.btn_add.PerformClick()
+        Next
+        Ui.Answer = "Yes"
+        Ui.Shown(Sub() j.btn_save.PerformClick())
+        Ui.OpenMenu("Closing")
+        Dim f = Forms.frm_closing
+        f.cmb_yr.SelectedValue = #3/31/2026#
+        f.Button1.PerformClick()
+        Dim loss = -Val(f.txt_tot.Text)
+        Assert.True(loss >= 900000)
+        Assert.Equal("Success", Ui.Shown(Sub() f.Button2.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(#3/31/2026#, Scalar("select acc_closed_upto from system_dat"))
+        Dim credit = Scalar("select credit_id from p_and_l_account where yr='2026-03-31'")
+        Assert.Equal(loss, CDbl(Scalar("select amount from t_details where a_code=49001002 and t_id=" & credit)))
+        Assert.Equal(loss, CDbl(Scalar("select amount from trans_details where dr_code=49001002 and t_id=" & credit)))
+    End Sub
 End Class
