@@ -396,8 +396,9 @@ Public Class class_dm
     End Function
     Function GetChitDrawMembers(ByVal chit_id As Integer, Optional ByVal con As String = "", Optional ByVal con2 As String = "") As DataTable
         'ORIGINAL DONE NOT TO DISPLAYED THOSE WHO ARE LOTED.
-        Dim qry = "select cd.dm_id ,cd.ent_id,memb_no,cd.status,chit_id,convert(varchar(20),chit_member_no)  + ' - ' + ent_name as ent_name,emp_code,chit_member_no from chit_draw_members cd inner join memb_profile
-               mp on mp.memb_id =cd.ent_id  inner join  vw_entities v  on v.ent_id=cd.ent_id  inner join dm on dm.dm_id=cd.dm_id where dm_status=11  and cd.chit_member_no  
+        ' The draw members carry the member's number and id in the scheme under the names the lot screen binds and saves (chit_memb_no, memb_no, chit_memb_id).
+        Dim qry = "select cd.dm_id ,cd.ent_id,chit_member_no as memb_no,cd.status,cd.chit_id,convert(varchar(20),chit_member_no)  + ' - ' + ent_name as ent_name,emp_code,chit_member_no,chit_member_no as chit_memb_no,cm.chit_memb_id from chit_draw_members cd inner join memb_profile
+               mp on mp.memb_id =cd.ent_id  inner join  vw_entities v  on v.ent_id=cd.ent_id left join chit_members cm on cm.chit_id=cd.chit_id and cm.chit_memb_no=cd.chit_member_no  inner join dm on dm.dm_id=cd.dm_id where dm_status=11  and cd.chit_member_no  
                 not in(select chit_member_no from lot_draw_deatils  ld inner join dm on dm.dm_id=ld.dm_id
          where dm_status = 11 And chit_id = " & chit_id & ")  And cd.chit_id=" & chit_id & con
         'To display those who are applied, but not loted

@@ -140,8 +140,9 @@ Public Class frm_gd_payment
             ' first row and used for the winner side of the voucher.
             dt = cls_dm.GetLotDrawDetails(" and ld.chit_id=" & cmb_chit.SelectedValue & " and ld.approv_id >0 and
                     paid_id=0")
+            ' The winners are listed afresh, so a scheme without one leaves no winner of the last.
+            CreateCombo(dt, cmb_winner, "ent_id", "ent_name", "0")
             If dt.Rows.Count > 0 Then
-                CreateCombo(dt, cmb_winner, "ent_id", "ent_name", "0")
 
                 txt_acc_code.Text = dt(0)("acc_code")
 
@@ -298,6 +299,8 @@ Public Class frm_gd_payment
         txt_amnt.Text = ""
         ' Resetting the date does not refresh the balance label.
         txt_dt.Value = Now
+        ' The payment account of the mode still chosen is set again for the next save.
+        Payment_panel()
     End Sub
 
     Private Sub cmb_bank_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_bank.SelectedIndexChanged

@@ -10,8 +10,8 @@ Public Class GdTests
         f.txt_mnth_amnt.Text = "5000"
         f.txt_no_of_members.Text = "20"
         f.txt_period.Text = "20"
-        f.txt_admin_charge.Text = "500"
-        f.txt_lot_deductn.Text = "1000"
+        f.txt_admin_charge.Text = "2"
+        f.txt_lot_deductn.Text = "5"
         Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
     End Sub
 
@@ -79,5 +79,51 @@ Public Class GdTests
         a.txt_entid.Text = id
         Assert.Equal({"Success"}, Ui.Shown(Sub() a.btn_save.PerformClick()))
         Assert.Equal(1L, Scalar("select count(*) from chit_members where memb_id='" & id & "'"))
+    End Sub
+    <Fact>
+    Public Sub ADrawWinnerIsRecordedApprovedAndPaid()
+        NewScheme("Pooja 2027")
+        Dim w = Admit("Pooja 2027", "Sobha R", 1311)
+        Admit("Pooja 2027", "Vinod R", 1312)
+        Ui.OpenMenu("Draw members")
+        Dim d = Forms.frm_chit_draw
+        d.cmb_chit.SelectedIndex = d.cmb_chit.FindStringExact("Pooja 2027")
+        For Each row As DataGridViewRow In d.grid_view.Rows
+            row.Cells("chk_bx").Value = True
+        Next
+        Ui.Shown(Sub() d.btn_save.PerformClick())
+        ' the winner is picked from the draw members, with the scheme's deductions
+        Ui.OpenMenu("Lot winner")
+        Dim l = Forms.frm_lot_winner
+        l.cmb_chit.SelectedIndex = l.cmb_chit.FindStringExact("Pooja 2027")
+        Assert.Equal(3, l.cmb_winner.Items.Count)
+        l.cmb_winner.SelectedIndex = l.cmb_winner.FindString(Scalar("select chit_member_no from chit_draw_members where ent_id='" & w & "'") & " - ")
+        Assert.Equal(w, l.txt_ent_id.Text)
+        Assert.Equal(Scalar("select chit_memb_id from chit_members where memb_id='" & w & "'").ToString(), l.txt_chit_memb_id.Text)
+        l.cmb_month.SelectedValue = 12
+        l.cmb_year.SelectedIndex = 1
+        Assert.Equal("Success", Ui.Shown(Sub() l.btn_save.PerformClick()).First())
+        Assert.Equal(2, l.cmb_winner.Items.Count)
+        Dim lot As DataTable = oDb.selectdata("select prize_mny, chit_memb_id from lot_draw_deatils where ent_id=@p0", w)
+        Assert.True(lot(0)("chit_memb_id") > 0)
+        ' approval
+        Ui.OpenMenu("GD approval")
+        Dim a = Forms.frm_gd_approv
+        a.cmb_chit.SelectedIndex = a.cmb_chit.FindStringExact("Pooja 2027")
+        Assert.Equal(w, a.cmb_winner.Text)
+        Ui.Answer = "Yes"
+        Assert.Equal("Success.", Ui.Shown(Sub() a.btn_save.PerformClick()).Last())
+        Assert.True(Scalar("select approv_id from lot_draw_deatils where ent_id='" & w & "'") > 0)
+        ' payment in cash, twice in a row would need the cash account again
+        Ui.OpenMenu("GD payment")
+        Dim p = Forms.frm_gd_payment
+        p.cmb_chit.SelectedIndex = p.cmb_chit.FindStringExact("Pooja 2027")
+        p.cmb_winner.SelectedValue = w
+        p.rd_cash.Checked = True
+        p.txt_amnt.Text = lot(0)("prize_mny").ToString()
+        Assert.Equal("Success", Ui.Shown(Sub() p.btn_save.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(CDec(lot(0)("prize_mny")), CDec(Scalar("select sum(amount) from vw_trans where t_type=25 and dr_sub_code='" & w & "' and cr_code=10001001")))
+        Assert.Equal("10001001", p.txt_pay_acc.Text)
     End Sub
 End Class
