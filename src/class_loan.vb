@@ -485,7 +485,7 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
             Return 0
         End If
 
-        If Not Loan_repayment_schedule(Me.ent_id, dm_id, t1_id, loan_id, balance, emi, 0, todt, intrst, old_dm_id) Then
+        If Not Loan_repayment_schedule(Me.ent_id, dm_id, t1_id, loan_id, balance, emi, 0, todt, intrst, old_dm_id, Val(frm_existing_loan.txt_tid.Text)) Then
             oDb.transrollback()
             Return 0
         End If
@@ -499,7 +499,7 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
     Function Loan_repayment_schedule(ent_id As String, loan_dmid As Long, approve_id As Long,
                                      loan_id As Integer, amnt As Double, emi As Double,
                                      instalment As Integer, dt As Date, int_rate As Double,
-                                     Optional old_dm_id As Long = -1) As Boolean
+                                     Optional old_dm_id As Long = -1, Optional old_tid As Long = -1) As Boolean
 
         If amnt <= 0 Then
             MsgBox("No dues")
@@ -512,11 +512,8 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
         ' The schedule is dated by the loan's own date (it read frm_loan_topup.txt_dt).
         tr.t_date = dt
         tr.t_status = 11
-        If frm_existing_loan.txt_tid.Text <> "" Then
-            tr.old_tid = Val(frm_existing_loan.txt_tid.Text)
-        Else
-            tr.old_tid = -1
-        End If
+        ' The entry replaced is the caller's (an existing loan's edit), not whatever frm_existing_loan last held.
+        tr.old_tid = old_tid
         tr.description = "Loan repayment schedule creation"
         tr.Payee = frm_existing_loan.txt_borrowr.Text
 

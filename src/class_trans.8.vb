@@ -232,7 +232,9 @@ t inner join t_master m on t.t_id=m.t_id where t_status=11 and sub_id=" & loan_i
 t_master tm on tm.t_id=lr.t_id where t_status=11 and loan_id=" & loanid & " and bill_id>0"
 
         Dim due_dt_next_month As Date
-        due_dt_next_month = DateAdd(DateInterval.Month, 1, oDb.selectdata(strsql6)(0)("due_date"))
+        Dim last_due = oDb.selectdata(strsql6)(0)("due_date")
+        ' A loan with no billed instalment yet has its new schedule start from the top-up date.
+        due_dt_next_month = If(IsDBNull(last_due), paydt, DateAdd(DateInterval.Month, 1, last_due))
 
         Dim ln As New class_loan
         If ln.Loan_repayment_schedule(ent_id, loan_dmid, t_id, loanid, balance, ln_emi, insta_no, due_dt_next_month, intrst, old_dm_id) = False Then

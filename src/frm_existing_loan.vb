@@ -233,6 +233,8 @@ Public Class frm_existing_loan
             MsgBox("Then Numbers only")
             txt_loan_amnt.Text = ""
         End If
+        ' The insurance follows the loan amount (GetLoanInsurance had no caller).
+        txt_insurance.Text = GetLoanInsurance(Val(txt_loan_amnt.Text))
     End Sub
     ''' <summary>
     ''' Insurance is 0.7% of the loan amount plus 0.5, rounded to a whole number, then held between
@@ -468,7 +470,8 @@ Public Class frm_existing_loan
     End Sub
 
     Private Sub txt_empcode_Leave(sender As Object, e As EventArgs) Handles txt_empcode.Leave
-
+        ' Leaving the code fills in the borrower (nothing called FillEmployee).
+        FillEmployee()
     End Sub
 
     Private Sub txt_loan_no_TextChanged(sender As Object, e As EventArgs) Handles txt_loan_no.TextChanged

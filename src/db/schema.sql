@@ -79,7 +79,7 @@ create table loan_application (dm_id int, ent_id varchar(20), emp_code int, memb
   resolution_no varchar(50), loan_period int, approv_id int default 0, paid_id int default 0, action varchar(30) default '', status varchar(30));
 create table loan_salary_details (dm_id int, loan_id int, sl_no int, month int, salary numeric(18,2));
 create table loan_guarantor (dm_id int, loan_id int, sl_no int, gurantor nvarchar(150), guar_memb_no int);
-create table loan_payment (t_id int, loan_id int, emp_code int, pay_dt date, principal numeric(18,2), interest numeric(8,2), loan_emi numeric(18,2), is_live int, loan_acc int, interest_upto date);
+create table loan_payment (t_id int, loan_id int, emp_code int, pay_dt date, principal numeric(18,2), interest numeric(8,2), loan_emi numeric(18,2), is_live int default 1, loan_acc int, interest_upto date);
 create table loan_repayment_schedule (t_id int, loan_dmid int, approve_id int, loan_id int, ent_id varchar(20), due_date date,
   principal numeric(18,2), interest numeric(18,2), paid_amount numeric(18,2) default 0, bill_id int default 0, paid_id int default 0);
 create table loan_repayment_schedule_cancelled (t_id int, loan_dmid int, approve_id int, loan_id int, ent_id varchar(20), due_date date,

@@ -119,4 +119,61 @@ Public Class LoanTests
         Next
         Assert.Equal(0, f.grid_rec.Rows.Count)
     End Sub
+    <Fact>
+    Public Sub AnExistingLoanIsEnteredWithItsScheduleAndToppedUp()
+        Ui.OpenMenu("Loan types")
+        Dim s = Forms.frm_loansettup
+        s.txt_loan_type.Text = "Festival loan"
+        s.txt_max_installment.Text = "24"
+        s.txt_rate_intrst.Text = "12"
+        s.txt_penalty_intrst.Text = "1"
+        s.txt_emi_due_dt.Text = "10"
+        s.txt_loan_code.Text = "FSL"
+        Ui.Shown(Sub() s.btn_save.PerformClick())
+        MemberTests.Apply("Member before the system", "Jaya P", 1601, "161")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1601")
+        Ui.OpenMenu("Existing loan")
+        Dim f = Forms.frm_existing_loan
+        f.cmb_loantype.SelectedIndex = f.cmb_loantype.FindStringExact("Festival loan")
+        f.txt_empcode.Text = "1601"
+        Ui.Key(f, "txt_empcode_Leave", f.txt_empcode, EventArgs.Empty)
+        Assert.Equal("Jaya P", f.txt_borrowr.Text)
+        Assert.Equal({"Please enter the interest rate" & vbNewLine & "Please enter the balance amount" & vbNewLine & "Please enter the loan amount" & vbNewLine & "Please enter the emi" & vbNewLine},
+                     Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.txt_loan_no.Text = "7"
+        f.txt_loan_amnt.Text = "60000"
+        Ui.Key(f, "txt_loan_amnt_KeyUp", f.txt_loan_amnt, New KeyEventArgs(Keys.D0))
+        Assert.Equal("420", f.txt_insurance.Text)
+        f.txt_balance.Text = "40000"
+        f.txt_intrst_rt.Text = "12"
+        f.txt_emi.Text = "5000"
+        f.txt_period.Text = "12"
+        f.txt_dt.Value = #1/10/2025#
+        Ui.Answer = "Yes"
+        Assert.Equal("Success..", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+        Dim acc = Scalar("select acc_code from loan_application where ent_id='" & id & "'")
+        Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
+        ' eight instalments of 5,000 on the balance
+        Assert.Equal(8L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
+        Assert.Equal(40000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
+        ' the top-up finds the loan, adds 10,000 over ten instalments and rebuilds the schedule
+        Ui.OpenMenu("Loan top-up")
+        Dim t = Forms.frm_loan_topup
+        t.cmb_loantype.SelectedIndex = t.cmb_loantype.FindStringExact("Festival loan")
+        t.txt_empcode.Text = "1601"
+        Ui.Key(t, "txt_empcode_Leave", t.txt_empcode, EventArgs.Empty)
+        Assert.Equal("40000", t.txt_paid_amnt.Text)
+        Assert.Equal("20000", t.txt_availb_amnt.Text)
+        t.txt_loan_required.Text = "10000"
+        t.txt_intstal.Text = "10"
+        Ui.Key(t, "txt_intstal_KeyUp", t.txt_intstal, New KeyEventArgs(Keys.D0))
+        Assert.Equal("5000", t.txt_emi.Text)
+        t.rd_cash.Checked = True
+        Assert.Equal("Succes", Ui.Shown(Sub() t.btn_save.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(10000D, CDec(Scalar("select sum(amount) from vw_trans where t_type=49 and dr_code=" & acc & " and cr_code=10001001")))
+        Assert.Equal(50000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
+        ' the existing loan's opening entry stays live
+        Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
+    End Sub
 End Class
