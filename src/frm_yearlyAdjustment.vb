@@ -43,7 +43,7 @@ Public Class frm_yearlyAdjustment
         ' with the original code.
         Dim amt As Double = Val(txt_acc_code.Text) - 50000000
         Dim dt_table As DataTable = odo.GetUnpaidLoanInterest(dt, amt, CInt(txt_acc_code.Text))
-        Dim tot As Integer = 0
+        Dim tot As Double = 0
 
 
         For i = 0 To dt_table.Rows.Count - 1
@@ -71,7 +71,7 @@ Public Class frm_yearlyAdjustment
         Dim dt_table As DataTable
 
         dt_table = oDo.GetDataForOpeningEntry(dt, CInt(txt_acc_code.Text))
-        Dim tot As Integer = 0
+        Dim tot As Double = 0
         For i = 0 To dt_table.Rows.Count - 1
             Dim k As Integer = grid_item.Rows.Add
             grid_item.Rows(k).Cells("tid").Value = dt_table(i).Item("cl_id")
@@ -118,7 +118,8 @@ Public Class frm_yearlyAdjustment
         Dim oDo As New class_accounts
 
         oDo.t_date = cmb_dt.SelectedValue
-        oDo.t_type = 1002
+        ' The closing entry is a year closing (1001); 1002 marks the opening reversal.
+        oDo.t_type = 1001
         ' One transaction covers every row. A failing row rolls back all rows posted before it,
         ' and the grid is kept so the user can retry.
         oDb.transbegin()
