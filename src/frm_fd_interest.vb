@@ -110,8 +110,9 @@ Public Class frm_fd_interest
         trans_obj.old_tid = Val(old_tid)
         trans_obj.t_status = 11
         trans_obj.description = "RD Interest accrued but not due"
-        ' This loop has no oDb transaction. A save message, or a row whose dep_id is not above 0,
-        ' ends the loop without the success message.
+        ' All rows share one transaction, as for FD: a message or a row without a deposit id
+        ' rolls back every row saved before it.
+        oDb.transbegin()
         For i = 0 To grid_view.Rows.Count - 1
             trans_obj.entity_id = grid_view.Rows(i).Cells("ent_id").Value
             Dim amnt As Object = grid_view.Rows(i).Cells("intrst_amnt").Value
@@ -124,13 +125,17 @@ Public Class frm_fd_interest
                 trans_obj.arrayTransDetails.Rows.Add(a_code.RDInterest, trans_obj.entity_id, a_code.RDInteresPayable, trans_obj.entity_id, rd_id, amnt, 1)
                 Dim msg As String = trans_obj.SaveRDinterestPayabl(rd_id, dt_month, amnt)
                 If msg <> "" Then
+                    oDb.transrollback()
                     MsgBox(msg)
                     Exit Sub
                 End If
             Else
+                oDb.transrollback()
+                MsgBox("Something went wrong")
                 Exit Sub
             End If
         Next
+        oDb.transcommit()
         MsgBox("Success.")
     End Sub
     Private Sub SaveRBS()

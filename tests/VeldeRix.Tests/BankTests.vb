@@ -88,8 +88,12 @@ Public Class BankTests
         f.btn_list.PerformClick()
         Dim row = f.grid_bills.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("cr_sub_code").Value = payee)
         Assert.Equal(1200D, CDec(row.Cells("paying").Value))
+        ' only this payee's bill is paid now
+        For Each other As DataGridViewRow In f.grid_bills.Rows
+            If other.Cells("cr_sub_code").Value <> payee Then other.Cells("paying").Value = 0
+        Next
         Assert.Equal({"Paid."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
-        Assert.Equal(1200D, CDec(Scalar("select sum(amount) from statutary_payments")))
+        Assert.Equal(1200D, CDec(Scalar("select sum(sp.amount) from statutary_payments sp inner join t_details td on td.t_id=sp.bill_id where td.debit=0 and td.sub_code='" & payee & "'")))
         Assert.Equal(1200D, CDec(Scalar("select sum(amount) from vw_trans where t_type=71 and dr_code=44001001 and dr_sub_code='" & payee & "' and cr_code=10001001")))
         Assert.DoesNotContain(f.grid_bills.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("cr_sub_code").Value = payee)
     End Sub

@@ -149,4 +149,29 @@ Public Class DepositTests
         Assert.Equal(180D, CDec(Scalar("select interest_amt from rbs_interest ri inner join t_master t on t.t_id=ri.t_id where t_status=11 and ent_id='" & id & "'")))
         Assert.Equal(#3/31/2025#, Scalar("select interest_upto from rbs_interest ri inner join t_master t on t.t_id=ri.t_id where t_status=11 and ent_id='" & id & "'"))
     End Sub
+    <Fact>
+    Public Sub TheYearsRdInterestIsPostedForEachDeposit()
+        MemberTests.Apply("Member before the system", "Suma G", 605, "65")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=605")
+        Ui.OpenMenu("RD opening")
+        Dim r = Forms.frm_rd_receivable
+        r.txt_emp_code.Text = "605"
+        r.txt_dt.Value = #11/10/2026#
+        r.txt_mnth_amnt.Text = "1000"
+        r.txt_mnths.Text = "24"
+        r.txt_intrst.Text = "8"
+        Ui.Answer = "Yes"
+        Ui.Shown(Sub() r.btn_save.PerformClick())
+        Ui.Answer = "OK"
+        Ui.OpenMenu("Deposit interest")
+        Dim f = Forms.frm_fd_interest
+        f.txt_dt.SelectedValue = #3/31/2027#
+        f.rad_rd.Checked = True
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_id").Value = id)
+        Dim amt = CDec(row.Cells("intrst_amnt").Value)
+        Assert.True(amt > 0)
+        Assert.Equal("Success.", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+        Assert.Equal(amt, CDec(Scalar("select sum(amount) from vw_trans where t_type=67 and dr_code=80001002 and dr_sub_code='" & id & "'")))
+        Assert.Equal(#3/31/2027#, Scalar("select max(paid_upto) from rd_interest where ent_id='" & id & "'"))
+    End Sub
 End Class

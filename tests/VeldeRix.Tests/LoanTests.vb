@@ -123,18 +123,18 @@ Public Class LoanTests
     Public Sub AnExistingLoanIsEnteredWithItsScheduleAndToppedUp()
         Ui.OpenMenu("Loan types")
         Dim s = Forms.frm_loansettup
-        s.txt_loan_type.Text = "Festival loan"
+        s.txt_loan_type.Text = "Marriage loan"
         s.txt_max_installment.Text = "24"
         s.txt_rate_intrst.Text = "12"
         s.txt_penalty_intrst.Text = "1"
         s.txt_emi_due_dt.Text = "10"
-        s.txt_loan_code.Text = "FSL"
+        s.txt_loan_code.Text = "MRL"
         Ui.Shown(Sub() s.btn_save.PerformClick())
         MemberTests.Apply("Member before the system", "Jaya P", 1601, "161")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1601")
         Ui.OpenMenu("Existing loan")
         Dim f = Forms.frm_existing_loan
-        f.cmb_loantype.SelectedIndex = f.cmb_loantype.FindStringExact("Festival loan")
+        f.cmb_loantype.SelectedIndex = f.cmb_loantype.FindStringExact("Marriage loan")
         f.txt_empcode.Text = "1601"
         Ui.Key(f, "txt_empcode_Leave", f.txt_empcode, EventArgs.Empty)
         Assert.Equal("Jaya P", f.txt_borrowr.Text)
@@ -159,7 +159,7 @@ Public Class LoanTests
         ' the top-up finds the loan, adds 10,000 over ten instalments and rebuilds the schedule
         Ui.OpenMenu("Loan top-up")
         Dim t = Forms.frm_loan_topup
-        t.cmb_loantype.SelectedIndex = t.cmb_loantype.FindStringExact("Festival loan")
+        t.cmb_loantype.SelectedIndex = t.cmb_loantype.FindStringExact("Marriage loan")
         t.txt_empcode.Text = "1601"
         Ui.Key(t, "txt_empcode_Leave", t.txt_empcode, EventArgs.Empty)
         Assert.Equal("40000", t.txt_paid_amnt.Text)
