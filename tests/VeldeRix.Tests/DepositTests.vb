@@ -174,4 +174,41 @@ Public Class DepositTests
         Assert.Equal(amt, CDec(Scalar("select sum(amount) from vw_trans where t_type=67 and dr_code=80001002 and dr_sub_code='" & id & "'")))
         Assert.Equal(#3/31/2027#, Scalar("select max(paid_upto) from rd_interest where ent_id='" & id & "'"))
     End Sub
+    <Fact>
+    Public Sub RbsMembersJoinAndLeaveAndTheirInterestMovesIntoTheDeposit()
+        MemberTests.Apply("Member before the system", "Nisha A", 606, "66")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=606")
+        Ui.OpenMenu("RBS members")
+        Dim m = Forms.frm_rbs_members
+        For Each action In {"Add", "Remove"}
+            Dim row = m.grid_rbs_members.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_id").Value = id)
+            Assert.Equal(action, row.Cells("sel").Value)
+            m.grid_rbs_members.CurrentCell = row.Cells("sel")
+            Assert.Equal({"Success"}, Ui.Shown(Sub() Ui.Key(m, "grid_rbs_members_CellClick", m.grid_rbs_members, New DataGridViewCellEventArgs(row.Cells("sel").ColumnIndex, row.Index))))
+        Next
+        Assert.Equal("Removed", m.grid_rbs_members.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_id").Value = id).Cells("sel").Value)
+        Assert.True(Scalar("select remove_id from rbs_members where ent_id='" & id & "'") > 0)
+        ' an opening RBS deposit earns the year's interest, which the next year moves into the deposit
+        Ui.OpenMenu("RBS opening balances")
+        Dim s = Forms.frm_rbs_settup
+        s.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_id").Value = id).Cells("amnt").Value = 12000
+        Ui.Answer = "Yes"
+        Ui.Shown(Sub() s.Button3.PerformClick())
+        Ui.OpenMenu("Deposit interest")
+        Dim f = Forms.frm_fd_interest
+        f.txt_dt.SelectedValue = #3/31/2026#
+        f.rad_rbs.Checked = True
+        Dim amt = CDec(f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_id").Value = id).Cells("intrst_amnt").Value)
+        Assert.True(amt > 0)
+        Assert.Equal("Success.", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+        Ui.OpenMenu("RBS interest opening")
+        Dim o = Forms.frm_rbs_int_opening_entry
+        o.cmb_yr.SelectedValue = #4/1/2026#
+        o.Button1.PerformClick()
+        Assert.Equal(amt, CDec(o.grid_rbs.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_id").Value = id).Cells("amt").Value))
+        Assert.Equal("Success", Ui.Shown(Sub() o.Button2.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.True(Scalar("select transfered_id from rbs_interest where interest_upto='2026-03-31' and ent_id='" & id & "'") > 0)
+        Assert.Equal(amt, CDec(Scalar("select sum(amount) from vw_trans where t_type=1002 and dr_code=42001004 and cr_code=41001004 and cr_sub_code='" & id & "'")))
+    End Sub
 End Class
