@@ -211,4 +211,26 @@ Public Class DepositTests
         Assert.True(Scalar("select transfered_id from rbs_interest where interest_upto='2026-03-31' and ent_id='" & id & "'") > 0)
         Assert.Equal(amt, CDec(Scalar("select sum(amount) from vw_trans where t_type=1002 and dr_code=42001004 and cr_code=41001004 and cr_sub_code='" & id & "'")))
     End Sub
+    <Fact>
+    Public Sub AMembersOpeningSalesDueIsEnteredListedAndDeleted()
+        MemberTests.Apply("Member before the system", "Lissy J", 607, "67")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=607")
+        Ui.OpenMenu("Other dues opening")
+        Dim f = Forms.frm_other_duesOB
+        f.txt_emp_code.Text = "607"
+        Ui.Key(f, "txt_emp_code_Leave", f.txt_emp_code, EventArgs.Empty)
+        Assert.Equal("67", f.txt_memb_no.Text)
+        Assert.Equal({"Please enter the amount."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        f.txt_amnt.Text = "780.25"
+        Ui.Answer = "Yes"
+        Assert.Equal("Success.", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+        Assert.Equal(780.25D, CDec(Scalar("select sum(amount) from vw_trans where t_type=1000 and dr_code=21001000 and dr_sub_code='" & id & "'")))
+        Assert.Equal(#3/31/2025#, Scalar("select due_date from member_dues where ent_id='" & id & "'"))
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("memb_no").Value = 67)
+        f.grid_view.CurrentCell = row.Cells("btn_delete")
+        Assert.Equal("Deleted..", Ui.Shown(Sub() Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_delete").ColumnIndex, row.Index))).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from vw_trans where dr_code=21001000 and dr_sub_code='" & id & "'"))
+        Assert.DoesNotContain(f.grid_view.Rows.Cast(Of DataGridViewRow), Function(x) x.Cells("memb_no").Value = 67)
+    End Sub
 End Class
