@@ -57,6 +57,14 @@ Public Class DepositTests
         Ui.Answer = "OK"
         Assert.Equal(#11/30/2026#, Scalar("select paid_upto from rd_interest where ent_id='" & id & "'"))
         Assert.Equal(500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=10001001 and cr_code=41001002 and cr_sub_code='" & id & "'")))
+        ' the member's RD accounts are found by member number
+        Ui.OpenMenu("RD accounts")
+        Dim a = Forms.frm_rd_repay
+        a.txt_membno.Text = "63"
+        Ui.Key(a, "txt_membno_Leave", a.txt_membno, EventArgs.Empty)
+        Assert.Equal("Omana V", a.txt_ent_name.Text)
+        a.cmb_rd.SelectedIndex = 1
+        Assert.Equal(500D, CDec(a.grid_view.Rows(0).Cells("rd_amnt").Value))
     End Sub
     <Fact>
     Public Sub AnFdSlabIsSetAndAMembersFdOpenedAndWithdrawn()
