@@ -100,25 +100,31 @@ Partial Class frm_other_payments
         End If
         dt.Columns.Add("acc_code", GetType(Integer), "a_code")
         dt.Columns.Add("now_paying", GetType(Double))
+        ' A purchase return (t_type 53) is owed back by the payee, so it counts against the bills.
         For Each r As DataRow In dt.Rows
-            r("now_paying") = r("bill_amount") - r("paid_amnt")
+            r("now_paying") = (r("bill_amount") - r("paid_amnt")) * If(r("t_type") = 53, -1, 1)
         Next
         grid_view.DataSource = dt
     End Sub
 
-    ''' <summary>Pays the listed bills in cash: Dr each bill's account for the payee, Cr cash.</summary>
+    ''' <summary>Pays the listed bills in cash, less the returns: Dr each account's net for the payee, Cr cash.</summary>
     Private Sub btn_save_Click(sender As Object, e As EventArgs) Handles btn_save.Click
         Dim tr As New class_trans With {.t_type = 74, .t_date = txt_dt.Value, .description = "Other payment", .doc_type = "vr", .pay_mode = 1,
             .entity_id = cmb_payee.SelectedValue & "", .Payee = cmb_payee.Text}
         Dim tot As Double = 0
+        Dim net As New Dictionary(Of Integer, Double)
         For Each r As DataGridViewRow In grid_view.Rows
-            If Val(r.Cells("now_paying").Value) > 0 Then
-                tr.arrayTrans.Rows.Add(r.Cells("acc_code").Value, tr.entity_id, 0, 1, r.Cells("now_paying").Value, r.Index + 1)
-                tr.arrayTransDetails.Rows.Add(r.Cells("acc_code").Value, tr.entity_id, 10001001, 0, 0, r.Cells("now_paying").Value, r.Index + 1)
-                tot += r.Cells("now_paying").Value
+            Dim acc As Integer = r.Cells("acc_code").Value
+            net(acc) = If(net.ContainsKey(acc), net(acc), 0) + Val(r.Cells("now_paying").Value & "")
+        Next
+        For Each acc In net.Keys
+            If net(acc) > 0 Then
+                tr.arrayTrans.Rows.Add(acc, tr.entity_id, 0, 1, net(acc), tr.arrayTrans.Rows.Count + 1)
+                tr.arrayTransDetails.Rows.Add(acc, tr.entity_id, 10001001, 0, 0, net(acc), tr.arrayTransDetails.Rows.Count + 1)
+                tot += net(acc)
             End If
         Next
-        If tot = 0 Then
+        If tot <= 0 Then
             MsgBox("List a payee's bills first.", MsgBoxStyle.OkOnly, title)
             Exit Sub
         End If

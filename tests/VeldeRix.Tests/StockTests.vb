@@ -104,16 +104,35 @@ Public Class StockTests
         Ui.Answer = "OK"
         Assert.Equal(10D, CDec(Scalar("select sum(stock_in) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id where item_name='Coconut oil'")))
         Assert.Equal(1500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and cr_code=44001001 and cr_sub_code='" & supplier & "'")))
-        ' the supplier's bill is then paid in cash
+        ' four bottles go back on credit
+        Ui.OpenMenu("Purchase returns")
+        Dim r = Forms.frm_purchase_returs
+        r.cmb_supplier.SelectedValue = supplier
+        r.txt_dt.Value = Now.AddDays(-1)
+        r.btn_show.PerformClick()
+        r.grid_view.CurrentCell = r.grid_view.Rows(0).Cells("btn_slct")
+        Ui.Key(r, "grid_view_CellClick", r.grid_view, New DataGridViewCellEventArgs(r.grid_view.CurrentCell.ColumnIndex, 0))
+        r.grid_view2.CurrentCell = r.grid_view2.Rows(0).Cells("return_qty")
+        r.grid_view2.Rows(0).Cells("return_qty").Value = "4"
+        Ui.Key(r, "grid_view2_CellLeave", r.grid_view2, New DataGridViewCellEventArgs(r.grid_view2.CurrentCell.ColumnIndex, 0))
+        Assert.Equal("600", r.txt_tot.Text)
+        Assert.Equal({"Please select payament mode"}, Ui.Shown(Sub() r.Button1.PerformClick()))
+        r.rad_credit.Checked = True
+        Ui.Answer = "Yes"
+        Assert.Equal("Success.", Ui.Shown(Sub() r.Button1.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(6D, CDec(Scalar("select sum(stock_in)-sum(stock_out) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id where item_name='Coconut oil'")))
+        Assert.Equal(600D, CDec(Scalar("select sum(amount) from vw_trans where t_type=53 and dr_code=44001001 and dr_sub_code='" & supplier & "'")))
+        ' the supplier's bill, less the return, is then paid in cash
         Ui.OpenMenu("Other payments")
         Dim p = Forms.frm_other_payments
         Assert.Equal({"List a payee's bills first."}, Ui.Shown(Sub() p.btn_save.PerformClick()))
         p.cmb_payee.SelectedValue = supplier
         p.btn_list.PerformClick()
-        Assert.Equal(1500D, CDec(p.grid_view.Rows(0).Cells("now_paying").Value))
+        Assert.Equal(900D, p.grid_view.Rows.Cast(Of DataGridViewRow).Sum(Function(x) CDec(x.Cells("now_paying").Value)))
         Assert.Equal({"Paid."}, Ui.Shown(Sub() p.btn_save.PerformClick()))
-        Assert.Equal(1500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=44001001 and dr_sub_code='" & supplier & "' and cr_code=10001001")))
-        Assert.Equal(1500D, CDec(Scalar("select sum(amount) from repayment_trans")))
+        Assert.Equal(900D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=44001001 and dr_sub_code='" & supplier & "' and cr_code=10001001")))
+        Assert.Equal(2100D, CDec(Scalar("select sum(rt.amount) from repayment_trans rt inner join t_details td on td.t_id=rt.bill_id where td.a_code=44001001 and td.sub_code='" & supplier & "'")))
         Assert.Equal(0, p.grid_view.Rows.Count)
     End Sub
 
