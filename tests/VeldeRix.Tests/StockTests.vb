@@ -76,6 +76,22 @@ Public Class StockTests
         Assert.Equal(60D, CDec(Scalar("select amount from member_dues where acc_code=21001000 and ent_id='" & id & "'")))
         Assert.Equal(60D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=50001001 and cr_sub_code='" & id & "'")))
         Assert.Equal(0L, Scalar("select count(*) from sales_details where bill_id<100"))
+        ' the member's receipts of the month are found and a receipt's items ticked for return
+        Ui.OpenMenu("Sales returns")
+        Dim r = Forms.frm_sales_returns
+        r.txt_memb_code.Text = "81"
+        Assert.Equal({"Please select year" & vbCrLf & "Please select month"}, Ui.Shown(Sub() r.Button2.PerformClick()))
+        r.cmb_year.SelectedValue = CStr(Now.Year)
+        r.cmb_month.SelectedValue = Now.Month
+        r.Button2.PerformClick()
+        Assert.Equal("Indira K", r.lbl_name.Text)
+        r.grid_details.CurrentCell = r.grid_details.Rows(0).Cells("sel")
+        Ui.Key(r, "grid_details_CellClick", r.grid_details, New DataGridViewCellEventArgs(r.grid_details.CurrentCell.ColumnIndex, 0))
+        Dim p = Forms.frm_sales_return_popup
+        Assert.Equal("Notebook", p.grid_sold_items.Rows(0).Cells("item_name").Value)
+        p.grid_sold_items.CurrentCell = p.grid_sold_items.Rows(0).Cells("sel")
+        Ui.Key(p, "grid_sold_items_CellClick", p.grid_sold_items, New DataGridViewCellEventArgs(0, 0))
+        Assert.Equal("60", p.txt_tot.Text)
     End Sub
     <Fact>
     Public Sub ACreditPurchaseBringsStockInAndOwesTheSupplier()
