@@ -63,7 +63,7 @@ Partial Public Class frm_sales
 
     End Sub
 
-    Private Sub butn_delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub butn_delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butn_delete.Click
 
         Dim obj As New class_trans
 
@@ -111,7 +111,7 @@ Partial Public Class frm_sales
 
     End Sub
 
-    Private Sub txt_search_rpt_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txt_search_rpt_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt_search_rpt.KeyUp
 
         ' Allowed keys are top-row and keypad digits, Tab, Backspace, Delete, Left, Right and
         ' Enter. Any other key clears the whole field, not just the last character.
@@ -224,7 +224,7 @@ Partial Public Class frm_sales
 
     End Sub
 
-    Private Sub btn_dupe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_dupe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_dupe.Click
 
         ' A reprint needs a loaded receipt. It prints by bill_id and then resets the form.
         If txt_tid.Text = "" Then
@@ -243,7 +243,7 @@ Partial Public Class frm_sales
 
     End Sub
 
-    Private Sub bt_edit_Click(sender As Object, e As EventArgs)
+    Private Sub bt_edit_Click(sender As Object, e As EventArgs) Handles bt_edit.Click
 
         If txt_bill_id.Text = "" Then
             MsgBox("Nothing to Delete")
@@ -288,6 +288,8 @@ Partial Public Class frm_sales
                 ' The quantity is passed negated to put the returned units back on that stock
                 ' line, e.g. a sold qty of 3 is sent as -3.
                 rtnvalue = obj.UpdateStockOut(slt_stock_id, slt_itm, new_qty * -1)
+                ' The returned item leaves the receipt's lines too.
+                If rtnvalue Then rtnvalue = obj.DeleteFromSalesDetails(Val(txt_bill_id.Text), slt_itm, slno)
 
                 If rtnvalue = False Then
 
@@ -308,6 +310,12 @@ Partial Public Class frm_sales
         ' committed and no new sale entries are made.
         If allDeleted = True Then
 
+            ' Every item came back, so the sale itself is cancelled.
+            If Not obj.SalesDeletion(Val(txt_tid.Text)) Then
+                oDb.transrollback()
+                MsgBox("Error")
+                Exit Sub
+            End If
             oDb.transcommit()
 
             MsgBox("Deleted")
@@ -447,7 +455,7 @@ Partial Public Class frm_sales
 
     End Sub
 
-    Private Sub Button1_Click_2(sender As Object, e As EventArgs)
+    Private Sub Button1_Click_2(sender As Object, e As EventArgs) Handles Button1.Click
 
         Call Clear()
         txt_tid.Text = ""

@@ -201,12 +201,62 @@ Partial Public Class frm_sales
         Next
     End Sub
 
+    ''' <summary>The bill's total, less the items ticked for return.</summary>
     Private Sub AmntTotal()
         Dim sum As Double = 0
         For Each r As DataGridViewRow In grid_view.Rows
+            If r.Cells("chk").Value IsNot Nothing AndAlso CBool(r.Cells("chk").Value) Then Continue For
             sum += Val(r.Cells("amnt").Value)
         Next
         txt_rpt_tot.Text = sum
+    End Sub
+
+    ''' <summary>Finds a saved receipt by its number, to edit, return or reprint it instead of saving a new one.</summary>
+    Private Sub btn_search_Click(sender As Object, e As EventArgs) Handles btn_search.Click
+        txt_tid.Text = ""
+        FillRptDetails()
+        Dim found = txt_tid.Text <> ""
+        For Each b In {butn_delete, btn_edit, btn_clear}
+            b.Visible = found
+        Next
+        For Each b In {btn_save, btn_hide}
+            b.Visible = Not found
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' On a saved receipt a ticked item is one being returned, so the total leaves it out; on a
+    ''' pending bill "X" takes the item off the bill and back to stock.
+    ''' </summary>
+    Private Sub grid_view_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_view.CellClick
+        If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
+        Dim r = grid_view.Rows(e.RowIndex)
+        If grid_view.Columns(e.ColumnIndex).Name = "chk" Then
+            grid_view.EndEdit()
+            AmntTotal()
+        ElseIf grid_view.Columns(e.ColumnIndex).Name = "btn_dlt" And txt_tid.Text = "" Then
+            If New class_trans().DeleteSingleItem(Val(txt_bill_id.Text), r.Cells("stock_id").Value, r.Cells("itm_id").Value, r.Cells("qty").Value, r.Cells("sl_no").Value) Then
+                ListItems()
+                AmntTotal()
+            End If
+        End If
+    End Sub
+
+    ''' <summary>Reopens the pending bill clicked, with its member and items; "X" drops the bill and its items go back to stock.</summary>
+    Private Sub grid_view2_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_view2.CellClick
+        If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Exit Sub
+        Dim r = grid_view2.Rows(e.RowIndex)
+        If grid_view2.Columns(e.ColumnIndex).Name = "btn_delete" Then
+            If MsgBox("Delete this bill?", MsgBoxStyle.YesNo, title) = MsgBoxResult.Yes AndAlso New class_trans().DeleteTempBill(r.Cells("bill_id").Value) Then
+                fillGrid2()
+            End If
+            Exit Sub
+        End If
+        txt_bill_id.Text = r.Cells("bill_id").Value
+        txt_emp_code.Text = r.Cells("emp_code").Value
+        txt_emp_code_Leave(txt_emp_code, EventArgs.Empty)
+        ListItems()
+        AmntTotal()
     End Sub
 
     ''' <summary>The pending bills, with their customer.</summary>

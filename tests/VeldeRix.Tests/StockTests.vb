@@ -200,4 +200,72 @@ Public Class StockTests
         Assert.Equal(CStr(id), Forms.frm_bill_item.txt_item_code.Text)
         Assert.Equal("Rice 5kg", Forms.frm_bill_item.txt_itm_name.Text)
     End Sub
+    ''' <summary>Adds qty of item to the bill on the sales screen.</summary>
+    Private Shared Sub AddToBill(f As frm_sales, item As String, qty As String)
+        f.txt_itm_name.Text = item
+        Ui.Key(f, "txt_itm_name_KeyUp", f.txt_itm_name, New KeyEventArgs(Keys.Enter))
+        f.txt_qty.Text = qty
+        Ui.Key(f, "txt_rt_TextChanged", f.txt_qty, New KeyEventArgs(Keys.D0))
+        Ui.Key(f, "txt_qty_KeyPress", f.txt_qty, New KeyPressEventArgs(Chr(13)))
+    End Sub
+    Private Shared Function Stock(item As String) As Decimal
+        Return CDec(Scalar("select sum(stock_in)-sum(stock_out) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id where item_name='" & item & "'"))
+    End Function
+    <Fact>
+    Public Sub ASavedReceiptTakesBackSomeItemsAndThenAll()
+        For Each it In {("Ink pen", 10), ("Eraser", 5), ("Ruler", 8)}
+            NewItem("Writing", it.Item1)
+            OpeningStock("Writing", it.Item1, 20, it.Item2)
+        Next
+        MemberTests.Apply("Member before the system", "Ajith C", 803, "83")
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=803")
+        Ui.OpenMenu("Sales")
+        Dim f = Forms.frm_sales
+        f.txt_emp_code.Text = "803"
+        Ui.Key(f, "txt_emp_code_Leave", f.txt_emp_code, EventArgs.Empty)
+        AddToBill(f, "ink pen", "2")
+        AddToBill(f, "eraser", "4")
+        AddToBill(f, "ruler", "1")
+        ' the ruler comes off the pending bill and goes back to stock
+        Dim ruler = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("itm_name").Value = "Ruler")
+        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(f.grid_view.Columns("btn_dlt").Index, ruler.Index))
+        Assert.Equal(2, f.grid_view.Rows.Count)
+        Assert.Equal(20D, Stock("Ruler"))
+        ' the bill is parked, reopened from the pending list and saved in cash
+        f.txt_bill_id.Text = ""
+        f.grid_view.Rows.Clear()
+        Dim pending = f.grid_view2.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("emp_code").Value = 803)
+        Ui.Key(f, "grid_view2_CellClick", f.grid_view2, New DataGridViewCellEventArgs(0, pending.Index))
+        Assert.Equal("Ajith C", f.txt_emp_name.Text)
+        Assert.Equal("40", f.txt_rpt_tot.Text)
+        f.rd_cash.Checked = True
+        Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        ' the receipt is found by its number and printed again, then the erasers are returned, then the rest
+        Dim rpt = "select receipt_no from receipts r inner join t_master t on t.t_id=r.t_id inner join t_details d on d.t_id=t.t_id where t_status=11 and t_type=18 and d.sub_code='" & id & "'"
+        f.txt_search_rpt.Text = Scalar(rpt)
+        f.btn_search.PerformClick()
+        Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_dupe.PerformClick()))
+        For Each round In {1, 2}
+            f.txt_search_rpt.Text = Scalar(rpt)
+            f.btn_search.PerformClick()
+            Assert.True(f.butn_delete.Visible)
+            For Each row As DataGridViewRow In f.grid_view.Rows
+                If round = 2 Or row.Cells("itm_name").Value = "Eraser" Then
+                    row.Cells("chk").Value = True
+                    Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(f.grid_view.Columns("chk").Index, row.Index))
+                End If
+            Next
+            If round = 1 Then
+                Assert.Equal("20", f.txt_rpt_tot.Text)
+                Assert.Equal({"preview"}, Ui.Shown(Sub() f.bt_edit.PerformClick()))
+                Assert.Equal(20D, Stock("Eraser"))
+                Assert.Equal(20D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and cr_sub_code='" & id & "'")))
+                Assert.Equal(1L, Scalar("select count(*) from sales_details where ent_id='" & id & "'"))
+            Else
+                Assert.Equal({"Deleted"}, Ui.Shown(Sub() f.bt_edit.PerformClick()))
+                Assert.Equal(20D, Stock("Ink pen"))
+                Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=18 and cr_sub_code='" & id & "'"))
+            End If
+        Next
+    End Sub
 End Class
