@@ -178,7 +178,7 @@ Partial Public Class frm_sales
         End If
     End Sub
 
-    Private Sub txt_memb_code_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txt_memb_code_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_memb_code.Leave
         Dim obj As New class_entity
         If txt_memb_code.Text <> "" Then
             Dim dt As DataTable = obj.GetMembers(" and memb_no=" & Val(txt_memb_code.Text) & "")
@@ -436,7 +436,7 @@ Partial Public Class frm_sales
 
     End Sub
 
-    Private Sub txt_qty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_qty.KeyPress
+    Private Sub txt_qty_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_qty.KeyPress, txt_amnt.KeyPress
 
         If e.KeyChar = Chr(13) Then
 

@@ -221,8 +221,12 @@ Public Class StockTests
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=803")
         Ui.OpenMenu("Sales")
         Dim f = Forms.frm_sales
-        f.txt_emp_code.Text = "803"
-        Ui.Key(f, "txt_emp_code_Leave", f.txt_emp_code, EventArgs.Empty)
+        ' the member is found by member number
+        f.txt_memb_code.Text = "9083"
+        Assert.Equal({"Invalid member number"}, Ui.Shown(Sub() Ui.Key(f, "txt_memb_code_Leave", f.txt_memb_code, EventArgs.Empty)))
+        f.txt_memb_code.Text = "83"
+        Ui.Key(f, "txt_memb_code_Leave", f.txt_memb_code, EventArgs.Empty)
+        Assert.Equal("803", f.txt_emp_code.Text)
         AddToBill(f, "ink pen", "2")
         AddToBill(f, "eraser", "4")
         AddToBill(f, "ruler", "1")
