@@ -272,4 +272,45 @@ Public Class StockTests
             End If
         Next
     End Sub
+    <Fact>
+    Public Sub ACashPurchaseIsReopenedAndItsQuantityCorrected()
+        NewItem("Provisions", "Sugar 1kg")
+        Ui.OpenMenu("Suppliers")
+        Forms.frm_supplier.txt_name.Text = "Kochi Sugars"
+        Ui.Shown(Sub() Forms.frm_supplier.btn_save.PerformClick())
+        Dim supplier As String = Scalar("select supplier_id from suppliers s inner join entities e on e.ent_id=s.supplier_id where ent_name='Kochi Sugars'")
+        Ui.OpenMenu("Stock purchase")
+        Dim f = Forms.frm_item_puchase
+        f.cmb_supplier.SelectedValue = supplier
+        f.txt_invoice.Text = "INV-88"
+        For Each qty In {"5", "8"}
+            f.txt_item.Text = "Sugar 1kg"
+            Ui.Key(f, "txt_item_KeyUp", f.txt_item, New KeyEventArgs(Keys.Enter))
+            f.txt_batch.Text = "S1"
+            f.txt_qty.Text = qty
+            f.txt_rt.Text = "40"
+            f.txt_amnt.Text = CStr(Val(qty) * 40)
+            f.txt_mrp.Text = "45"
+            Ui.Key(f, "txt_amnt_KeyPress", f.txt_amnt, New KeyPressEventArgs(Chr(13)))
+            f.rd_cash.Checked = True
+            Ui.Answer = "Yes"
+            If qty = "5" Then
+                Ui.Shown(Sub() f.btn_save.PerformClick())
+                ' the purchase is listed and reopened; its line is dropped for the corrected one
+                f.Button1.PerformClick()
+                Dim row = f.grid_view1.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("grid_invoice").Value = "INV-88")
+                f.grid_view1.CurrentCell = row.Cells("btn_select")
+                Ui.Key(f, "grid_view1_CellClick", f.grid_view1, New DataGridViewCellEventArgs(row.Cells("btn_select").ColumnIndex, row.Index))
+                Assert.Equal(200D, CDec(f.txt_tot.Text))
+                f.grid_view.CurrentCell = f.grid_view.Rows(0).Cells("btn_dlt")
+                Ui.Shown(Sub() Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(f.grid_view.CurrentCell.ColumnIndex, 0)))
+                Assert.Equal(0, f.grid_view.Rows.Count)
+            Else
+                Assert.Equal("Success.", Ui.Shown(Sub() f.btn_edit.PerformClick()).Last())
+            End If
+            Ui.Answer = "OK"
+        Next
+        Assert.Equal(320D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and dr_sub_code='" & supplier & "' and cr_code=10001001")))
+        Assert.Equal(8D, CDec(Scalar("select sum(qty) from stock_trans_details sd inner join t_master t on t.t_id=sd.t_id inner join stock_items si on si.item_id=sd.item_id where t_status=11 and item_name='Sugar 1kg'")))
+    End Sub
 End Class
