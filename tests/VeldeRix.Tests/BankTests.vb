@@ -99,7 +99,7 @@ Public Class BankTests
     End Sub
     <Fact>
     Public Sub CashIsDrawnFromABankAndABankFdRenewedWithItsInterest()
-        Dim bank = NewBank("Federal Bank Irinjalakuda")
+        Dim bank = NewBank("Dhanlaxmi Bank Thrissur")
         Ui.OpenMenu("Bank remittance")
         Dim r = Forms.frm_bank_remit
         r.cbbank.SelectedValue = bank

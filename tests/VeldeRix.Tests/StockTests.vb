@@ -50,6 +50,14 @@ Public Class StockTests
             Ui.Answer = "OK"
         Next
         Assert.Equal(2000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and cr_code=10002001 and cr_sub_code='" & bank & "'")))
+        ' the second voucher is listed and deleted
+        f.btn_slct.PerformClick()
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) CDec(x.Cells("grid_amnt").Value) = 800 And x.Cells("grid_name").Value = "Thrissur Stores")
+        f.grid_view.CurrentCell = row.Cells("btn_delete")
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted..", Ui.Shown(Sub() Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_delete").ColumnIndex, row.Index))).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(1200D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and cr_code=10002001 and cr_sub_code='" & bank & "'")))
     End Sub
     <Fact>
     Public Sub ASaleOnCreditTakesStockAndBooksTheMembersDue()
