@@ -157,6 +157,17 @@ Public Class StockTests
         Assert.Equal({"Paid."}, Ui.Shown(Sub() p.btn_save.PerformClick()))
         Assert.Equal(900D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=44001001 and dr_sub_code='" & supplier & "' and cr_code=10001001")))
         Assert.Equal(2100D, CDec(Scalar("select sum(rt.amount) from repayment_trans rt inner join t_details td on td.t_id=rt.bill_id where td.a_code=44001001 and td.sub_code='" & supplier & "'")))
+        ' the return is listed and deleted: the bottles count again
+        Ui.OpenMenu("Purchase returns")
+        r = Forms.frm_purchase_returs
+        r.Button2.PerformClick()
+        Dim ret = r.grid_show.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("name_1").Value = "Malabar Oils")
+        r.grid_show.CurrentCell = ret.Cells("del")
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted", Ui.Shown(Sub() Ui.Key(r, "grid_show_CellClick", r.grid_show, New DataGridViewCellEventArgs(ret.Cells("del").ColumnIndex, ret.Index))).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=53 and dr_sub_code='" & supplier & "'"))
+        Assert.Equal(10D, Stock("Coconut oil"))
         Assert.Equal(0, p.grid_view.Rows.Count)
     End Sub
 
