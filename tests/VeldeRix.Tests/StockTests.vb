@@ -332,4 +332,19 @@ Public Class StockTests
         Assert.Equal(320D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and dr_sub_code='" & supplier & "' and cr_code=10001001")))
         Assert.Equal(8D, CDec(Scalar("select sum(qty) from stock_trans_details sd inner join t_master t on t.t_id=sd.t_id inner join stock_items si on si.item_id=sd.item_id where t_status=11 and item_name='Sugar 1kg'")))
     End Sub
+    <Fact>
+    Public Sub AnOpeningStockLineIsListedAndDeleted()
+        NewItem("Toys", "Ball")
+        OpeningStock("Toys", "Ball", 12, 30)
+        Assert.Equal(12D, Stock("Ball"))
+        Dim f = Forms.frm_Op_stocks1
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("grid_item").Value = "Ball")
+        Assert.Equal(360D, CDec(row.Cells("grid_amnt").Value))
+        f.grid_view.CurrentCell = row.Cells("btn_dlt")
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted...", Ui.Shown(Sub() Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_dlt").ColumnIndex, row.Index))).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from stock_trans_details sd inner join t_master t on t.t_id=sd.t_id inner join stock_items si on si.item_id=sd.item_id where t_status=11 and item_name='Ball'"))
+        Assert.DoesNotContain(f.grid_view.Rows.Cast(Of DataGridViewRow), Function(x) x.Cells("grid_item").Value = "Ball")
+    End Sub
 End Class
