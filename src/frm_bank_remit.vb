@@ -238,9 +238,10 @@ Public Class frm_bank_remit
         Dim fn As New class_trans
         Dim dt As DataTable = fn.GetRemitTransaction(gvremit.CurrentRow.Cells("tid").Value, " and debit=1")
         For i As Integer = 0 To dt.Rows.Count - 1
-            If Not IsDBNull(dt(i)("pay_mode")) Then
+            ' A cheque's receipt keeps its mode as pay_mod.
+            If Not IsDBNull(dt(i)("pay_mod")) Then
 
-                If dt(0)("pay_mode") = Module1.paymode.Cheque Then
+                If dt(0)("pay_mod") = Module1.paymode.Cheque Then
                     rbcheque.Checked = True
                 Else
                     rbcash.Checked = True
@@ -254,14 +255,15 @@ Public Class frm_bank_remit
                 cbbank.DataSource = oObjects
                 cbbank.DisplayMember = "Value"
                 cbbank.ValueMember = "Key"
-                If dt(0)("a_code") = "102001" Then
+                ' The account is read back by the codes the save writes (savings, bank FD, recurring).
+                If dt(0)("a_code") = "10002001" Then
                     rbsavings.Checked = True
-                ElseIf dt(0)("a_code") = "102002" Then
+                ElseIf dt(0)("a_code") = "10002003" Then
                     rbfixed.Checked = True
-                ElseIf dt(0)("a_code") = "102003" Then
+                ElseIf dt(0)("a_code") = "10002002" Then
                     rbrec.Checked = True
                 End If
-            ElseIf Not IsDBNull(dt(i)("pay_mode")) AndAlso dt(i)("pay_mode") = Module1.paymode.Cheque Then
+            ElseIf Not IsDBNull(dt(i)("pay_mod")) AndAlso dt(i)("pay_mod") = Module1.paymode.Cheque Then
                 Dim oAdded As New Dictionary(Of String, String)
                 oAdded.Add(dt(i)("rpt_id"), dt(i)("pay_ref"))
                 Dim oObjects = New BindingSource(oAdded, Nothing)

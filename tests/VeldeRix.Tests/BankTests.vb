@@ -39,6 +39,15 @@ Public Class BankTests
         Next
         Assert.Equal(19, Scalar("select t_type from vw_trans where description='Cash to savings' and dr_code=10002001 and cr_code=10001001"))
         Assert.Equal(121, Scalar("select t_type from vw_trans where description='Cash to recurring' and dr_code=10002002 and dr_sub_code='" & bank & "'"))
+        ' the recurring remittance is reloaded from the list as such, and deleted
+        Dim g = Forms.frm_bank_remit
+        Dim row = g.gvremit.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("type").Value = "REC" And x.Cells("bank").Value = "Canara Chalakudy")
+        g.gvremit.CurrentCell = row.Cells("amount")
+        Ui.Key(g, "gvremit_CellClick", g.gvremit, New DataGridViewCellEventArgs(row.Cells("amount").ColumnIndex, row.Index))
+        Assert.True(g.rbrec.Checked)
+        Assert.Equal("Cash to recurring", g.tbdescri.Text)
+        Assert.Equal({"Success...."}, Ui.Shown(Sub() g.btdelete.PerformClick()))
+        Assert.Equal(0L, Scalar("select count(*) from vw_trans where description='Cash to recurring'"))
     End Sub
     <Fact>
     Public Sub BankAccountsAreMadeAndListed()
