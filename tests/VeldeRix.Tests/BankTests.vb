@@ -23,6 +23,13 @@ Public Class BankTests
         Assert.StartsWith("G", id)
         Assert.Equal("ITO Thrissur", Scalar("select office_name from statutary_payee where ent_id='" & id & "'"))
         Assert.Equal(17, Scalar("select ent_type from entity_ent_type where ent_id='" & id & "'"))
+        ' a payee with no entries is deleted from the list
+        Dim row = f.grid_show.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_id").Value = id)
+        f.grid_show.CurrentCell = row.Cells("del")
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted", Ui.Shown(Sub() Ui.Key(f, "grid_show_CellClick", f.grid_show, New DataGridViewCellEventArgs(row.Cells("del").ColumnIndex, row.Index))).Last())
+        Ui.Answer = "OK"
+        Assert.DoesNotContain(f.grid_show.Rows.Cast(Of DataGridViewRow), Function(x) x.Cells("ent_id").Value = id)
     End Sub
     <Fact>
     Public Sub CashIsPaidIntoSavingsAndRecurringAccountsUnderTheirTypes()
@@ -105,6 +112,12 @@ Public Class BankTests
         Assert.Equal(1200D, CDec(Scalar("select sum(sp.amount) from statutary_payments sp inner join t_details td on td.t_id=sp.bill_id where td.debit=0 and td.sub_code='" & payee & "'")))
         Assert.Equal(1200D, CDec(Scalar("select sum(amount) from vw_trans where t_type=71 and dr_code=44001001 and dr_sub_code='" & payee & "' and cr_code=10001001")))
         Assert.DoesNotContain(f.grid_bills.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("cr_sub_code").Value = payee)
+        ' a payee with entries stays
+        Ui.OpenMenu("Statutory payees")
+        Dim p = Forms.statutary_payee
+        Dim prow = p.grid_show.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_id").Value = payee)
+        p.grid_show.CurrentCell = prow.Cells("del")
+        Assert.Equal({"Already in use cannot delete"}, Ui.Shown(Sub() Ui.Key(p, "grid_show_CellClick", p.grid_show, New DataGridViewCellEventArgs(prow.Cells("del").ColumnIndex, prow.Index))))
     End Sub
     <Fact>
     Public Sub CashIsDrawnFromABankAndABankFdRenewedWithItsInterest()
