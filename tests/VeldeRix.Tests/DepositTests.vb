@@ -159,7 +159,7 @@ Public Class DepositTests
     End Sub
     <Fact>
     Public Sub TheYearsRdInterestIsPostedForEachDeposit()
-        MemberTests.Apply("Member before the system", "Suma G", 605, "65")
+        MemberTests.Apply("Member before the system", "Sumi G", 605, "65")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=605")
         Ui.OpenMenu("RD opening")
         Dim r = Forms.frm_rd_receivable

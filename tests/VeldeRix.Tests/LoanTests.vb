@@ -175,6 +175,19 @@ Public Class LoanTests
         Assert.Equal(50000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
         ' the existing loan's opening entry stays live
         Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
+        ' excess interest of 150 is credited back to the loan
+        Ui.OpenMenu("Interest refund")
+        Dim r = Forms.frm_int_refund
+        r.cmb_loan.SelectedIndex = r.cmb_loan.FindStringExact("Marriage loan")
+        Assert.Equal({"Enter Member No."}, Ui.Shown(Sub() r.Button1.PerformClick()))
+        r.txt_mno.Text = "161"
+        r.Button1.PerformClick()
+        Assert.Equal(Scalar("select loan_id from loan_application where ent_id='" & id & "'").ToString(), r.txt_loan_id.Text)
+        r.txt_int.Text = "150"
+        Ui.Answer = "Yes"
+        Ui.Shown(Sub() r.Button2.PerformClick())
+        Ui.Answer = "OK"
+        Assert.Equal(150D, CDec(Scalar("select sum(amount) from vw_trans where t_type=52 and dr_code=" & acc + 50000000 & " and cr_code=" & acc & " and cr_sub_code='" & id & "'")))
     End Sub
     <Fact>
     Public Sub UncollectedLoanInterestIsClosedAtYearEndAndReversedInTheNext()

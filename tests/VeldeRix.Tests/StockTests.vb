@@ -254,14 +254,14 @@ Public Class StockTests
         Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(f.grid_view.Columns("btn_dlt").Index, ruler.Index))
         Assert.Equal(2, f.grid_view.Rows.Count)
         Assert.Equal(20D, Stock("Ruler"))
-        ' the bill is parked, reopened from the pending list and saved in cash
+        ' the bill is parked, reopened from the pending list and saved on credit
         f.txt_bill_id.Text = ""
         f.grid_view.Rows.Clear()
         Dim pending = f.grid_view2.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("emp_code").Value = 803)
         Ui.Key(f, "grid_view2_CellClick", f.grid_view2, New DataGridViewCellEventArgs(0, pending.Index))
         Assert.Equal("Ajith C", f.txt_emp_name.Text)
         Assert.Equal("40", f.txt_rpt_tot.Text)
-        f.rd_cash.Checked = True
+        f.rad_credit.Checked = True
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         ' the receipt is found by its number and printed again, then the erasers are returned, then the rest
         Dim rpt = "select receipt_no from receipts r inner join t_master t on t.t_id=r.t_id inner join t_details d on d.t_id=t.t_id where t_status=11 and t_type=18 and d.sub_code='" & id & "'"
