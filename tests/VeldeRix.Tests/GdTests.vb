@@ -126,4 +126,27 @@ Public Class GdTests
         Assert.Equal(CDec(lot(0)("prize_mny")), CDec(Scalar("select sum(amount) from vw_trans where t_type=25 and dr_sub_code='" & w & "' and cr_code=10001001")))
         Assert.Equal("10001001", p.txt_pay_acc.Text)
     End Sub
+    <Fact>
+    Public Sub TheOldSchemesOpeningBalancesAreEntered()
+        ' the screen keeps the opening balances of scheme 3, so there are three schemes
+        For Each k In {1, 2, 3}
+            If CLng(Scalar("select count(*) from chitt_setup where chit_id=3")) = 0 Then NewScheme("GDO" & k & " 2025")
+        Next
+        Dim scheme As String = Scalar("select chit_name from chitt_setup where chit_id=3")
+        Dim id = Admit(scheme, "Gracy M", 1321)
+        Ui.OpenMenu("GD opening")
+        Dim f = Forms.frm_Op_gd
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_id").Value = id)
+        f.txt_due.Text = "5000"
+        For Each r As DataGridViewRow In f.grid_view.Rows
+            r.Cells("amnt_receiv").Value = ""
+        Next
+        row.Cells("amnt_receiv").Value = "20000"
+        row.Cells("amnt_paid").Value = "0"
+        Ui.Answer = "Yes"
+        Assert.Equal("success", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(20000D, CDec(Scalar("select sum(amount) from vw_trans where t_type=1000 and cr_code=31000006 and cr_sub_code='" & id & "'")))
+        Assert.Equal(5000D, CDec(Scalar("select amount from member_dues where acc_code=31000006 and ent_id='" & id & "'")))
+    End Sub
 End Class
