@@ -44,4 +44,28 @@ Public Class BookTests
         Dim row = New class_report().GetConsolidatedStockTrans(#5/1/2025#, Now).Rows.Cast(Of DataRow).Single(Function(r) r("item_name") = "Bath soap")
         Assert.Equal(40D, CDec(row("opening")))
     End Sub
+    <Fact>
+    Public Sub TheOtherBooksAndTheStockRegisterPreview()
+        StockTests.NewItem("Utensils", "Steel tumbler")
+        StockTests.OpeningStock("Utensils", "Steel tumbler", 24, 55)
+        Ui.OpenMenu("Day books")
+        Dim f = Forms.report_daybooks
+        For Each book In {f.btn_sales, f.btn_cheque, f.Button5, f.Button6}
+            book.PerformClick()
+            f.dt_from.Value = #4/1/2025#
+            f.dt_to.Value = Now
+            ' each book's query runs: its preview, or its word that the period is empty
+            Assert.Contains(Ui.Shown(Sub() f.btn_cash.PerformClick()).Single(), {"preview", "No Data..."})
+        Next
+        f.Button4.PerformClick()
+        f.cmb_pnl.SelectedIndex = f.cmb_pnl.FindStringExact("Steel tumbler")
+        f.pnl_dt_from.Value = #4/1/2025#
+        f.pnl_dt_to.Value = Now
+        Dim pages = 0
+        Dim counter As System.Drawing.Printing.PrintPageEventHandler = Sub(s, e) pages += 1
+        AddHandler f.PrintDocument1.PrintPage, counter
+        Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_show.PerformClick()))
+        RemoveHandler f.PrintDocument1.PrintPage, counter
+        Assert.True(pages >= 1)
+    End Sub
 End Class
