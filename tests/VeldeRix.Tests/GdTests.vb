@@ -125,6 +125,25 @@ Public Class GdTests
         Ui.Answer = "OK"
         Assert.Equal(CDec(lot(0)("prize_mny")), CDec(Scalar("select sum(amount) from vw_trans where t_type=25 and dr_sub_code='" & w & "' and cr_code=10001001")))
         Assert.Equal("10001001", p.txt_pay_acc.Text)
+        ' then undone in turn: the payment reversed, the approval cancelled, the winner deleted
+        Ui.Answer = "Yes"
+        p.cmb_chit2.SelectedIndex = p.cmb_chit2.FindStringExact("Pooja 2027")
+        p.grid_view.CurrentCell = p.grid_view.Rows(0).Cells("btn_delete")
+        Assert.Equal("Deleted.", Ui.Shown(Sub() Ui.Key(p, "grid_view_CellContentClick", p.grid_view, New DataGridViewCellEventArgs(p.grid_view.CurrentCell.ColumnIndex, 0))).Last())
+        Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=25 and dr_sub_code='" & w & "'"))
+        Ui.OpenMenu("GD approval")
+        a = Forms.frm_gd_approv
+        a.cmb_chit2.SelectedIndex = a.cmb_chit2.FindStringExact("Pooja 2027")
+        a.grid_view.CurrentCell = a.grid_view.Rows(0).Cells("btn_delete")
+        Assert.Equal("Deleted.", Ui.Shown(Sub() Ui.Key(a, "grid_view_CellContentClick", a.grid_view, New DataGridViewCellEventArgs(a.grid_view.CurrentCell.ColumnIndex, 0))).Last())
+        Assert.Equal(0, Scalar("select approv_id from lot_draw_deatils ld inner join dm on dm.dm_id=ld.dm_id where dm_status=11 and ent_id='" & w & "'"))
+        Ui.OpenMenu("Lot winner")
+        l = Forms.frm_lot_winner
+        l.cmb_chit2.SelectedIndex = l.cmb_chit2.FindStringExact("Pooja 2027")
+        l.grid_view.CurrentCell = l.grid_view.Rows(0).Cells("btn_delete")
+        Assert.Equal("Deleted...", Ui.Shown(Sub() Ui.Key(l, "grid_view_CellClick", l.grid_view, New DataGridViewCellEventArgs(l.grid_view.CurrentCell.ColumnIndex, 0))).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from lot_draw_deatils ld inner join dm on dm.dm_id=ld.dm_id where dm_status=11 and ent_id='" & w & "'"))
     End Sub
     <Fact>
     Public Sub TheOldSchemesOpeningBalancesAreEntered()
