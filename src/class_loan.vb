@@ -478,8 +478,9 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
             End If
         End If
 
-        Dim sqlscheduule3 As String = "insert into loan_payment(t_id,loan_id,emp_code,pay_dt,principal,interest,loan_emi)" &
-            "values(" & t1_id & ",'" & loan_id & "'," & emp_code & ",'" & Format(frmdt, "yyyy-MM-dd") & "','" & balance & "','" & intrst & "'," & emi & ")"
+        ' The payment row names the loan's account (loan_acc), by which the interest refund finds the loan.
+        Dim sqlscheduule3 As String = "insert into loan_payment(t_id,loan_id,emp_code,pay_dt,principal,interest,loan_emi,loan_acc)" &
+            "values(" & t1_id & ",'" & loan_id & "'," & emp_code & ",'" & Format(frmdt, "yyyy-MM-dd") & "','" & balance & "','" & intrst & "'," & emi & "," & Val(acc_code) & ")"
         If oDb.execqry(sqlscheduule3) < 0 Then
             oDb.transrollback()
             Return 0

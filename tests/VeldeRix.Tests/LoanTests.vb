@@ -175,13 +175,23 @@ Public Class LoanTests
         Assert.Equal(50000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
         ' the existing loan's opening entry stays live
         Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
+        ' the top-up is listed and deleted: the earlier schedule comes back
+        t.dt_from.Value = Now.AddDays(-1)
+        t.Button1.PerformClick()
+        Dim topup = t.grid_loan.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_name").Value = "Jaya P")
+        t.grid_loan.CurrentCell = topup.Cells("del")
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted", Ui.Shown(Sub() Ui.Key(t, "grid_loan_CellClick", t.grid_loan, New DataGridViewCellEventArgs(topup.Cells("del").ColumnIndex, topup.Index))).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=49 and dr_sub_code='" & id & "'"))
+        Assert.Equal(40000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
         ' excess interest of 150 is credited back to the loan
         Ui.OpenMenu("Interest refund")
         Dim r = Forms.frm_int_refund
         r.cmb_loan.SelectedIndex = r.cmb_loan.FindStringExact("Marriage loan")
         Assert.Equal({"Enter Member No."}, Ui.Shown(Sub() r.Button1.PerformClick()))
         r.txt_mno.Text = "161"
-        r.Button1.PerformClick()
+        Assert.Empty(Ui.Shown(Sub() r.Button1.PerformClick()))
         Assert.Equal(Scalar("select loan_id from loan_application where ent_id='" & id & "'").ToString(), r.txt_loan_id.Text)
         r.txt_int.Text = "150"
         Ui.Answer = "Yes"
