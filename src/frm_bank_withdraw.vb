@@ -204,7 +204,7 @@ Partial Class frm_bank_withdraw
         '
         Me.lbl_7.Location = New System.Drawing.Point(520, 15)
         Me.lbl_7.Name = "lbl_7"
-        Me.lbl_7.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_7.Size = New System.Drawing.Size(75, 20)
         Me.lbl_7.Text = "Bank"
         '
         'cmb_bank
@@ -219,7 +219,7 @@ Partial Class frm_bank_withdraw
         '
         Me.lbl_8.Location = New System.Drawing.Point(520, 43)
         Me.lbl_8.Name = "lbl_8"
-        Me.lbl_8.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_8.Size = New System.Drawing.Size(75, 20)
         Me.lbl_8.Text = "Amount"
         '
         'txt_amnt
@@ -233,7 +233,7 @@ Partial Class frm_bank_withdraw
         '
         Me.lbl_9.Location = New System.Drawing.Point(520, 71)
         Me.lbl_9.Name = "lbl_9"
-        Me.lbl_9.Size = New System.Drawing.Size(130, 20)
+        Me.lbl_9.Size = New System.Drawing.Size(75, 20)
         Me.lbl_9.Text = "Cheque no"
         '
         'txt_chq

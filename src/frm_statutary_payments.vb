@@ -101,11 +101,15 @@ Partial Class frm_statutary_payments
                 tot += r.Cells("paying").Value
             End If
         Next
+        If tot = 0 Then
+            MsgBox("List the bills to pay first.", MsgBoxStyle.OkOnly, title)
+            Exit Sub
+        End If
         tr.arrayTrans.Rows.Add(10001001, 0, 0, 0, tot, grid_bills.Rows.Count + 1)
         If tr.SaveStatutaryPayment() Then
             MsgBox("Paid.", MsgBoxStyle.OkOnly, title)
             btn_list.PerformClick()
-        ElseIf grid_bills.Rows.Count > 0 Then
+        Else
             MsgBox("Payment failed.", MsgBoxStyle.OkOnly, title)
         End If
     End Sub
