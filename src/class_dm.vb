@@ -103,6 +103,8 @@ Public Class class_dm
         Return True
     End Function
     Function DeleteLotEntry(ByVal dmid As Long, ByVal ent_id As String, ByVal chit_id As Integer, ByVal chit_member_no As Integer) As Boolean
+        ' The deletion is one transaction, which the rollbacks and the commit below close.
+        oDb.transbegin()
         Dim qry = "select approv_id from lot_draw_deatils where dm_id=" & dmid
         Dim tbl = oDb.selectdata(qry)
         If Not IsDBNull(tbl(0)("approv_id")) Then
@@ -388,7 +390,8 @@ Public Class class_dm
     End Function
     Function GetChitDrawMembersApplied(ByVal chit_id As Integer, Optional ByVal con As String = "", Optional ByVal con2 As String = "") As DataTable
         'ORIGINAL DONE NOT TO DISPLAYED THOSE WHO ARE LOTED.
-        Dim qry = "select cd.dm_id ,cd.ent_id,memb_no,status,chit_id,ent_name,emp_code,chit_member_no from chit_draw_members cd inner join memb_profile
+        ' The draw member's own status (memb_profile has one too).
+        Dim qry = "select cd.dm_id ,cd.ent_id,memb_no,cd.status,chit_id,ent_name,emp_code,chit_member_no from chit_draw_members cd inner join memb_profile
                mp on mp.memb_id =cd.ent_id  inner join  vw_entities v  on v.ent_id=cd.ent_id  inner join dm on dm.dm_id=cd.dm_id where dm_status=11  and cd.ent_id  
                 not in(select ent_id from lot_draw_deatils  ld inner join dm on dm.dm_id=ld.dm_id
          where dm_status = 11 And chit_id = " & chit_id & ")  And cd.chit_id=" & chit_id & con

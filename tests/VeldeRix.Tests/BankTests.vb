@@ -75,6 +75,15 @@ Public Class BankTests
         f.txt_acc_no.Text = "7654321"
         Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
         Assert.Equal("7654321", Scalar("select acc_no from bank b inner join dm on dm.dm_id=b.dm_id where dm_status=11 and bnk_id='" & id & "'"))
+        ' and deleted
+        row = f.grid_view.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("grid_dmid").Value IsNot Nothing AndAlso
+            Scalar("select bnk_id from bank where dm_id=" & r.Cells("grid_dmid").Value) = id)
+        f.grid_view.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) "" & c.Value = "Select")
+        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(f.grid_view.CurrentCell.ColumnIndex, row.Index))
+        Ui.Answer = "Yes"
+        Assert.Equal("Success...", Ui.Shown(Sub() f.btn_delete.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from bank b inner join dm on dm.dm_id=b.dm_id where dm_status=11 and bnk_id='" & id & "'"))
     End Sub
     <Fact>
     Public Sub AStatutoryBillFromAJournalIsPaid()

@@ -47,6 +47,14 @@ Public Class GdTests
         Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         Assert.Equal(1L, Scalar("select count(*) from chit_draw_members where ent_id='" & p & "'"))
         Assert.Equal(1L, Scalar("select count(*) from chit_draw_members where ent_id='" & r2 & "'"))
+        ' a draw member removed from the list can be ticked again
+        f.cmb_chit2.SelectedIndex = f.cmb_chit2.FindStringExact("Vishu 2027")
+        Dim drawn = f.grid_view2.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("btn_delete").Value = "X")
+        f.grid_view2.CurrentCell = drawn.Cells("btn_delete")
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted...", Ui.Shown(Sub() Ui.Key(f, "grid_view2_CellClick", f.grid_view2, New DataGridViewCellEventArgs(drawn.Cells("btn_delete").ColumnIndex, drawn.Index))).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(1, f.grid_view.Rows.Count)
     End Sub
     <Fact>
     Public Sub ASchemeIsMadeEditedWithoutNewAccountsAndAMemberAdmitted()
@@ -79,6 +87,17 @@ Public Class GdTests
         a.txt_entid.Text = id
         Assert.Equal({"Success"}, Ui.Shown(Sub() a.btn_save.PerformClick()))
         Assert.Equal(1L, Scalar("select count(*) from chit_members where memb_id='" & id & "'"))
+        ' a scheme is deleted from the list
+        NewScheme("Xmas 2026")
+        Ui.OpenMenu("GD schemes")
+        f = Forms.frm_gd_setup
+        row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("chit_name").Value = "Xmas 2026")
+        f.grid_view.CurrentCell = row.Cells("btn_slct")
+        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_slct").ColumnIndex, row.Index))
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted.", Ui.Shown(Sub() f.btn_delete.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from chitt_setup cs inner join dm on dm.dm_id=cs.dm_id where dm_status=11 and chit_name='Xmas 2026'"))
     End Sub
     <Fact>
     Public Sub ADrawWinnerIsRecordedApprovedAndPaid()

@@ -88,6 +88,14 @@ Public Class LoanTests
         Assert.Equal(10.5D, CDec(ls(0)("rate_intrest_annum")))
         Assert.Equal(2.5D, CDec(ls(0)("penalty_intrst")))
         Assert.Equal(1L, Scalar("select count(*) from coa where acc_code=" & ls(0)("acc_code")))
+        ' the type is chosen in the list and deleted
+        Dim row = f.datagrid_loan.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells.Cast(Of DataGridViewCell).Any(Function(c) "" & c.Value = "Festival loan"))
+        f.datagrid_loan.CurrentCell = row.Cells.Cast(Of DataGridViewCell).First(Function(c) "" & c.Value = "Select")
+        Ui.Key(f, "datagrid_loan_CellClick", f.datagrid_loan, New DataGridViewCellEventArgs(f.datagrid_loan.CurrentCell.ColumnIndex, row.Index))
+        Ui.Answer = "Yes"
+        Assert.Equal("Deleted.", Ui.Shown(Sub() f.btn_delete.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from loan_setup ls inner join dm on dm.dm_id=ls.dm_id where dm_status=11 and loan_type='Festival loan'"))
     End Sub
     <Fact>
     Public Sub SalaryRecoveredBeyondTheDuesIsRefundedToEachMember()
@@ -198,6 +206,20 @@ Public Class LoanTests
         Ui.Shown(Sub() r.Button2.PerformClick())
         Ui.Answer = "OK"
         Assert.Equal(150D, CDec(Scalar("select sum(amount) from vw_trans where t_type=52 and dr_code=" & acc + 50000000 & " and cr_code=" & acc & " and cr_sub_code='" & id & "'")))
+        ' the loan is chosen on its screen and its EMI corrected: the schedule follows
+        Ui.OpenMenu("Existing loan")
+        f = Forms.frm_existing_loan
+        f.cmb_loantype.SelectedIndex = f.cmb_loantype.FindStringExact("Marriage loan")
+        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("borrower").Value = "Jaya P")
+        f.grid_view.CurrentCell = row.Cells("btn_select")
+        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_select").ColumnIndex, row.Index))
+        Assert.Equal("Jaya P", f.txt_borrowr.Text)
+        f.txt_emi.Text = "8000"
+        Ui.Answer = "Yes"
+        Assert.Equal("Success..", Ui.Shown(Sub() f.btn_edit.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(5L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
+        Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
     End Sub
     <Fact>
     Public Sub UncollectedLoanInterestIsClosedAtYearEndAndReversedInTheNext()
