@@ -166,6 +166,16 @@ Public Class BankTests
         ' the money passes through the FD's own bank, which ends where it was
         Assert.Equal(0D, CDec(Scalar("select coalesce(sum(amount),0) from vw_trans where t_type in (120,122) and (dr_code=10002001 or cr_code=10002001) and (dr_sub_code='0' or cr_sub_code='0')")))
         Assert.Equal({"Choose an FD."}, Ui.Shown(Sub() f.btn_renew.PerformClick()))
+        ' the renewed FD is then withdrawn in cash with no more interest
+        Dim renewed = f.grid_fd.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("bank_id").Value = bank)
+        Ui.Key(f, "grid_fd_CellClick", f.grid_fd, New DataGridViewCellEventArgs(0, renewed.Index))
+        f.txt_int.Text = "0"
+        f.btn_withdraw_fd.PerformClick()
+        n = Forms.frm_fd_renew
+        Assert.True(n.rd_cash.Checked)
+        Assert.Equal({"Success...."}, Ui.Shown(Sub() n.btn_save.PerformClick()))
+        Assert.Equal(107000D, CDec(Scalar("select sum(amount) from vw_trans where t_type=122 and dr_code=10001001 and cr_sub_code='" & bank & "'")))
+        Assert.Equal(0, f.grid_fd.Rows.Cast(Of DataGridViewRow).Count(Function(x) x.Cells("bank_id").Value = bank))
     End Sub
     <Fact>
     Public Sub AReceiptIsDeletedWithItsReason()
