@@ -158,7 +158,9 @@ Public Module Module1
         Dim dt As New DataTable
         ' The text has its own column, so that the placeholder's value stays 0 when both are one.
         Dim text = displayMember & "_text"
-        dt.Columns.Add(valueMember, tbl.Columns(valueMember).DataType)
+        ' Values are kept as text, which the callers match against (frm_employee, frm_existing_loan);
+        ' the finance-year dates stay in their Object column.
+        dt.Columns.Add(valueMember, If(tbl.Columns(valueMember).DataType Is GetType(Object), GetType(Object), GetType(String)))
         dt.Columns.Add(text, GetType(String))
         dt.Rows.Add(dt.NewRow())
         dt(0)(valueMember) = 0

@@ -96,11 +96,11 @@ Public Class BankTests
         Ui.OpenMenu("Journal and opening balances")
         Dim j = Forms.Ob_setup_others
         j.txt_descri.Text = "Professional tax due"
-        j.cmb_acc.SelectedValue = 80002001
+        j.cmb_acc.SelectedValue = "80002001"
         j.txt_amt.Text = "1200"
         j.rad_debit.Checked = True
         j.btn_add.PerformClick()
-        j.cmb_acc.SelectedValue = 44001001
+        j.cmb_acc.SelectedValue = "44001001"
         j.cmb_payee.SelectedValue = payee
         j.txt_sub_id.Text = "5"
         j.rad_credit.Checked = True
@@ -199,7 +199,7 @@ Public Class BankTests
         j.dt1.Value = #6/15/2025#
         j.txt_descri.Text = "Building repairs"
         For Each line In {(80002001, True), (10001001, False)}
-            j.cmb_acc.SelectedValue = line.Item1
+            j.cmb_acc.SelectedValue = CStr(line.Item1)
             j.txt_amt.Text = "900000"
             If line.Item2 Then j.rad_debit.Checked = True Else j.rad_credit.Checked = True
             j.btn_add.PerformClick()

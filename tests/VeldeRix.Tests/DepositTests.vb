@@ -7,7 +7,7 @@ Public Class DepositTests
         f.dt1.Value = #6/15/2026#
         f.txt_descri.Text = "Expense adjusted"
         For Each line In {(80002001, "250.75", True), (10001001, "250.75", False)}
-            f.cmb_acc.SelectedValue = line.Item1
+            f.cmb_acc.SelectedValue = CStr(line.Item1)
             f.txt_amt.Text = line.Item2
             If line.Item3 Then f.rad_debit.Checked = True Else f.rad_credit.Checked = True
             f.btn_add.PerformClick()

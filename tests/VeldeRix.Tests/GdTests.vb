@@ -119,7 +119,7 @@ Public Class GdTests
         l.cmb_winner.SelectedIndex = l.cmb_winner.FindString(Scalar("select chit_member_no from chit_draw_members where ent_id='" & w & "'") & " - ")
         Assert.Equal(w, l.txt_ent_id.Text)
         Assert.Equal(Scalar("select chit_memb_id from chit_members where memb_id='" & w & "'").ToString(), l.txt_chit_memb_id.Text)
-        l.cmb_month.SelectedValue = 12
+        l.cmb_month.SelectedValue = "12"
         l.cmb_year.SelectedIndex = 1
         Assert.Equal("Success", Ui.Shown(Sub() l.btn_save.PerformClick()).First())
         Assert.Equal(2, l.cmb_winner.Items.Count)

@@ -220,6 +220,14 @@ Public Class LoanTests
         Ui.Answer = "OK"
         Assert.Equal(5L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
         Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
+        ' the edited loan, listed afresh, is deleted with its opening entry
+        row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("borrower").Value = "Jaya P")
+        f.grid_view.CurrentCell = row.Cells("btn_select")
+        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_select").ColumnIndex, row.Index))
+        Ui.Answer = "Yes"
+        Assert.Equal("Success...", Ui.Shown(Sub() f.btn_delete.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(0L, Scalar("select count(*) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003"))
     End Sub
     <Fact>
     Public Sub UncollectedLoanInterestIsClosedAtYearEndAndReversedInTheNext()
@@ -236,7 +244,7 @@ Public Class LoanTests
         Ui.OpenMenu("Loan interest closing")
         Dim f = Forms.frm_yearlyAdjustment
         f.cmb_dt.SelectedValue = #3/31/2026#
-        f.cmb_acc.SelectedValue = 61001005
+        f.cmb_acc.SelectedValue = "61001005"
         Assert.Equal(1, f.grid_item.Rows.Count)
         Assert.Equal("250.5", f.txt_tot.Text)
         Assert.Equal("Success", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
@@ -245,7 +253,7 @@ Public Class LoanTests
         Ui.OpenMenu("Loan interest opening")
         Dim o = Forms.frm_yearlyAdjustment
         o.cmb_dt.SelectedValue = #4/1/2026#
-        o.cmb_acc.SelectedValue = 21001005
+        o.cmb_acc.SelectedValue = "21001005"
         Assert.Equal(1, o.grid_item.Rows.Count)
         Assert.Equal("Success", Ui.Shown(Sub() o.btn_save.PerformClick()).Last())
         Ui.Answer = "OK"

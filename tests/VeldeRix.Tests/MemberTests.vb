@@ -134,8 +134,8 @@ Public Class MemberTests
         f.txt_emp_code.Text = "9001"
         f.txt_emp_name.Text = "Kavya L"
         Assert.Equal({"Please select the designation." & vbNewLine}, Ui.Shown(Sub() f.btn_save.PerformClick()))
-        f.cmb_desig.SelectedValue = 3
-        f.cmb_office.SelectedValue = 1
+        f.cmb_desig.SelectedValue = "3"
+        f.cmb_office.SelectedValue = "1"
         f.txt_resl_no.Text = "E-9"
         Assert.Equal({"Success"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         Assert.Equal("E-9", Scalar("select resl_no from employees where emp_code=9001"))
@@ -149,7 +149,7 @@ Public Class MemberTests
         Ui.OpenMenu("Office mapping")
         Dim f = Forms.office_mapping
         Assert.Equal({"Please select office"}, Ui.Shown(Sub() f.Button1.PerformClick()))
-        f.cmb_office.SelectedValue = 1
+        f.cmb_office.SelectedValue = "1"
         f.cmb_memb.SelectedValue = id
         Assert.Equal({"Success"}, Ui.Shown(Sub() f.Button1.PerformClick()))
         Assert.Equal(1, Scalar("select office_id from member_office mo inner join dm on dm.dm_id=mo.dm_id where dm_status=11 and ent_id='" & id & "'"))
@@ -196,7 +196,7 @@ Public Class MemberTests
         Assert.Equal(0L, Scalar("select count(*) from memb_cancell mc inner join dm on dm.dm_id=mc.dm_id where dm_status=11 and memb_id='" & id & "'"))
         Ui.OpenMenu("Office mapping")
         Dim o = Forms.office_mapping
-        o.cmb_office.SelectedValue = 1
+        o.cmb_office.SelectedValue = "1"
         o.cmb_memb.SelectedValue = id
         Ui.Shown(Sub() o.Button1.PerformClick())
         Dim orow = o.grid_office.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)

@@ -47,9 +47,11 @@ Public Class ModuleTests
         CreateCombo(dt, b, "id", "name", 9)
         Assert.Equal(0, a.SelectedIndex)
         Assert.Equal("0", CStr(a.SelectedValue))
-        Assert.Equal(9, b.SelectedValue)
+        Assert.Equal("9", b.SelectedValue)
         Assert.Equal(2, dt.Rows.Count)
-        b.SelectedValue = 7
+        ' values are text, as the screens that select a stored id by its text expect
+        b.SelectedValue = "7"
+        Assert.Equal(1, b.SelectedIndex)
         Assert.Equal(0, a.SelectedIndex)
     End Sub
 

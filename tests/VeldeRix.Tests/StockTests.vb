@@ -90,7 +90,7 @@ Public Class StockTests
         r.txt_memb_code.Text = "81"
         Assert.Equal({"Please select year" & vbCrLf & "Please select month"}, Ui.Shown(Sub() r.Button2.PerformClick()))
         r.cmb_year.SelectedValue = CStr(Now.Year)
-        r.cmb_month.SelectedValue = Now.Month
+        r.cmb_month.SelectedValue = CStr(Now.Month)
         r.Button2.PerformClick()
         Assert.Equal("Indira K", r.lbl_name.Text)
         r.grid_details.CurrentCell = r.grid_details.Rows(0).Cells("sel")
