@@ -58,17 +58,8 @@ Public Class GdTests
     End Sub
     <Fact>
     Public Sub ASchemeIsMadeEditedWithoutNewAccountsAndAMemberAdmitted()
-        Ui.OpenMenu("GD schemes")
+        NewScheme("Onam 2026")
         Dim f = Forms.frm_gd_setup
-        f.txt_chit_name.Text = "Onam 2026"
-        f.txt_chitcode.Text = "ON26"
-        f.txt_tot_amnt.Text = "100000"
-        f.txt_mnth_amnt.Text = "5000"
-        f.txt_no_of_members.Text = "20"
-        f.txt_period.Text = "20"
-        f.txt_admin_charge.Text = "500"
-        f.txt_lot_deductn.Text = "1000"
-        Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         Dim accounts = Scalar("select count(*) from coa")
         ' the scheme's Select in the list fills the form for an edit
         Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("chit_name").Value = "Onam 2026")

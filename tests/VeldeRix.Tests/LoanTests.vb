@@ -1,5 +1,17 @@
 ''' <summary>Loans, through their screens.</summary>
 Public Class LoanTests
+    ''' <summary>Makes a loan type on its screen, with a penalty of 1% and the EMI due on the 10th.</summary>
+    Private Shared Sub NewLoanType(name As String, code As String, months As String, rate As String)
+        Ui.OpenMenu("Loan types")
+        Dim s = Forms.frm_loansettup
+        s.txt_loan_type.Text = name
+        s.txt_max_installment.Text = months
+        s.txt_rate_intrst.Text = rate
+        s.txt_penalty_intrst.Text = "1"
+        s.txt_emi_due_dt.Text = "10"
+        s.txt_loan_code.Text = code
+        Ui.Shown(Sub() s.btn_save.PerformClick())
+    End Sub
     <Fact>
     Public Sub AnExistingLoansGuarantorMayNotBeTheBorrower()
         Ui.OpenMenu("Existing loan")
@@ -14,15 +26,7 @@ Public Class LoanTests
     End Sub
     <Fact>
     Public Sub ALoanIsAppliedForApprovedAndPaidOutWithItsSchedule()
-        Ui.OpenMenu("Loan types")
-        Dim s = Forms.frm_loansettup
-        s.txt_loan_type.Text = "Housing loan"
-        s.txt_max_installment.Text = "60"
-        s.txt_rate_intrst.Text = "9"
-        s.txt_penalty_intrst.Text = "1"
-        s.txt_emi_due_dt.Text = "10"
-        s.txt_loan_code.Text = "HSL"
-        Ui.Shown(Sub() s.btn_save.PerformClick())
+        NewLoanType("Housing loan", "HSL", "60", "9")
         MemberTests.Apply("Member before the system", "Latha M", 1101, "111")
         Ui.OpenMenu("Loan application")
         Dim f = Forms.frm_loanapplication
@@ -129,15 +133,7 @@ Public Class LoanTests
     End Sub
     <Fact>
     Public Sub AnExistingLoanIsEnteredWithItsScheduleAndToppedUp()
-        Ui.OpenMenu("Loan types")
-        Dim s = Forms.frm_loansettup
-        s.txt_loan_type.Text = "Marriage loan"
-        s.txt_max_installment.Text = "24"
-        s.txt_rate_intrst.Text = "12"
-        s.txt_penalty_intrst.Text = "1"
-        s.txt_emi_due_dt.Text = "10"
-        s.txt_loan_code.Text = "MRL"
-        Ui.Shown(Sub() s.btn_save.PerformClick())
+        NewLoanType("Marriage loan", "MRL", "24", "12")
         MemberTests.Apply("Member before the system", "Jaya P", 1601, "161")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1601")
         Ui.OpenMenu("Existing loan")
@@ -210,9 +206,12 @@ Public Class LoanTests
         Ui.OpenMenu("Existing loan")
         f = Forms.frm_existing_loan
         f.cmb_loantype.SelectedIndex = f.cmb_loantype.FindStringExact("Marriage loan")
-        Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("borrower").Value = "Jaya P")
-        f.grid_view.CurrentCell = row.Cells("btn_select")
-        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_select").ColumnIndex, row.Index))
+        Dim pick = Sub()
+                       Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("borrower").Value = "Jaya P")
+                       f.grid_view.CurrentCell = row.Cells("btn_select")
+                       Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_select").ColumnIndex, row.Index))
+                   End Sub
+        pick()
         Assert.Equal("Jaya P", f.txt_borrowr.Text)
         f.txt_emi.Text = "8000"
         Ui.Answer = "Yes"
@@ -221,9 +220,7 @@ Public Class LoanTests
         Assert.Equal(5L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
         Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
         ' the edited loan, listed afresh, is deleted with its opening entry
-        row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("borrower").Value = "Jaya P")
-        f.grid_view.CurrentCell = row.Cells("btn_select")
-        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_select").ColumnIndex, row.Index))
+        pick()
         Ui.Answer = "Yes"
         Assert.Equal("Success...", Ui.Shown(Sub() f.btn_delete.PerformClick()).Last())
         Ui.Answer = "OK"
