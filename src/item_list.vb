@@ -9,6 +9,8 @@ Partial Class item_list
         Me.lbl_1 = New System.Windows.Forms.Label()
         Me.txt_itm_name = New System.Windows.Forms.TextBox()
         Me.grid_items = New System.Windows.Forms.DataGridView()
+        Me.item_id = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.item_name = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.SuspendLayout()
         '
         'lbl_1
@@ -34,6 +36,18 @@ Partial Class item_list
         Me.grid_items.Size = New System.Drawing.Size(620, 200)
         Me.grid_items.TabIndex = 1
         Me.grid_items.AllowUserToAddRows = False
+        Me.grid_items.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.item_id, Me.item_name})
+        '
+        'item_id
+        '
+        Me.item_id.HeaderText = "Code"
+        Me.item_id.Name = "item_id"
+        '
+        'item_name
+        '
+        Me.item_name.HeaderText = "Item"
+        Me.item_name.Name = "item_name"
+        Me.item_name.Width = 400
         Me.Controls.Add(Me.grid_items)
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(660, 294)
@@ -45,10 +59,16 @@ Partial Class item_list
     Friend WithEvents lbl_1 As System.Windows.Forms.Label
     Friend WithEvents txt_itm_name As System.Windows.Forms.TextBox
     Friend WithEvents grid_items As System.Windows.Forms.DataGridView
+    Friend WithEvents item_id As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents item_name As System.Windows.Forms.DataGridViewTextBoxColumn
 
     ''' <summary>Lists the items whose names hold what frm_bill_item has typed (class_trans.GetItem).</summary>
     Private Sub txt_itm_name_TextChanged(sender As Object, e As EventArgs) Handles txt_itm_name.TextChanged
-        grid_items.DataSource = New class_trans().GetItem()
+        ' Filled row by row, as the program's other lists are.
+        grid_items.Rows.Clear()
+        For Each r As DataRow In New class_trans().GetItem().Rows
+            grid_items.Rows.Add(r("item_id"), r("item_name"))
+        Next
     End Sub
 
     ''' <summary>Hands the picked item back to frm_bill_item and closes the list.</summary>

@@ -214,8 +214,6 @@ Public Class StockTests
         Forms.frm_bill_item.txt_itm_name.Text = "rice"
         Dim l = Forms.item_list
         Assert.True(l.Visible)
-        ' the shown list binds its rows as the window's events run
-        Application.DoEvents()
         Dim row = l.grid_items.Rows.Cast(Of DataGridViewRow).Single()
         Ui.Key(l, "grid_items_CellDoubleClick", l.grid_items, New DataGridViewCellEventArgs(0, row.Index))
         Assert.Equal(CStr(id), Forms.frm_bill_item.txt_item_code.Text)
