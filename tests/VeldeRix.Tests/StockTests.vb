@@ -209,9 +209,12 @@ Public Class StockTests
         Assert.Equal("32ABCDE", Scalar("select gst_no from suppliers s inner join entities e on e.ent_id=s.supplier_id where ent_name='Kerala Traders'"))
         s.txt_name.Text = "Kerala Traders"
         Assert.Equal({"Already exist."}, Ui.Shown(Sub() s.btn_save.PerformClick()))
-        ' a billing item is looked up by part of its name and picked from the list
+        ' a billing item is looked up by part of its name, typed a key at a time: the list opens
+        ' on the first key and narrows, and the item is picked from it
         Ui.OpenMenu("Billing items")
-        Forms.frm_bill_item.txt_itm_name.Text = "rice"
+        For Each typed In {"r", "ri", "ric", "rice"}
+            Forms.frm_bill_item.txt_itm_name.Text = typed
+        Next
         Dim l = Forms.item_list
         Assert.True(l.Visible)
         Dim row = l.grid_items.Rows.Cast(Of DataGridViewRow).Single()
