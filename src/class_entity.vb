@@ -600,6 +600,8 @@ Public Class class_entity
             Dim tb = oDb.selectdata(qry)
             If tb.Rows.Count > 0 Then
                 MsgBox("Already Exist.")
+                ' The transaction begun above is rolled back too, so it does not stay open.
+                oDb.transrollback()
                 Return 0
 
             End If

@@ -51,6 +51,14 @@ Public Class MemberTests
         Assert.Equal(0L, Scalar("select count(*) from memb_profile where emp_code=502"))
         Apply("New member", "Babu P", 503)
         Assert.Equal({"Already Exist.", "Save failed."}, Apply("New member", "Babu Q", 503))
+        ' the refusal leaves no transaction open: a later refused save takes back only its own work
+        Apply("New member", "Babu R", 511)
+        Ui.OpenMenu("Stock groups")
+        For i = 1 To 2
+            Forms.frm_stock_group.txt_group.Text = "Uniforms"
+            Ui.Shown(Sub() Forms.frm_stock_group.btn_save.PerformClick())
+        Next
+        Assert.Equal(1L, Scalar("select count(*) from memb_profile where emp_code=511"))
     End Sub
 
     <Fact>
