@@ -46,6 +46,10 @@ dotnet build -v q -nologo "$root/src" >/dev/null
 cd "$root/run"
 export LANG=en_IN.UTF-8
 if [ -z "$DISPLAY" ]; then
-  exec xvfb-run -a -s "-screen 0 1400x900x24" mono "$root/src/bin/Debug/net48/VeldeRix.exe"
+  # Xvfb on a free display, which it writes to fd 3 once it takes connections (as tests/run.sh)
+  Xvfb -displayfd 3 -screen 0 1400x900x24 -nolisten tcp 3>xvfb.display 2>xvfb.log &
+  trap "kill $!" EXIT
+  for _ in $(seq 100); do [ -s xvfb.display ] && break; sleep 0.1; done
+  export DISPLAY=:$(cat xvfb.display)
 fi
-exec mono "$root/src/bin/Debug/net48/VeldeRix.exe"
+mono "$root/src/bin/Debug/net48/VeldeRix.exe"
