@@ -47,6 +47,7 @@ cd "$root/run"
 export LANG=en_IN.UTF-8
 if [ -z "$DISPLAY" ]; then
   # Xvfb on a free display, which it writes to fd 3 once it takes connections (as tests/run.sh)
+  rm -f xvfb.display
   Xvfb -displayfd 3 -screen 0 1400x900x24 -nolisten tcp 3>xvfb.display 2>xvfb.log &
   trap "kill $!" EXIT
   for _ in $(seq 100); do [ -s xvfb.display ] && break; sleep 0.1; done

@@ -11,6 +11,7 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //'
 runner="$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 # Xvfb on a free display, which it writes to fd 3 once it takes connections. (xvfb-run ran the
 # tests with no X server at all when Xvfb would not start; this stops and shows Xvfb's own log.)
+rm -f xvfb.display
 Xvfb -displayfd 3 -screen 0 1400x900x24 -nolisten tcp 3>xvfb.display 2>xvfb.log &
 xvfb=$!
 trap 'kill $xvfb 2>/dev/null' EXIT
