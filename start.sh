@@ -5,6 +5,8 @@
 #   bash start.sh                        everything, then the program (database velderix)
 #   bash start.sh services DB PORT DIR   only the services: database DB (made afresh when it is
 #                                        velderix_test), the stand-in on PORT, config.txt in DIR
+#   bash start.sh xvfb CMD...            CMD on a display of its own (xvfb.display and xvfb.log
+#                                        in the working folder)
 set -e
 root=$(cd "$(dirname "$0")" && pwd)
 
@@ -35,6 +37,24 @@ services() {
   lpoptions -d PDF >/dev/null
 }
 
+# Xvfb takes a free display and writes its number to fd 3 once it takes connections (xvfb-run -a
+# could take one that another X server held unseen and run the command on it). If Xvfb does not
+# start, its log is shown.
+xvfb() {
+  rm -f xvfb.display
+  Xvfb -displayfd 3 -screen 0 1400x900x24 -nolisten tcp 3>xvfb.display 2>xvfb.log &
+  local pid=$!
+  trap "kill $pid 2>/dev/null" EXIT
+  for _ in $(seq 100); do [ -s xvfb.display ] || ! kill -0 $pid 2>/dev/null && break; sleep 0.1; done
+  [ -s xvfb.display ] || { cat xvfb.log; echo "Xvfb did not start"; exit 1; }
+  DISPLAY=:$(cat xvfb.display) "$@"
+}
+
+if [ "$1" = xvfb ]; then
+  shift
+  xvfb "$@"
+  exit
+fi
 if [ "$1" = services ]; then
   services "$2" "$3" "$4"
   exit 0
@@ -45,12 +65,5 @@ services velderix 14330 "$root/run"
 dotnet build -v q -nologo "$root/src" >/dev/null
 cd "$root/run"
 export LANG=en_IN.UTF-8
-if [ -z "$DISPLAY" ]; then
-  # Xvfb on a free display, which it writes to fd 3 once it takes connections (as tests/run.sh)
-  rm -f xvfb.display
-  Xvfb -displayfd 3 -screen 0 1400x900x24 -nolisten tcp 3>xvfb.display 2>xvfb.log &
-  trap "kill $!" EXIT
-  for _ in $(seq 100); do [ -s xvfb.display ] && break; sleep 0.1; done
-  export DISPLAY=:$(cat xvfb.display)
-fi
-mono "$root/src/bin/Debug/net48/VeldeRix.exe"
+exe=$root/src/bin/Debug/net48/VeldeRix.exe
+if [ -z "$DISPLAY" ]; then xvfb mono "$exe"; else exec mono "$exe"; fi

@@ -1,5 +1,15 @@
 ''' <summary>The day books: each book's button, SHOW, and the preview its page routine draws.</summary>
 Public Class BookTests
+    ''' <summary>Runs act, which opens the print preview, and counts the pages the document draws for it.</summary>
+    Private Shared Function PreviewPages(doc As System.Drawing.Printing.PrintDocument, act As Action) As Integer
+        Dim pages = 0
+        Dim counter As System.Drawing.Printing.PrintPageEventHandler = Sub(s, e) pages += 1
+        AddHandler doc.PrintPage, counter
+        Assert.Equal({"preview"}, Ui.Shown(act))
+        RemoveHandler doc.PrintPage, counter
+        Return pages
+    End Function
+
     <Fact>
     Public Sub CashBookAndDayBookPreviewTheirPages()
         MemberTests.Apply("New member", "Gopi N", 701)
@@ -23,12 +33,7 @@ Public Class BookTests
         f.Button6.PerformClick()
         f.dt_from.Value = #4/1/2025#
         f.dt_to.Value = Now
-        Dim pages = 0
-        Dim counter As System.Drawing.Printing.PrintPageEventHandler = Sub(s, e) pages += 1
-        AddHandler f.PrintDocument1.PrintPage, counter
-        Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_cash.PerformClick()))
-        RemoveHandler f.PrintDocument1.PrintPage, counter
-        Assert.True(pages >= 1)
+        Assert.True(PreviewPages(f.PrintDocument1, Sub() f.btn_cash.PerformClick()) >= 1)
     End Sub
 
     <Fact>
@@ -61,11 +66,6 @@ Public Class BookTests
         f.cmb_pnl.SelectedIndex = f.cmb_pnl.FindStringExact("Steel tumbler")
         f.pnl_dt_from.Value = #4/1/2025#
         f.pnl_dt_to.Value = Now
-        Dim pages = 0
-        Dim counter As System.Drawing.Printing.PrintPageEventHandler = Sub(s, e) pages += 1
-        AddHandler f.PrintDocument1.PrintPage, counter
-        Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_show.PerformClick()))
-        RemoveHandler f.PrintDocument1.PrintPage, counter
-        Assert.True(pages >= 1)
+        Assert.True(PreviewPages(f.PrintDocument1, Sub() f.btn_show.PerformClick()) >= 1)
     End Sub
 End Class

@@ -15,6 +15,14 @@ Public Class StockTests
         Return Scalar("select item_id from stock_items where item_name='" & item & "'")
     End Function
 
+    ''' <summary>Makes a supplier on its screen; returns its id.</summary>
+    Friend Shared Function NewSupplier(name As String) As String
+        Ui.OpenMenu("Suppliers")
+        Forms.frm_supplier.txt_name.Text = name
+        Ui.Shown(Sub() Forms.frm_supplier.btn_save.PerformClick())
+        Return Scalar("select supplier_id from suppliers s inner join entities e on e.ent_id=s.supplier_id where ent_name='" & name & "'")
+    End Function
+
     ''' <summary>Enters an item's opening stock on its screen.</summary>
     Friend Shared Sub OpeningStock(group As String, item As String, qty As Integer, rate As Double)
         Ui.OpenMenu("Opening stock")
@@ -104,10 +112,7 @@ Public Class StockTests
     <Fact>
     Public Sub ACreditPurchaseBringsStockInAndOwesTheSupplier()
         StockTests.NewItem("Oils", "Coconut oil")
-        Ui.OpenMenu("Suppliers")
-        Forms.frm_supplier.txt_name.Text = "Malabar Oils"
-        Ui.Shown(Sub() Forms.frm_supplier.btn_save.PerformClick())
-        Dim supplier As String = Scalar("select supplier_id from suppliers s inner join entities e on e.ent_id=s.supplier_id where ent_name='Malabar Oils'")
+        Dim supplier = NewSupplier("Malabar Oils")
         Ui.OpenMenu("Stock purchase")
         Dim f = Forms.frm_item_puchase
         Assert.Equal({"please enter the invoice no." & vbCrLf}, Ui.Shown(Sub() f.btn_save.PerformClick()))
@@ -297,10 +302,7 @@ Public Class StockTests
     <Fact>
     Public Sub ACashPurchaseIsReopenedAndItsQuantityCorrected()
         NewItem("Provisions", "Sugar 1kg")
-        Ui.OpenMenu("Suppliers")
-        Forms.frm_supplier.txt_name.Text = "Kochi Sugars"
-        Ui.Shown(Sub() Forms.frm_supplier.btn_save.PerformClick())
-        Dim supplier As String = Scalar("select supplier_id from suppliers s inner join entities e on e.ent_id=s.supplier_id where ent_name='Kochi Sugars'")
+        Dim supplier = NewSupplier("Kochi Sugars")
         Ui.OpenMenu("Stock purchase")
         Dim f = Forms.frm_item_puchase
         f.cmb_supplier.SelectedValue = supplier
