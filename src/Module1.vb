@@ -15,6 +15,8 @@ Public Module Module1
     ''' <summary>The program's start: the login window, which opens the main window.</summary>
     Public Sub Main()
         Application.EnableVisualStyles()
+        ' An error in a handler shows its message and the program goes on, as on Windows.
+        AddHandler Application.ThreadException, Sub(s, e) MsgBox(e.Exception.Message, MsgBoxStyle.Critical, title)
         Application.Run(loginform)
     End Sub
 

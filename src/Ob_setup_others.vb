@@ -128,8 +128,8 @@ Public Class Ob_setup_others
     ''' </summary>
     Private Sub Getgridtotal()
         If grid_items.Rows.Count <> 0 Then
-            Dim dr_tot = 0
-            Dim cr_tot = 0
+            Dim dr_tot As Double = 0
+            Dim cr_tot As Double = 0
             For i = 0 To grid_items.Rows.Count - 1
                 If grid_items.Rows(i).Cells("dr_amt").Value <> "" Then
                     dr_tot = dr_tot + grid_items.Rows(i).Cells("dr_amt").Value
@@ -407,7 +407,8 @@ Public Class Ob_setup_others
     Private Sub grid_items_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_items.CellClick
         If e.RowIndex >= 0 AndAlso e.ColumnIndex = grid_items.Columns("del").Index Then
             If (grid_items.Rows(e.RowIndex).Cells("del").Value) = "X" Then
-
+                ' The removed row's side is counted out again, as for a rejected row.
+                If grid_items.Rows(e.RowIndex).Cells("dr_amt").Value = "" Then cr_count -= 1 Else dr_count -= 1
                 Me.grid_items.Rows.RemoveAt(e.RowIndex)
 
             End If

@@ -533,14 +533,14 @@ Public Class class_dm
 
     Function GetLotedGDs(Optional ByVal con As String = "") As DataTable
         Dim qry = "select * from lot_draw_deatils ld inner join dm on dm.dm_id =ld.dm_id  inner join chitt_setup cs on 
-                    cs.chit_id =ld.chit_id  inner join  vw_entities  ve on ve.ent_id=ld.ent_id inner join 
+                    cs.chit_id =ld.chit_id and cs.dm_id in (select dm_id from dm where dm_status=11)  inner join  vw_entities  ve on ve.ent_id=ld.ent_id inner join 
                     vw_members vm on vm.memb_id =ld.ent_id   where dm_status =11 " & con
         Return oDb.selectdata(qry)
     End Function
 
     Function GetApprovedGDLots(Optional ByVal con As String = "") As DataTable
         Dim qry = "select distinct ld.chit_id,chit_name from lot_draw_deatils ld inner join dm on dm.dm_id=ld.dm_id
-                    inner join  chitt_setup cs on cs.chit_id=ld.chit_id where dm.dm_status=11" & con
+                    inner join  chitt_setup cs on cs.chit_id=ld.chit_id and cs.dm_id in (select dm_id from dm where dm_status=11) where dm.dm_status=11" & con
         Return oDb.selectdata(qry)
     End Function
     Function GetChitMembers(Optional ByVal con As String = "") As DataTable

@@ -905,6 +905,8 @@ Public Class class_entity
         entid = "B" & entid
         ' An edit keeps the bank's id, and so its postings (it took the next id every time).
         If old_dm_id > 1 Then entid = oDb.selectdata("select bnk_id from bank where dm_id=@p0", old_dm_id)(0)(0)
+        ' Its name then stands once in entities, as the postings' queries join it.
+        If old_dm_id > 1 Then oDb.execqry("delete from entities where dm_id=@p0", old_dm_id)
 
         Dim bnk_name As String = frm_bank.txt_bnk_name.Text
         Dim acc_no As String = frm_bank.txt_acc_no.Text
@@ -1279,8 +1281,9 @@ Public Class class_entity
         oDb.transcommit()
         Return True
     End Function
+    ''' <summary>The mapped office (t1) comes first, so office_name is that office, not the member's own text.</summary>
     Public Function GetMemberOffice() As DataTable
-        Dim qr As String = "select * from member_office m inner join dm on dm.dm_id =m.dm_id inner join vw_members vm on vm.memb_id =m.ent_id " & vbCrLf &
+        Dim qr As String = "select t1.office_name, * from member_office m inner join dm on dm.dm_id =m.dm_id inner join vw_members vm on vm.memb_id =m.ent_id " & vbCrLf &
             "inner Join vw_entities ve on ve.ent_id =m.ent_id inner join (select office_name,office_id from offices o inner join" & vbCrLf &
             "dm on dm.dm_id=o.dm_id where dm_status=11) t1 on t1.office_id=m.office_id where dm_status=11 order by id desc"
         Return oDb.selectdata(qr)

@@ -194,7 +194,7 @@ Partial Public Class class_trans
         Return t_id
     End Function
     Public Function GetExistingLoan(Optional con As String = "") As DataTable
-        Dim sql = "select principal,pay_dt,la.memb_no,la.dm_id,ent_name,gurantor,guar_memb_no,t.t_id,t_date,type_id,la.dm_id,la.ent_id,lp.emp_code,lp.loan_id,loan_no,apply_dt, loan_amount ,la.acc_code ,loan_interest ,loan_desc,lp.loan_emi,loan_period,paid_id,insurance  from  loan_application la left join loan_guarantor lg on lg.loan_id =la.loan_id inner join loan_payment lp  on lp.loan_id=la.loan_id inner join loan_setup ls on ls.acc_code =la.acc_code inner join (select   ent_id,ent_name from entities e inner join dm on dm.dm_id=e.dm_id where dm_status=11)t1 on  t1.ent_id =la.ent_id inner join t_master t on t.t_id =la.paid_id  inner join dm on dm.dm_id=la.dm_id  where dm_status=11 " & con
+        Dim sql = "select principal,pay_dt,la.memb_no,la.dm_id,ent_name,gurantor,guar_memb_no,t.t_id,t_date,type_id,la.dm_id,la.ent_id,lp.emp_code,lp.loan_id,loan_no,apply_dt, loan_amount ,la.acc_code ,loan_interest ,loan_desc,lp.loan_emi,loan_period,paid_id,insurance  from  loan_application la left join loan_guarantor lg on lg.loan_id =la.loan_id and lg.dm_id=la.dm_id inner join loan_payment lp  on lp.loan_id=la.loan_id and lp.t_id=la.paid_id inner join loan_setup ls on ls.acc_code =la.acc_code inner join (select   ent_id,ent_name from entities e inner join dm on dm.dm_id=e.dm_id where dm_status=11)t1 on  t1.ent_id =la.ent_id inner join t_master t on t.t_id =la.paid_id  inner join dm on dm.dm_id=la.dm_id  where dm_status=11 " & con
         Return oDb.selectdata(sql)
     End Function
     Public Function GetExistingLoanShort(Optional con As String = "") As DataTable

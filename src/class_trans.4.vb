@@ -449,7 +449,8 @@ a:
             If old_tid > 0 Then
                 Dim sql3 As String
 
-                If SaveTemporaryBill(old_tid, old_tid) = 0 Then
+                ' The receipt's stock lines are written afresh below from the items it keeps.
+                If SaveTemporaryBill(old_tid, old_tid) = 0 OrElse Not DeleteFromStockTrans(old_tid) Then
                     oDb.transrollback()
                     Return 0
 

@@ -425,7 +425,7 @@ Partial Public Class class_trans
         Dim lot_sql As String = "update lot_draw_deatils set paid_id=0 where ent_id ='" & Replace(entity_id, "'", "''") & "' and 
              chit_id=" & chit_id & " and paid_id= " & tid
 
-        If oDb.execqry(lot_sql) < 0 Then
+        If oDb.execqry(lot_sql) < 0 OrElse oDb.execqry("update chit_members set encashed_id=0 where encashed_id=@p0", tid) < 0 Then
 
             oDb.transrollback()
             Return False

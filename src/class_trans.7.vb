@@ -349,12 +349,12 @@ inner join vw_entities ve on ve.ent_id=fr.ent_id
         Return oDb.selectdata(que)
     End Function
     Public Function GetRDcollectionAll(Optional ByVal co As String = "") As DataTable
-        ' t1's last payment is returned as the paid_upto its screen reads (it was joined, not selected).
+        ' t1's last instalment (not the year-end interest, types 67 and 1000) is returned as the paid_upto its screen reads.
         Dim que = "select f.*,vw.*,mp.emp_code,t.t_date,memb_no,ri.amount as last_amnt,t1.last_paid as paid_upto from rd_receives f inner join t_master t on t.t_id=f.t_id inner join 
              vw_entities vw on vw.ent_id =f.ent_id inner join memb_profile mp on mp.memb_id =f.ent_id left join (select  sum( amount) as amount,dep_id from rd_interest r inner join 
 			 t_master t on t.t_id=r.t_id where t_status=11 group by dep_id) ri on ri.dep_id=f.dep_id
               left join (select max(paid_upto) as last_paid,ent_id ,dep_id from rd_interest inner join t_master t on
-            t.t_id=rd_interest.t_id where t_status=11 group by ent_id,dep_id )t1 on t1.ent_id=f.ent_id and f.dep_id=t1.dep_id where t.t_status =11" & co
+            t.t_id=rd_interest.t_id where t_status=11 and t_type not in (67,1000) group by ent_id,dep_id )t1 on t1.ent_id=f.ent_id and f.dep_id=t1.dep_id where t.t_status =11" & co
         Return oDb.selectdata(que)
     End Function
     Public Function GetGDInstallment(ByVal chit_id) As Integer

@@ -265,7 +265,7 @@ t_master tm on tm.t_id=lr.t_id where t_status=11 and loan_id=" & loanid & " and 
         Dim strsql2 As String
 
         strsql2 = "select t_id from loan_payment where loan_id=" & loanid & " and emp_code=" & empcode & "
-and is_live=(select max(is_live) from loan_payment where emp_code=" & empcode & ")"
+and is_live=(select max(is_live) from loan_payment where emp_code=" & empcode & ") and t_id in (select t_id from t_master where t_status=11)"
         Dim tble2 As DataTable
         tble2 = oDb.selectdata(strsql2)
         Dim strsql3
@@ -414,7 +414,7 @@ t1.t_id, upto_dt from(select rr.* from fd_receives rr inner join t_master tm on 
         t_date <='" & Ymd(m_dt) & "')t2 on t1.t_id=t2.t_id 
         left join (select dep_id,max(paid_upto) as paid_upto from fd_interest fi inner join t_master tt on tt.t_id=fi.t_id 
         where t_status=11 and paid_upto='" & Ymd(m_dt) & "' group by dep_id )fdi
-		on fdi.dep_id =t1.dep_id inner join  vw_entities vw on vw.ent_id =t1.ent_id where t1.encash_id=0)t4 where paid_upto<'" & Ymd(m_dt) & "' "
+		on fdi.dep_id =t1.dep_id inner join  vw_entities vw on vw.ent_id =t1.ent_id where t1.encash_id=0 and t1.renewed_id=0)t4 where paid_upto<'" & Ymd(m_dt) & "' "
         Return oDb.selectdata(strsql)
     End Function
     Public Function GetRDInterest(dt As Date, Optional con As String = "") As DataTable

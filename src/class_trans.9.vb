@@ -299,7 +299,7 @@ values(" & t_id & ", " & dep_id & ",'" & Format(t_date, "yyyy-MM-dd") & "'," & a
     Public Function GetLoanTopups(dt1 As Date, dt2 As Date) As DataTable
         Dim str As String
         str = "select * from vw_trans vt inner join vw_entities ve on ve.ent_id =vt.dr_sub_code  
-inner join loan_application la on la.loan_id =sub_id
+inner join loan_application la on la.loan_id =sub_id and la.dm_id in (select dm_id from dm where dm_status=11)
     where t_type=" & 49 & " and cr_code in(" & 10001001 & "," & 10002001 & ")
 and t_date between '" & Format(dt1, "yyyy-MM-dd") & "' and '" & Format(dt2, "yyyy-MM-dd") & "'"
         Dim dt As DataTable
@@ -426,14 +426,15 @@ where (dr_sub_code='" & Replace(ent_id, "'", "''") & "' or cr_sub_code='" & Repl
         Return True
     End Function
     ''' <summary>
-    ''' Posts a member's opening RBS interest payable, accrued up to the day before the posting,
-    ''' as the rbs_interest row the RBS screens read. t_id holds the entry it replaces, or -1.
+    ''' Posts a member's opening RBS interest payable, up to the posting date (the opening date that
+    ''' RBS interest opening looks for), as the rbs_interest row the RBS screens read. t_id holds
+    ''' the entry it replaces, or -1.
     ''' </summary>
     Public Function SaveRBSIntsettup() As Boolean
         oDb.transbegin()
         old_tid = t_id
         If Not TransSave() OrElse oDb.execqry("insert into rbs_interest(t_id,ent_id,interest_upto,interest_amt,refund_approve_id,transfered_id) values(@p0,@p1,@p2,@p3,0,0)",
-                                              t_id, entity_id, t_date.AddDays(-1), amount) < 1 Then
+                                              t_id, entity_id, t_date, amount) < 1 Then
             oDb.transrollback()
             Return False
         End If

@@ -349,7 +349,7 @@ Partial Class frm_bank_withdraw
             Exit Sub
         End If
         ' 123 follows the bank types 120-122 (FD, RD, FD withdrawal).
-        Dim tr As New class_trans With {.t_type = 123, .t_date = txt_dt.Value, .description = "Bank withdrawal", .doc_type = "vr", .pay_mode = 2,
+        Dim tr As New class_trans With {.t_type = 123, .t_date = txt_dt.Value, .description = "Bank withdrawal", .doc_type = "vr", .pay_mode = 2, .pay_ref = txt_chq.Text,
             .bank_id = cmb_bank.SelectedValue}
         tr.arrayTrans.Rows.Add(10001001, 0, 0, 1, Val(txt_amnt.Text), 1)
         tr.arrayTrans.Rows.Add(10002001, cmb_bank.SelectedValue, 0, 0, Val(txt_amnt.Text), 2)

@@ -94,6 +94,9 @@ Public Class frm_existing_loan
         txt_guar_no2.Text = ""
         txt_period.Text = ""
         txt_intrst_rt.Text = ""
+        ' The selected entry's ids go too, or the next save replaces that entry.
+        txt_tid.Text = ""
+        txt_dmid.Text = ""
     End Sub
     Private Sub FillEmployee()
         Dim tb As New DataTable

@@ -557,7 +557,15 @@ Public Class frm_item_puchase
                 Else
                     total = dt2(j)("amount")
                     txt_grand_tot.Text = total
+                    If dt2(j)("a_code") = 10002001 Then cmb_bank.SelectedValue = dt2(j)("sub_code")
                 End If
+            Next
+            ' The payment mode the save wrote (1 cash, 2 bank, 3 cheque, 4 UPI, 5 credit), then its
+            ' reference, which the mode's panel empties.
+            For Each p As DataRow In oDb.selectdata("select pay_mode, pay_ref from payment_trans where t_id=@p0", tid).Rows
+                Dim modes = {rd_cash, rd_bank, rd_cheque, rd_upi, rad_credit}
+                modes(p("pay_mode") - 1).Checked = True
+                txt_chqueno.Text = "" & p("pay_ref")
             Next
             txt_tid.Text = dt(0)("t_id")
             txt_invoice.Text = dt(0)("invoice_no")

@@ -67,6 +67,7 @@ Partial Public Class frm_memb
         txt_est_price.Text = ""
             txt_memb_name.Text = ""
             txt_dmid.Text = ""
+            txt_tid.Text = ""
             check_same_add.Checked = False
             txt_membno.Text = ""
             txt_fathr.Text = ""

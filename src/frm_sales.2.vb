@@ -22,6 +22,11 @@ Partial Public Class frm_sales
 
             txt_tid.Text = dt(0)("t_id")
             txt_bill_id.Text = dt(0)("bill_id")
+            ' The payment mode (1 cash, 2 bank, 3 cheque, 4 UPI, 5 credit), bank and reference it was saved with.
+            Dim modes = {rd_cash, rd_bank, rd_cheque, rd_upi, rad_credit}
+            modes(dt(0)("pay_mod") - 1).Checked = True
+            If rd_bank.Checked Or rd_upi.Checked Then cmb_bank.SelectedValue = dt(0)("dr_sub_code")
+            txt_chqueno.Text = "" & dt(0)("pay_ref")
 
             grid_view.Rows.Clear()
 
@@ -65,24 +70,12 @@ Partial Public Class frm_sales
 
     Private Sub butn_delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butn_delete.Click
 
-        Dim obj As New class_trans
-
-        ' Deletes the whole transaction by t_id. On failure the form keeps its contents.
-        If obj.DeleteTransData(txt_tid.Text) = False Then
-
-            MsgBox("Error in deletion.")
-            Exit Sub
-
-        Else
-
-            MsgBox("Deleted.")
-            Call Clear()
-
-            grid_view.Rows.Clear()
-            txt_emp_code.Text = ""
-            txt_emp_name.Text = ""
-
-        End If
+        ' The whole receipt comes back as every item ticked for return: its stock returns, its
+        ' lines go and the sale is cancelled.
+        For Each r As DataGridViewRow In grid_view.Rows
+            r.Cells("chk").Value = True
+        Next
+        Call bt_edit_Click(sender, e)
 
     End Sub
 
@@ -97,6 +90,7 @@ Partial Public Class frm_sales
         txt_emp_name.Text = ""
         txt_tid.Text = ""
         txt_rpt_tot.Text = ""
+        txt_bill_id.Text = ""
 
         butn_delete.Visible = False
         btn_edit.Visible = False
@@ -345,6 +339,9 @@ Partial Public Class frm_sales
             obj.t_date = txt_dt.Text
             obj.old_tid = Val(txt_tid.Text)
             obj.description = "Sales"
+            obj.Payee = txt_emp_name.Text
+            ' The total is what is kept, whatever the grid showed, for the postings and the dues.
+            txt_rpt_tot.Text = l
 
             Dim DrAcc As String = "0"
             Dim CrAcc As String = "0"

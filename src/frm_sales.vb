@@ -124,15 +124,20 @@ Partial Public Class frm_sales
     Private Sub Payment_panel()
         pnl_paybnk.Visible = rd_bank.Checked Or rd_upi.Checked
         pnl_cheque.Visible = rd_cheque.Checked Or rd_bank.Checked Or rd_upi.Checked
+        pnl_paybnk.Enabled = pnl_paybnk.Visible
+        pnl_cheque.Enabled = pnl_cheque.Visible
         txt_pay_acc.Text = If(rad_credit.Checked, 21001000, If(pnl_paybnk.Visible, 10002001, 10001001))
     End Sub
     Private Sub rd_cash_CheckedChanged(sender As Object, e As EventArgs) Handles rd_cash.CheckedChanged, rd_bank.CheckedChanged, rd_cheque.CheckedChanged, rd_upi.CheckedChanged, rad_credit.CheckedChanged
         Payment_panel()
     End Sub
 
-    ''' <summary>Enter on an item name fills the item fields from its first lot in stock.</summary>
+    ''' <summary>
+    ''' Enter on an item name fills the item fields from its first lot in stock. The Enter that
+    ''' adds a line on the quantity comes up here on the emptied name, and is let pass.
+    ''' </summary>
     Private Sub txt_itm_name_KeyUp(sender As Object, e As KeyEventArgs) Handles txt_itm_name.KeyUp
-        If e.KeyCode <> Keys.Enter Then Exit Sub
+        If e.KeyCode <> Keys.Enter Or txt_itm_name.Text = "" Then Exit Sub
         For Each r As DataRow In New class_trans().GetStockForSale().Rows
             If String.Compare(r("item_name"), txt_itm_name.Text, True) <> 0 Then Continue For
             txt_itm_name.Text = r("item_name")
@@ -148,6 +153,21 @@ Partial Public Class frm_sales
             Exit Sub
         Next
         MsgBox("Not in stock.", MsgBoxStyle.OkOnly, title)
+    End Sub
+    ''' <summary>Enter on an employee code loads the member, as leaving the code does.</summary>
+    Private Sub txt_emp_code_KeyUp(sender As Object, e As KeyEventArgs) Handles txt_emp_code.KeyUp
+        If e.KeyCode = Keys.Enter Then txt_emp_code_Leave(sender, e)
+    End Sub
+    ''' <summary>Enter on a member's name finds the member by that name.</summary>
+    Private Sub txt_emp_name_KeyUp(sender As Object, e As KeyEventArgs) Handles txt_emp_name.KeyUp
+        If e.KeyCode <> Keys.Enter Then Exit Sub
+        For Each r As DataRow In New class_entity().GetMembers().Rows
+            If String.Compare(r("ent_name"), txt_emp_name.Text.Trim(), True) <> 0 Then Continue For
+            txt_emp_code.Text = r("emp_code")
+            txt_emp_code_Leave(sender, e)
+            Exit Sub
+        Next
+        MsgBox("Invalid member name", MsgBoxStyle.OkOnly, title)
     End Sub
     Private Sub txt_rt_TextChanged(sender As Object, e As EventArgs) Handles txt_rt.TextChanged, txt_qty.KeyUp
         txt_amnt.Text = Val(txt_rt.Text) * Val(txt_qty.Text)
@@ -218,6 +238,7 @@ Partial Public Class frm_sales
         Dim found = txt_tid.Text <> ""
         For Each b In {butn_delete, btn_edit, btn_clear}
             b.Visible = found
+            b.Enabled = found
         Next
         For Each b In {btn_save, btn_hide}
             b.Visible = Not found

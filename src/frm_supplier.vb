@@ -133,6 +133,6 @@ Partial Class frm_supplier
         End If
         Dim msg = New class_entity With {.dm_type = 18, .dm_date = Now, .entity_type_id = 18, .entname = txt_name.Text}.SaveSpplier()
         MsgBox(If(msg = "", "Saved.", msg), MsgBoxStyle.OkOnly, title)
-        If msg = "" Then txt_name.Text = ""
+        If msg = "" Then txt_name.Text = "" : txt_add.Text = "" : txt_gst.Text = "" : txt_pan.Text = "" : txt_email.Text = ""
     End Sub
 End Class

@@ -62,11 +62,15 @@ Partial Class item_list
     Friend WithEvents item_id As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents item_name As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    ''' <summary>Lists the items whose names hold what frm_bill_item has typed (class_trans.GetItem).</summary>
+    ''' <summary>
+    ''' Lists the items whose names hold what frm_bill_item has typed (class_trans.GetItem), and
+    ''' what is typed here, which narrows the list.
+    ''' </summary>
     Private Sub txt_itm_name_TextChanged(sender As Object, e As EventArgs) Handles txt_itm_name.TextChanged
         ' Filled row by row, as the program's other lists are.
         grid_items.Rows.Clear()
         For Each r As DataRow In New class_trans().GetItem().Rows
+            If r("item_name").ToString().IndexOf(txt_itm_name.Text, StringComparison.OrdinalIgnoreCase) < 0 Then Continue For
             grid_items.Rows.Add(r("item_id"), r("item_name"))
         Next
     End Sub

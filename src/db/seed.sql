@@ -67,6 +67,8 @@ insert into main_coa (parent_code, main_code, main_name, display_status) values 
 insert into coa_main (parent_code, main_code, main_name) values (22, 22003, N'Interest receivable');
 insert into main_coa (parent_code, main_code, main_name, display_status) values (31, 31000, N'Group deposits', 1);
 insert into coa_main (parent_code, main_code, main_name) values (31, 31000, N'Group deposits');
+insert into main_coa (parent_code, main_code, main_name, display_status) values (61, 61000, N'Income from GD', 0);
+insert into main_coa (parent_code, main_code, main_name, display_status) values (23, 23000, N'Dividend on GD', 0);
 insert into main_coa (parent_code, main_code, main_name, display_status) values (40, 40001, N'Share capital', 1);
 insert into coa_main (parent_code, main_code, main_name) values (40, 40001, N'Share capital');
 insert into main_coa (parent_code, main_code, main_name, display_status) values (41, 41001, N'Member deposits', 1);
@@ -107,6 +109,7 @@ insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, 
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (10, 10002, N'Bank accounts', 10002003, N'Bank FD', 1, 0, 4);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (10, 10005, N'Investments', 10005001, N'Investments', 1, 0, 5);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (11, 11001, N'Loans to members', 11001005, N'Loan to members', 1, 0, 6);
+insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (11, 11001, N'Loans to members', 11001006, N'Other loans', 1, 0, 6);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (11, 11002, N'Other advances', 11002001, N'Advances', 1, 0, 7);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (21, 21001, N'Receivables', 21001000, N'Sales receivable', 1, 0, 8);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (21, 21001, N'Receivables', 21001005, N'Loan interest receivable', 1, 0, 9);
@@ -114,6 +117,10 @@ insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, 
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (22, 22003, N'Interest receivable', 22003003, N'Bank FD interest receivable', 1, 0, 11);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (31, 31000, N'Group deposits', 31000006, N'GD instalments', 1, 0, 12);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (31, 31000, N'Group deposits', 31000007, N'GD dues', 1, 0, 13);
+insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (61, 61000, N'Income from GD', 61000006, N'Income from GD instalments', 1, 0, 13);
+insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (61, 61000, N'Income from GD', 61000007, N'Income from GD dues', 1, 0, 13);
+insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (23, 23000, N'Dividend on GD', 23000006, N'Dividend on GD instalments', 1, 0, 13);
+insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (23, 23000, N'Dividend on GD', 23000007, N'Dividend on GD dues', 1, 0, 13);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (40, 40001, N'Share capital', 40001001, N'Share application', 1, 0, 14);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (40, 40001, N'Share capital', 40001002, N'Share capital', 1, 0, 15);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (40, 40001, N'Share capital', 40001003, N'Opening balance difference', 1, 0, 16);
@@ -137,6 +144,7 @@ insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, 
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (52, 52001, N'Fees', 52001001, N'Application fee', 1, 0, 33);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (60, 60002, N'Interest received', 60002003, N'Bank FD interest', 1, 0, 34);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (61, 61001, N'Interest on loans', 61001005, N'Interest on loan to members', 1, 0, 35);
+insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (61, 61001, N'Interest on loans', 61001006, N'Interest on other loans', 1, 0, 35);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (61, 61003, N'Other Income', 61003001, N'Discount received', 1, 0, 36);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (70, 70001, N'Purchases', 70001000, N'Opening stock', 1, 0, 37);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (70, 70001, N'Purchases', 70001001, N'Purchases', 1, 0, 38);
