@@ -187,8 +187,13 @@ Partial Public Class report_daybooks
         ' Replaces the preview's stock print button with one that runs PrintPreview_PrintClick, so
         ' printing goes through a page-range dialog instead of printing straight away. It assumes
         ' Controls(1) is the preview's ToolStrip and that item 0 and image 0 are its print button.
-        ' Mono's preview has its own tool bar, not a ToolStrip: there its print button prints the
-        ' whole book, which each page routine restarts from the first row.
+        ' Mono's preview has a ToolBar first instead, whose print button (tag 0) only writes "do
+        ' print here": its tag is taken off, so that the button runs PrintPreview_PrintClick.
+        If TypeOf PrintPreviewDialog1.Controls(0) Is ToolBar Then
+            Dim bar = CType(PrintPreviewDialog1.Controls(0), ToolBar)
+            bar.Buttons(0).Tag = Nothing
+            AddHandler bar.ButtonClick, Sub(s, ev) If ev.Button Is bar.Buttons(0) Then PrintPreview_PrintClick(s, ev)
+        End If
         If TypeOf PrintPreviewDialog1.Controls(1) Is ToolStrip Then
         newb.Image = CType(PrintPreviewDialog1.Controls(1), ToolStrip).ImageList.Images(0)
         newb.ToolTipText = "Print"
@@ -240,6 +245,62 @@ Partial Public Class report_daybooks
     ''' and asks for the next page through e.HasMorePages.
     ''' </summary>
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        ' A page range (toPage > 0) prints pages fromPage to toPage. The others are drawn on a
+        ' scratch page, so that the running totals and the book's end come out as in the whole book.
+        Do While toPage > 0 AndAlso pageNo + 1 < fromPage AndAlso ScratchPage(e)
+        Loop
+        If PrintDocument1.PrintController.IsPreview Then
+            pageNo += 1
+            DrawPage(e)
+        Else
+            ' The page routines dispose the Graphics they draw on, which Mono's printer keeps for
+            ' every page, so a printed page is drawn on a bitmap first.
+            Dim more As Boolean
+            Using b = PageImage(e, more)
+                e.Graphics.DrawImage(b, 0, 0, b.Width \ 2, b.Height \ 2)
+            End Using
+            e.HasMorePages = more
+        End If
+        If toPage > 0 AndAlso pageNo >= toPage AndAlso e.HasMorePages Then
+            Do While ScratchPage(e)
+            Loop
+            e.HasMorePages = False
+        End If
+    End Sub
+    ''' <summary>
+    ''' Mono's preview draws each page on its paper size as it stands, not turned for Landscape
+    ''' (its printer does turn it), so there a previewed landscape page gets the paper turned.
+    ''' </summary>
+    Private Sub PrintDocument1_QueryPageSettings(ByVal sender As Object, ByVal e As Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
+        Dim p = e.PageSettings.PaperSize
+        If e.PageSettings.Landscape AndAlso PrintDocument1.PrintController.IsPreview AndAlso System.Type.GetType("Mono.Runtime") IsNot Nothing Then
+            e.PageSettings.PaperSize = New Printing.PaperSize(p.PaperName, p.Height, p.Width)
+            e.PageSettings.Landscape = False
+        End If
+    End Sub
+    ''' <summary>Draws the book's next page on a bitmap that is not printed; False after its last page.</summary>
+    Private Function ScratchPage(ByVal e As Printing.PrintPageEventArgs) As Boolean
+        Dim more As Boolean
+        PageImage(e, more).Dispose()
+        Return more
+    End Function
+    ''' <summary>
+    ''' The book's next page on a bitmap of twice the page's size in 1/100 inch, turned for
+    ''' Landscape as Mono's printer turns the paper; more tells if another page follows.
+    ''' </summary>
+    Private Function PageImage(ByVal e As Printing.PrintPageEventArgs, ByRef more As Boolean) As Bitmap
+        pageNo += 1
+        Dim page = e.PageBounds
+        If e.PageSettings.Landscape AndAlso page.Width < page.Height Then page = New Rectangle(0, 0, page.Height, page.Width)
+        Dim b As New Bitmap(page.Width * 2, page.Height * 2)
+        Dim g = Graphics.FromImage(b)
+        g.ScaleTransform(2, 2)
+        Dim s As New Printing.PrintPageEventArgs(g, e.MarginBounds, page, e.PageSettings)
+        DrawPage(s)
+        more = s.HasMorePages
+        Return b
+    End Function
+    Private Sub DrawPage(ByVal e As Printing.PrintPageEventArgs)
         Select Case Report
             Case "Cashbook" : Print_casbook_new(e)
             Case "Daybook" : Print_daybook_new(e)
@@ -279,19 +340,36 @@ Partial Public Class report_daybooks
     End Sub
 
     ''' <summary>
-    ''' Prints the whole book as the preview shows it. These books keep no page map for
-    ''' ChequeIssuePrint's page range, so printing starts again at the first row.
+    ''' Prints the book as the preview shows it, or the pages asked for. These books keep no page
+    ''' map for ChequeIssuePrint's page range, so printing starts again at the first row and
+    ''' PrintDocument1_PrintPage leaves out the pages outside the range.
     ''' </summary>
     Private Sub PrintWholeBook()
         PrintDialog1.Document = PrintDocument1
+        PrintDialog1.AllowSomePages = True
         If PrintDialog1.ShowDialog() = DialogResult.OK Then
             rowCount = 0
             pageCount = 1
             lastRow = out.Rows.Count - 1
+            pageNo = 0
+            fromPage = PrintDialog1.PrinterSettings.FromPage
+            toPage = If(PrintDialog1.PrinterSettings.PrintRange = Printing.PrintRange.SomePages, PrintDialog1.PrinterSettings.ToPage, 0)
             noprint = True
-            PrintDocument1.Print()
+            PrintToPrinter()
             noprint = False
+            toPage = 0
         End If
+    End Sub
+    ''' <summary>
+    ''' Prints PrintDocument1 on the printer. Mono's preview leaves its own controller on the
+    ''' document (and puts it back while the print dialog is open), with which Print would only
+    ''' preview again.
+    ''' </summary>
+    Private Sub PrintToPrinter()
+        Dim preview = PrintDocument1.PrintController
+        PrintDocument1.PrintController = New Printing.StandardPrintController
+        PrintDocument1.Print()
+        PrintDocument1.PrintController = preview
     End Sub
     Private Sub CashPrint()
         PrintWholeBook()
@@ -351,7 +429,7 @@ Partial Public Class report_daybooks
 
                 noprint = True
                 PrintDialog1.Document = PrintDocument1
-                PrintDialog1.Document.Print()
+                PrintToPrinter()
                 noprint = False
             End If
 

@@ -24,6 +24,8 @@ Partial Public Class report_daybooks
     ''' </summary>
     Dim d As Date = "2000-01-01"
     Dim Report = "", noprint = False
+    ''' <summary>The page range PrintWholeBook prints (toPage 0: every page), and the page drawn last.</summary>
+    Dim fromPage = 0, toPage = 0, pageNo = 0
 
 
     Dim p_tot As Double = 0, r_tot As Double = 0, gp_tot As Double = 0, gr_tot As Double = 0, Grand_tot As Double = 0, line_no = 0

@@ -10,17 +10,71 @@ Public Class BookTests
         Return pages
     End Function
 
+    ''' <summary>The PDFs cups-pdf writes in ~/PDF.</summary>
+    Private Shared Function Pdfs() As String()
+        Dim dir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Return If(IO.Directory.Exists(dir), IO.Directory.GetFiles(dir, "*.pdf"), {})
+    End Function
+    ''' <summary>Prints the pages asked for from the open book's preview; returns the new PDF's text.</summary>
+    Friend Shared Function PrintToPdf(act As Action, pages As String) As String
+        Dim before = Pdfs()
+        Ui.PrintPages = pages
+        Ui.Printed = False
+        Try
+            Assert.Equal({"preview"}, Ui.Shown(act))
+        Finally
+            Ui.PrintPages = ""
+        End Try
+        Assert.True(Ui.Printed)
+        For i = 1 To 100
+            Dim made = Pdfs().Except(before).ToList()
+            If made.Count = 1 AndAlso New IO.FileInfo(made(0)).Length > 0 Then
+                Threading.Thread.Sleep(500)
+                Return IO.File.ReadAllText(made(0), Text.Encoding.GetEncoding(28591))
+            End If
+            Threading.Thread.Sleep(200)
+        Next
+        Throw New Xunit.Sdk.XunitException("no PDF")
+    End Function
+
     <Fact>
-    Public Sub CashBookAndDayBookPreviewTheirPages()
-        MemberTests.Apply("New member", "Gopi N", 701)
+    Public Sub ACashBookPrintsThePagesAskedForOnLandscapePages()
+        ' cash drawn from a bank by cheque on two days, enough for two pages of the cash book
+        Dim bank = BankTests.NewBank("Karur Vysya Bank")
+        Ui.OpenMenu("Bank withdrawal")
+        Dim w = Forms.frm_bank_withdraw
+        Ui.Answer = "Yes"
+        For i = 1 To 24
+            w.txt_dt.Value = If(i <= 12, #4/10/2025#, #4/11/2025#)
+            w.cmb_bank.SelectedValue = bank
+            w.txt_amnt.Text = 100 + i
+            w.txt_chq.Text = 700000 + i
+            Assert.Equal("Saved.", Ui.Shown(Sub() w.btn_save.PerformClick()).Last())
+        Next
+        Ui.Answer = "OK"
         Ui.OpenMenu("Day books")
         Dim f = Forms.report_daybooks
-        For Each book In {f.Button1, f.Button7}
-            book.PerformClick()
-            f.dt_from.Value = #4/1/2025#
-            f.dt_to.Value = Now
-            Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_cash.PerformClick()))
-        Next
+        f.Button1.PerformClick()
+        f.dt_from.Value = #4/10/2025#
+        f.dt_to.Value = #4/11/2025#
+        Dim sizes As New List(Of Drawing.Size)
+        Dim size As Drawing.Printing.PrintPageEventHandler = Sub(s, e) If f.PrintDocument1.PrintController.IsPreview Then sizes.Add(e.PageBounds.Size)
+        AddHandler f.PrintDocument1.PrintPage, size
+        Dim pdf = PrintToPdf(Sub() f.btn_cash.PerformClick(), "2-2")
+        RemoveHandler f.PrintDocument1.PrintPage, size
+        ' the preview drew landscape pages, at least two of them
+        Assert.True(sizes.Count >= 2)
+        Assert.All(sizes, Sub(s) Assert.True(s.Width > s.Height))
+        ' the PDF holds the one page asked for, on a landscape A4 page
+        Assert.Contains("/Count 1", pdf)
+        Assert.Contains("/MediaBox [0 0 841 594]", pdf)
+        ' so does the day book's first page
+        f.Button7.PerformClick()
+        f.dt_from.Value = #4/10/2025#
+        f.dt_to.Value = #4/11/2025#
+        pdf = PrintToPdf(Sub() f.btn_cash.PerformClick(), "1-1")
+        Assert.Contains("/Count 1", pdf)
+        Assert.Contains("/MediaBox [0 0 841 594]", pdf)
     End Sub
 
     <Fact>

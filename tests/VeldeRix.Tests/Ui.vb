@@ -8,6 +8,9 @@ Friend Module Ui
     ''' <summary>The text of the button that answers the next message boxes.</summary>
     Public Answer As String = "OK"
     Private WithEvents Watcher As Timer
+    ''' <summary>The pages ("from-to") a preview prints through its print button, or "" to print none.</summary>
+    Public PrintPages As String = ""
+    Public Printed As Boolean
     Private PreviewTicks As Integer
 
     Public ReadOnly Property Forms As VeldeRix.My.MyProject.MyForms
@@ -39,6 +42,23 @@ Friend Module Ui
 
     Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            ' The print dialog prints the pages PrintPages asks for ("from-to").
+            Dim pages = f.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of RadioButton)).FirstOrDefault(Function(x) x.Text = "Pa&ges")
+            If pages IsNot Nothing Then
+                pages.Checked = True
+                Dim boxes = pages.Parent.Controls.OfType(Of TextBox).OrderBy(Function(x) x.Left).ToList()
+                boxes(0).Text = PrintPages.Split("-")(0)
+                boxes(1).Text = PrintPages.Split("-")(1)
+                f.Controls.OfType(Of Button).First(Function(x) x.Text = "OK").PerformClick()
+                Continue For
+            End If
+            ' A preview's own print button is pressed once, when PrintPages asks for pages.
+            If TypeOf f Is PrintPreviewDialog AndAlso f.Visible AndAlso PrintPages <> "" AndAlso Not Printed Then
+                Printed = True
+                Dim bar = CType(f.Controls(0), ToolBar)
+                ' Posted, so the dialog it opens is not inside this tick (the timer waits for it).
+                f.BeginInvoke(Sub() bar.GetType().GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bar, {New ToolBarButtonClickEventArgs(bar.Buttons(0))}))
+            End If
             ' A preview stays up a moment, so that its pages are drawn, then is closed.
             If TypeOf f Is PrintPreviewDialog AndAlso f.Visible Then
                 PreviewTicks += 1
