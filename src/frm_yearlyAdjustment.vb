@@ -213,15 +213,13 @@ Public Class frm_yearlyAdjustment
         End If
         txt_acc_code.Text = cmb_acc.SelectedValue
 
-        ' Both 21001005 and 21001006 use the receivables listing. Any other code leaves the grid
-        ' unchanged.
-        If txt_acc_code.Text = 21001005 Then
+        ' Each loan type's receivable (21001...) uses the receivables listing and its interest
+        ' (61001...) the interest listing. Any other code leaves the grid unchanged.
+        If txt_acc_code.Text \ 1000 = 21001 Then
 
             Call FillGridForLoanInterestReceivables()
-        ElseIf txt_acc_code.Text = 21001006 Then
-            Call FillGridForLoanInterestReceivables()
 
-        ElseIf txt_acc_code.Text = 61001005 Then
+        ElseIf txt_acc_code.Text \ 1000 = 61001 Then
             Call FillGridForLoanInterest()
 
         End If

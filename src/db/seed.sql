@@ -109,11 +109,9 @@ insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, 
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (10, 10002, N'Bank accounts', 10002003, N'Bank FD', 1, 0, 4);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (10, 10005, N'Investments', 10005001, N'Investments', 1, 0, 5);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (11, 11001, N'Loans to members', 11001005, N'Loan to members', 1, 0, 6);
-insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (11, 11001, N'Loans to members', 11001006, N'Other loans', 1, 0, 6);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (11, 11002, N'Other advances', 11002001, N'Advances', 1, 0, 7);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (21, 21001, N'Receivables', 21001000, N'Sales receivable', 1, 0, 8);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (21, 21001, N'Receivables', 21001005, N'Loan interest receivable', 1, 0, 9);
-insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (21, 21001, N'Receivables', 21001006, N'Other receivable', 1, 0, 10);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (22, 22003, N'Interest receivable', 22003003, N'Bank FD interest receivable', 1, 0, 11);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (31, 31000, N'Group deposits', 31000006, N'GD instalments', 1, 0, 12);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (31, 31000, N'Group deposits', 31000007, N'GD dues', 1, 0, 13);
@@ -144,7 +142,6 @@ insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, 
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (52, 52001, N'Fees', 52001001, N'Application fee', 1, 0, 33);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (60, 60002, N'Interest received', 60002003, N'Bank FD interest', 1, 0, 34);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (61, 61001, N'Interest on loans', 61001005, N'Interest on loan to members', 1, 0, 35);
-insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (61, 61001, N'Interest on loans', 61001006, N'Interest on other loans', 1, 0, 35);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (61, 61003, N'Other Income', 61003001, N'Discount received', 1, 0, 36);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (70, 70001, N'Purchases', 70001000, N'Opening stock', 1, 0, 37);
 insert into coa (parent_code, main_code, main_name, acc_code, acc_name, status, is_subacc, sl) values (70, 70001, N'Purchases', 70001001, N'Purchases', 1, 0, 38);

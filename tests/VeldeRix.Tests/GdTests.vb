@@ -116,18 +116,32 @@ Public Class GdTests
         Assert.Equal(2, l.cmb_winner.Items.Count)
         Dim lot As DataTable = oDb.selectdata("select prize_mny, chit_memb_id from lot_draw_deatils where ent_id=@p0", w)
         Assert.True(lot(0)("chit_memb_id") > 0)
-        ' approval
+        ' the scheme renamed is offered for approval once, under its new name
+        Ui.OpenMenu("GD schemes")
+        Dim s = Forms.frm_gd_setup
+        Dim scheme = s.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("chit_name").Value = "Pooja 2027")
+        s.grid_view.CurrentCell = scheme.Cells("btn_slct")
+        Ui.Key(s, "grid_view_CellClick", s.grid_view, New DataGridViewCellEventArgs(scheme.Cells("btn_slct").ColumnIndex, scheme.Index))
+        s.txt_chit_name.Text = "Pooja 2027 B"
+        Assert.Equal({"Success."}, Ui.Shown(Sub() s.btn_edit.PerformClick()))
         Ui.OpenMenu("GD approval")
         Dim a = Forms.frm_gd_approv
-        a.cmb_chit.SelectedIndex = a.cmb_chit.FindStringExact("Pooja 2027")
+        Assert.Equal({"Pooja 2027 B"}, a.cmb_chit.Items.Cast(Of Object).Select(Function(i) a.cmb_chit.GetItemText(i)).Where(Function(n) n.StartsWith("Pooja")))
+        a.cmb_chit.SelectedIndex = a.cmb_chit.FindStringExact("Pooja 2027 B")
         Assert.Equal(w, a.cmb_winner.Text)
         Ui.Answer = "Yes"
         Assert.Equal("Success.", Ui.Shown(Sub() a.btn_save.PerformClick()).Last())
         Assert.True(Scalar("select approv_id from lot_draw_deatils where ent_id='" & w & "'") > 0)
+        ' its voucher posts to the scheme's own income and dividend accounts
+        Dim posted = oDb.selectdata("select c.acc_name from t_details d left join coa c on c.acc_code=d.a_code where d.t_id=@p0", Scalar("select approv_id from lot_draw_deatils where ent_id='" & w & "'"))
+        Dim names = posted.Rows.Cast(Of DataRow).Select(Function(r) r(0)).ToList()
+        Assert.DoesNotContain(DBNull.Value, names)
+        Assert.Contains("Income from GD Pooja 2027", names)
+        Assert.Contains("Dividend on GD Pooja 2027", names)
         ' payment in cash, twice in a row would need the cash account again
         Ui.OpenMenu("GD payment")
         Dim p = Forms.frm_gd_payment
-        p.cmb_chit.SelectedIndex = p.cmb_chit.FindStringExact("Pooja 2027")
+        p.cmb_chit.SelectedIndex = p.cmb_chit.FindStringExact("Pooja 2027 B")
         p.cmb_winner.SelectedValue = w
         p.rd_cash.Checked = True
         p.txt_amnt.Text = lot(0)("prize_mny").ToString()
@@ -137,19 +151,20 @@ Public Class GdTests
         Assert.Equal("10001001", p.txt_pay_acc.Text)
         ' then undone in turn: the payment reversed, the approval cancelled, the winner deleted
         Ui.Answer = "Yes"
-        p.cmb_chit2.SelectedIndex = p.cmb_chit2.FindStringExact("Pooja 2027")
+        p.cmb_chit2.SelectedIndex = p.cmb_chit2.FindStringExact("Pooja 2027 B")
         p.grid_view.CurrentCell = p.grid_view.Rows(0).Cells("btn_delete")
         Assert.Equal("Deleted.", Ui.Shown(Sub() Ui.Key(p, "grid_view_CellContentClick", p.grid_view, New DataGridViewCellEventArgs(p.grid_view.CurrentCell.ColumnIndex, 0))).Last())
         Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=25 and dr_sub_code='" & w & "'"))
+        Assert.Equal(0, Scalar("select encashed_id from chit_members where memb_id='" & w & "'"))
         Ui.OpenMenu("GD approval")
         a = Forms.frm_gd_approv
-        a.cmb_chit2.SelectedIndex = a.cmb_chit2.FindStringExact("Pooja 2027")
+        a.cmb_chit2.SelectedIndex = a.cmb_chit2.FindStringExact("Pooja 2027 B")
         a.grid_view.CurrentCell = a.grid_view.Rows(0).Cells("btn_delete")
         Assert.Equal("Deleted.", Ui.Shown(Sub() Ui.Key(a, "grid_view_CellContentClick", a.grid_view, New DataGridViewCellEventArgs(a.grid_view.CurrentCell.ColumnIndex, 0))).Last())
         Assert.Equal(0, Scalar("select approv_id from lot_draw_deatils ld inner join dm on dm.dm_id=ld.dm_id where dm_status=11 and ent_id='" & w & "'"))
         Ui.OpenMenu("Lot winner")
         l = Forms.frm_lot_winner
-        l.cmb_chit2.SelectedIndex = l.cmb_chit2.FindStringExact("Pooja 2027")
+        l.cmb_chit2.SelectedIndex = l.cmb_chit2.FindStringExact("Pooja 2027 B")
         l.grid_view.CurrentCell = l.grid_view.Rows(0).Cells("btn_delete")
         Assert.Equal("Deleted...", Ui.Shown(Sub() Ui.Key(l, "grid_view_CellClick", l.grid_view, New DataGridViewCellEventArgs(l.grid_view.CurrentCell.ColumnIndex, 0))).Last())
         Ui.Answer = "OK"

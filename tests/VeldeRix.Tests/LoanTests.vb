@@ -228,33 +228,45 @@ Public Class LoanTests
     End Sub
     <Fact>
     Public Sub UncollectedLoanInterestIsClosedAtYearEndAndReversedInTheNext()
-        MemberTests.Apply("Member before the system", "Bindu S", 1701, "171")
-        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1701")
-        ' interest of 250.50 billed on 31 March and not recovered
-        Dim bill As New class_trans With {.t_type = 10, .t_date = #3/31/2026#, .description = "Loan interest"}
-        bill.arrayTrans.Rows.Add(11001005, id, 9, 1, 250.5, 1)
-        bill.arrayTrans.Rows.Add(61001005, id, 9, 0, 250.5, 2)
-        bill.arrayTransDetails.Rows.Add(11001005, id, 61001005, id, 9, 250.5, 1)
-        Ui.Answer = "Yes"
-        Ui.Shown(Sub() bill.TransSave())
-        Assert.True(bill.SaveMemberDues(#3/31/2026#, bill.t_id, bill.t_id, 9, id, 1701, "9", 11001005, 250.5, 1))
+        ' a loan type made on screen, whose three accounts share their last digits
+        NewLoanType("Festival advance", "FES", "10", "9")
+        Dim loan As Integer = Scalar("select acc_code from coa where acc_name='Loans - Festival advance'")
+        Assert.Equal(loan + 50000000, CInt(Scalar("select acc_code from coa where acc_name='Loans Interest Festival advance'")))
+        Assert.Equal(loan + 10000000, CInt(Scalar("select acc_code from coa where acc_name='Interest Receivable Festival advance'")))
+        ' interest of 250.50 and 100 billed to two members on 31 March and not recovered
+        Dim ids As New List(Of String)
+        For Each m In {(1701, "Bindu S", 250.5), (1702, "Sajan K", 100.0)}
+            MemberTests.Apply("Member before the system", m.Item2, m.Item1, CStr(m.Item1 - 1530))
+            Dim id As String = Scalar("select memb_id from memb_profile where emp_code=" & m.Item1)
+            ids.Add(id)
+            Dim bill As New class_trans With {.t_type = 10, .t_date = #3/31/2026#, .description = "Loan interest"}
+            bill.arrayTrans.Rows.Add(loan, id, 9, 1, m.Item3, 1)
+            bill.arrayTrans.Rows.Add(loan + 50000000, id, 9, 0, m.Item3, 2)
+            bill.arrayTransDetails.Rows.Add(loan, id, loan + 50000000, id, 9, m.Item3, 1)
+            Ui.Answer = "Yes"
+            Ui.Shown(Sub() bill.TransSave())
+            Assert.True(bill.SaveMemberDues(#3/31/2026#, bill.t_id, bill.t_id, 9, id, m.Item1, "9", loan, m.Item3, 1))
+        Next
         Ui.OpenMenu("Loan interest closing")
         Dim f = Forms.frm_yearlyAdjustment
         f.cmb_dt.SelectedValue = #3/31/2026#
-        f.cmb_acc.SelectedValue = "61001005"
-        Assert.Equal(1, f.grid_item.Rows.Count)
-        Assert.Equal("250.5", f.txt_tot.Text)
+        f.cmb_acc.SelectedValue = CStr(loan + 50000000)
+        Assert.Equal(2, f.grid_item.Rows.Count)
+        Assert.Equal("350.5", f.txt_tot.Text)
         Assert.Equal("Success", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
-        Assert.Equal(250.5D, CDec(Scalar("select sum(amount) from vw_trans where t_type=1001 and dr_code=21001005 and cr_code=11001005 and dr_sub_code='" & id & "'")))
+        ' the closing moves it from the type's loan account to its receivable
+        For Each id In ids
+            Assert.Equal(1L, Scalar("select count(*) from vw_trans where t_type=1001 and dr_code=" & loan + 10000000 & " and cr_code=" & loan & " and dr_sub_code='" & id & "'"))
+        Next
         ' the next year's opening entry moves it back to the loan
         Ui.OpenMenu("Loan interest opening")
         Dim o = Forms.frm_yearlyAdjustment
         o.cmb_dt.SelectedValue = #4/1/2026#
-        o.cmb_acc.SelectedValue = "21001005"
-        Assert.Equal(1, o.grid_item.Rows.Count)
+        o.cmb_acc.SelectedValue = CStr(loan + 10000000)
+        Assert.Equal(2, o.grid_item.Rows.Count)
         Assert.Equal("Success", Ui.Shown(Sub() o.btn_save.PerformClick()).Last())
         Ui.Answer = "OK"
-        Assert.True(Scalar("select ob_id from year_end_adjustments where sub_code='" & id & "'") > 0)
-        Assert.Equal(250.5D, CDec(Scalar("select sum(amount) from vw_trans where t_type=1002 and dr_code=11001005 and cr_code=21001005 and dr_sub_code='" & id & "'")))
+        Assert.True(Scalar("select ob_id from year_end_adjustments where sub_code='" & ids(0) & "'") > 0)
+        Assert.Equal(350.5D, CDec(Scalar("select sum(amount) from vw_trans where t_type=1002 and dr_code=" & loan & " and cr_code=" & loan + 10000000)))
     End Sub
 End Class
