@@ -5,8 +5,12 @@ Partial Public Class class_trans
         oDb.transbegin()
         If old_tid > 0 Then
             qry = "select * from receipts where t_id=" & old_tid
-            rpt_no = oDb.selectdata(qry)(0)("receipt_no")
-        Else
+            ' An entry with no receipt (an opening balance) is replaced under a new number.
+            For Each r As DataRow In oDb.selectdata(qry).Rows
+                rpt_no = r("receipt_no")
+            Next
+        End If
+        If rpt_no = 0 Then
             qry = "select coalesce (max(receipt_no)+1,1) as rpt_no from receipts where category='" & Replace(cat, "'", "''") & "'"
             rpt_no = oDb.selectdata(qry)(0)("rpt_no")
         End If

@@ -123,8 +123,18 @@ Partial Public Class frm_memb
         SaveApplication()
     End Sub
 
+    ''' <summary>Deletes the loaded application with its receipt, as the other screens delete an entry.</summary>
     Private Sub btn_delete_Click(sender As Object, e As EventArgs) Handles btn_delete.Click
-        If Val(txt_dmid.Text) > 0 AndAlso New class_entity().UpdateDmStatus(Val(txt_dmid.Text), 91) Then clean()
+        If Val(txt_dmid.Text) < 1 OrElse MsgBox("Are you sure you want to delete this item?", MsgBoxStyle.YesNo) = vbNo Then Exit Sub
+        oDb.transbegin()
+        If New class_entity().UpdateDmStatus(Val(txt_dmid.Text), 91) AndAlso New class_trans().DeleteTransData(Val(txt_tid.Text)) Then
+            oDb.transcommit()
+            MsgBox("Deleted.")
+            clean()
+        Else
+            oDb.transrollback()
+            MsgBox("Error in deletion")
+        End If
     End Sub
 
     Private Sub check_same_add_CheckedChanged(sender As Object, e As EventArgs) Handles check_same_add.CheckedChanged
@@ -169,6 +179,37 @@ Partial Public Class frm_memb
                 txt_tid.Text = s("share_tid")
                 txt_apply_share.Text = s("shares")
                 txt_appl_fee.Text = s("application_fee")
+            Next
+            ' The rest the save wrote: the districts under their states, the old membership, the
+            ' nominee, the property, the other society, and the receipt's payment (1 cash, 2 bank,
+            ' 3 cheque, 4 UPI) with its bank and reference, set after the mode that empties them.
+            For Each d In {(cmb_state, cmb_dist, r("res_distid")), (cmb_state2, cmb_per_dist, r("per_distid"))}
+                For Each s As DataRow In New class_entity().GetDistrict(" where dist_id=" & Val("" & d.Item3)).Rows
+                    d.Item1.SelectedValue = s("state_name")
+                    d.Item2.SelectedValue = "" & d.Item3
+                Next
+            Next
+            If Val("" & r("old_memb_no")) > 0 Then rad_oldmemb.Checked = True
+            txt_old_memb.Text = "" & r("old_memb_no")
+            txt_reason.Text = "" & r("can_reason")
+            For Each n As DataRow In oDb.selectdata("select * from memb_nominee where dm_id=@p0", r("dm_id")).Rows
+                txt_nom_name.Text = "" & n("nom_name") : txt_nom_relatn.Text = "" & n("nom_relation") : txt_nom_fathr.Text = "" & n("nom_father")
+            Next
+            For Each p As DataRow In oDb.selectdata("select * from memb_property where dm_id=@p0", r("dm_id")).Rows
+                For Each f In {(txt_prop_name, "property_name"), (txt_pro_area, "area"), (txt_pro_amsom, "pro_amsom"), (txt_pro_desom, "pro_desom"),
+                               (txt_survy_no, "survey_no"), (txt_resurvey_no, "resurvey_no"), (txt_est_price, "approx_value")}
+                    f.Item1.Text = "" & p(f.Item2)
+                Next
+            Next
+            For Each o As DataRow In oDb.selectdata("select * from other_society_share where dm_id=@p0", r("dm_id")).Rows
+                rad_othrsociety.Checked = True
+                txt_othrsociety.Text = "" & o("name_of_society") : txt_othrsociety_share.Text = "" & o("no_of_othr_shares")
+            Next
+            For Each p As DataRow In oDb.selectdata("select pay_mod, pay_ref, (select sub_code from t_details where t_id=@p0 and debit=1) as bank from receipts where t_id=@p0", Val(txt_tid.Text)).Rows
+                Dim modes = {rd_cash, rd_bank, rd_cheque, rd_upi}
+                modes(p("pay_mod") - 1).Checked = True
+                cmb_bank.SelectedValue = "" & p("bank")
+                txt_chqueno.Text = "" & p("pay_ref")
             Next
             btn_edit.Visible = True : btn_edit.Enabled = True
             btn_delete.Visible = True : btn_delete.Enabled = True

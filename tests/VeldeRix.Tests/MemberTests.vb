@@ -154,6 +154,7 @@ Public Class MemberTests
     Public Sub AMemberIsMappedToAnOfficeAndLeavesTheList()
         Apply("Member before the system", "Suma G", 508, "58")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=508")
+        oDb.execqry("update memb_profile set office_name='Treasury' where memb_id=@p0", id)
         Ui.OpenMenu("Office mapping")
         Dim f = Forms.office_mapping
         Assert.Equal({"Please select office"}, Ui.Shown(Sub() f.Button1.PerformClick()))
@@ -161,31 +162,78 @@ Public Class MemberTests
         f.cmb_memb.SelectedValue = id
         Assert.Equal({"Success"}, Ui.Shown(Sub() f.Button1.PerformClick()))
         Assert.Equal(1, Scalar("select office_id from member_office mo inner join dm on dm.dm_id=mo.dm_id where dm_status=11 and ent_id='" & id & "'"))
-        Assert.Contains(f.grid_office.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("ent_id").Value = id)
+        ' the list shows the office mapped to, not the member's own office text
+        Dim row = f.grid_office.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
+        Assert.Equal(Scalar("select office_name from offices where office_id=1"), row.Cells("office_name").Value)
         Assert.Equal(-1, f.cmb_memb.FindStringExact("Suma G"))
     End Sub
 
     <Fact>
     Public Sub AnApplicationIsLoadedByEmployeeCodeEditedAndDeleted()
-        Apply("New member", "Tomy A", 509)
-        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=509")
+        ' an application paid by bank, with every detail
+        Dim bank = BankTests.NewBank("Federal Bank Aluva")
         Ui.OpenMenu("New member")
         Dim f = Forms.frm_memb
+        f.txt_memb_name.Text = "Tomy A"
+        f.emp_code.Text = "509"
+        f.txt_apply_share.Text = "4"
+        f.txt_appl_fee.Text = "10"
+        f.cmb_state.SelectedValue = "Tamil Nadu"
+        f.cmb_dist.SelectedValue = "16"
+        f.txt_nom_name.Text = "Mary A"
+        f.txt_prop_name.Text = "Plot 7"
+        f.rad_othrsociety.Checked = True
+        f.txt_othrsociety.Text = "Aluva SCB"
+        f.txt_othrsociety_share.Text = "3"
+        f.rd_bank.Checked = True
+        f.cmb_bank.SelectedValue = bank
+        f.txt_chqueno.Text = "77077"
+        Assert.Equal({"Saved.", "preview"}, Ui.Shown(Sub() f.btn_save_memb.PerformClick()))
+        Dim id As String = Scalar("select memb_id from memb_profile where emp_code=509")
+        ' loaded by Enter and edited, it keeps every field and stays a bank receipt
         f.emp_code.Text = "509"
         Ui.Key(f, "emp_code_KeyUp", f.emp_code, New KeyEventArgs(Keys.Enter))
         Assert.Equal("Tomy A", f.txt_memb_name.Text)
-        Assert.Equal("4", f.txt_apply_share.Text)
         f.txt_fathr.Text = "Antony"
         Assert.Equal({"Saved.", "preview"}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
         Dim live = "select {0} from memb_profile mp inner join dm on dm.dm_id=mp.dm_id where dm_status=11 and emp_code=509"
         Assert.Equal("Antony", Scalar(String.Format(live, "memb_father")))
         Assert.Equal(id, Scalar(String.Format(live, "memb_id")))
-        ' the edit replaced the receipt, keeping one live receipt for the member
-        Assert.Equal(1L, Scalar("select count(*) from shares_applied s inner join t_master t on t.t_id=s.t_id where t_status=11 and member_id='" & id & "'"))
+        Assert.Equal(16, Scalar(String.Format(live, "res_distid")))
+        Dim dm = Scalar(String.Format(live, "mp.dm_id"))
+        Assert.Equal("Mary A", Scalar("select nom_name from memb_nominee where dm_id=" & dm))
+        Assert.Equal("Plot 7", Scalar("select property_name from memb_property where dm_id=" & dm))
+        Assert.Equal("Aluva SCB", Scalar("select name_of_society from other_society_share where dm_id=" & dm))
+        ' one live receipt for the member, by bank
+        Dim tid = Scalar("select s.t_id from shares_applied s inner join t_master t on t.t_id=s.t_id where t_status=11 and member_id='" & id & "'")
+        Assert.Equal("77077", Scalar("select pay_ref from receipts where t_id=" & tid))
+        Assert.Equal(bank, Scalar("select sub_code from t_details where debit=1 and t_id=" & tid))
+        ' loaded again and cleared, a new cash application leaves that receipt alone
+        Ui.Key(f, "emp_code_KeyUp", f.emp_code, New KeyEventArgs(Keys.Enter))
+        f.btn_clear.PerformClick()
+        f.txt_memb_name.Text = "Jose K"
+        f.emp_code.Text = "503"
+        f.txt_apply_share.Text = "2"
+        f.txt_appl_fee.Text = "10"
+        Assert.Equal({"Saved.", "preview"}, Ui.Shown(Sub() f.btn_save_memb.PerformClick()))
+        Assert.Equal(11, Scalar("select t_status from t_master where t_id=" & tid))
+        ' deleted after a question, it takes its receipt with it
         f.emp_code.Text = "509"
         Ui.Key(f, "emp_code_KeyUp", f.emp_code, New KeyEventArgs(Keys.Enter))
-        f.btn_delete.PerformClick()
+        Ui.Answer = "Yes"
+        Assert.Equal({"Are you sure you want to delete this item?", "Deleted."}, Ui.Shown(Sub() f.btn_delete.PerformClick()))
+        Ui.Answer = "OK"
         Assert.Equal(0L, Scalar(String.Format(live, "count(*)")))
+        Assert.Equal(91, Scalar("select t_status from t_master where t_id=" & tid))
+        ' a member from before the system, loaded on this screen, is edited too
+        Apply("Member before the system", "Ravi P", 531, "531")
+        Ui.OpenMenu("New member")
+        f = Forms.frm_memb
+        f.emp_code.Text = "531"
+        Ui.Key(f, "emp_code_KeyUp", f.emp_code, New KeyEventArgs(Keys.Enter))
+        f.txt_office.Text = "Collectorate"
+        Assert.Equal("Saved.", Ui.Shown(Sub() f.btn_edit.PerformClick()).First())
+        Assert.Equal("Collectorate", Scalar(String.Format(live.Replace("509", "531"), "office_name")))
     End Sub
 
     <Fact>
