@@ -135,7 +135,11 @@ Public Class LoanTests
     Public Sub AnExistingLoanIsEnteredWithItsScheduleAndToppedUp()
         NewLoanType("Marriage loan", "MRL", "24", "12")
         MemberTests.Apply("Member before the system", "Jaya P", 1601, "161")
+        MemberTests.Apply("Member before the system", "Ravi K", 1602, "162")
+        MemberTests.Apply("Member before the system", "Guar A", 1603, "163")
+        MemberTests.Apply("Member before the system", "Guar B", 1604, "164")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1601")
+        Dim id2 As String = Scalar("select memb_id from memb_profile where emp_code=1602")
         Ui.OpenMenu("Existing loan")
         Dim f = Forms.frm_existing_loan
         f.cmb_loantype.SelectedIndex = f.cmb_loantype.FindStringExact("Marriage loan")
@@ -144,42 +148,79 @@ Public Class LoanTests
         Assert.Equal("Jaya P", f.txt_borrowr.Text)
         Assert.Equal({"Please enter the interest rate" & vbNewLine & "Please enter the balance amount" & vbNewLine & "Please enter the loan amount" & vbNewLine & "Please enter the emi" & vbNewLine},
                      Ui.Shown(Sub() f.btn_save.PerformClick()))
-        f.txt_loan_no.Text = "7"
-        f.txt_loan_amnt.Text = "60000"
-        Ui.Key(f, "txt_loan_amnt_KeyUp", f.txt_loan_amnt, New KeyEventArgs(Keys.D0))
+        Dim enter = Sub(no As String, amount As String)
+                        f.txt_loan_no.Text = no
+                        f.txt_loan_amnt.Text = amount
+                        Ui.Key(f, "txt_loan_amnt_KeyUp", f.txt_loan_amnt, New KeyEventArgs(Keys.D0))
+                        f.txt_balance.Text = "40000"
+                        f.txt_intrst_rt.Text = "12"
+                        f.txt_emi.Text = "5000"
+                        f.txt_period.Text = "12"
+                        f.txt_dt.Value = #1/10/2025#
+                        f.txt_guarno_1.Text = "163"
+                        Ui.Key(f, "txt_guarno_1_Leave", f.txt_guarno_1, EventArgs.Empty)
+                        f.txt_guar_no2.Text = "164"
+                        Ui.Key(f, "txt_guar_no2_Leave", f.txt_guar_no2, EventArgs.Empty)
+                        Ui.Answer = "Yes"
+                        Assert.Equal("Success..", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
+                        Ui.Answer = "OK"
+                    End Sub
+        enter("7", "60000")
         Assert.Equal("420", f.txt_insurance.Text)
-        f.txt_balance.Text = "40000"
-        f.txt_intrst_rt.Text = "12"
-        f.txt_emi.Text = "5000"
-        f.txt_period.Text = "12"
-        f.txt_dt.Value = #1/10/2025#
-        Ui.Answer = "Yes"
-        Assert.Equal("Success..", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
         Dim acc = Scalar("select acc_code from loan_application where ent_id='" & id & "'")
-        Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
+        Dim opening = "select coalesce(sum(amount),0) from vw_trans where dr_code=" & acc & " and dr_sub_code='{0}' and cr_code=40001003"
+        Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id))))
         ' eight instalments of 5,000 on the balance
         Assert.Equal(8L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
         Assert.Equal(40000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
-        ' the top-up finds the loan, adds 10,000 over ten instalments and rebuilds the schedule
-        Ui.OpenMenu("Loan top-up")
-        Dim t = Forms.frm_loan_topup
-        t.cmb_loantype.SelectedIndex = t.cmb_loantype.FindStringExact("Marriage loan")
-        t.txt_empcode.Text = "1601"
-        Ui.Key(t, "txt_empcode_Leave", t.txt_empcode, EventArgs.Empty)
-        Assert.Equal("40000", t.txt_paid_amnt.Text)
-        Assert.Equal("20000", t.txt_availb_amnt.Text)
-        t.txt_loan_required.Text = "10000"
-        t.txt_intstal.Text = "10"
-        Ui.Key(t, "txt_intstal_KeyUp", t.txt_intstal, New KeyEventArgs(Keys.D0))
-        Assert.Equal("5000", t.txt_emi.Text)
-        t.rd_cash.Checked = True
-        Assert.Equal("Succes", Ui.Shown(Sub() t.btn_save.PerformClick()).Last())
+        ' the loan is chosen on its screen, the screen cleared, and a second member's loan entered: the first stays
+        Dim pick = Sub(name As String)
+                       Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("borrower").Value = name)
+                       f.grid_view.CurrentCell = row.Cells("btn_select")
+                       Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_select").ColumnIndex, row.Index))
+                   End Sub
+        pick("Jaya P")
+        f.btn_clear.PerformClick()
+        f.txt_empcode.Text = "1602"
+        Ui.Key(f, "txt_empcode_Leave", f.txt_empcode, EventArgs.Empty)
+        enter("8", "60000")
+        Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id))))
+        Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id2))))
+        ' its EMI corrected: the schedule follows, and it comes back with its own two guarantors
+        pick("Jaya P")
+        f.txt_emi.Text = "8000"
+        Ui.Answer = "Yes"
+        Assert.Equal("Success..", Ui.Shown(Sub() f.btn_edit.PerformClick()).Last())
         Ui.Answer = "OK"
+        Assert.Equal(5L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
+        Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id))))
+        pick("Jaya P")
+        Assert.Equal({"163", "164"}, {f.txt_guarno_1.Text, f.txt_guar_no2.Text})
+        ' the top-up finds the loan, adds 10,000 over ten instalments and rebuilds the schedule
+        Dim giveTopUp = Sub(emp As String)
+                        Ui.OpenMenu("Loan top-up")
+                        Dim u = Forms.frm_loan_topup
+                        u.cmb_loantype.SelectedIndex = u.cmb_loantype.FindStringExact("Marriage loan")
+                        u.txt_empcode.Text = emp
+                        Ui.Key(u, "txt_empcode_Leave", u.txt_empcode, EventArgs.Empty)
+                        Assert.Equal("40000", u.txt_paid_amnt.Text)
+                        Assert.Equal("20000", u.txt_availb_amnt.Text)
+                        u.txt_loan_required.Text = "10000"
+                        u.txt_intstal.Text = "10"
+                        Ui.Key(u, "txt_intstal_KeyUp", u.txt_intstal, New KeyEventArgs(Keys.D0))
+                        Assert.Equal("5000", u.txt_emi.Text)
+                        u.rd_cash.Checked = True
+                        Ui.Answer = "Yes"
+                        Assert.Equal("Succes", Ui.Shown(Sub() u.btn_save.PerformClick()).Last())
+                        Ui.Answer = "OK"
+                    End Sub
+        giveTopUp("1601")
         Assert.Equal(10000D, CDec(Scalar("select sum(amount) from vw_trans where t_type=49 and dr_code=" & acc & " and cr_code=10001001")))
         Assert.Equal(50000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
         ' the existing loan's opening entry stays live
-        Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
-        ' the top-up is listed and deleted: the earlier schedule comes back
+        Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id))))
+        ' the top-up is listed once and deleted: the earlier schedule and the current payment row come back
+        Dim t = Forms.frm_loan_topup
         t.dt_from.Value = Now.AddDays(-1)
         t.Button1.PerformClick()
         Dim topup = t.grid_loan.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ent_name").Value = "Jaya P")
@@ -189,6 +230,11 @@ Public Class LoanTests
         Ui.Answer = "OK"
         Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=49 and dr_sub_code='" & id & "'"))
         Assert.Equal(40000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
+        Dim loan = Scalar("select loan_id from loan_application where ent_id='" & id & "'")
+        Assert.Equal(11, Scalar("select t_status from loan_payment lp inner join t_master t on t.t_id=lp.t_id where is_live=1 and loan_id=" & loan))
+        ' then both loans take a top-up
+        giveTopUp("1602")
+        giveTopUp("1601")
         ' excess interest of 150 is credited back to the loan
         Ui.OpenMenu("Interest refund")
         Dim r = Forms.frm_int_refund
@@ -196,35 +242,21 @@ Public Class LoanTests
         Assert.Equal({"Enter Member No."}, Ui.Shown(Sub() r.Button1.PerformClick()))
         r.txt_mno.Text = "161"
         Assert.Empty(Ui.Shown(Sub() r.Button1.PerformClick()))
-        Assert.Equal(Scalar("select loan_id from loan_application where ent_id='" & id & "'").ToString(), r.txt_loan_id.Text)
+        Assert.Equal(loan.ToString(), r.txt_loan_id.Text)
         r.txt_int.Text = "150"
         Ui.Answer = "Yes"
         Ui.Shown(Sub() r.Button2.PerformClick())
         Ui.Answer = "OK"
         Assert.Equal(150D, CDec(Scalar("select sum(amount) from vw_trans where t_type=52 and dr_code=" & acc + 50000000 & " and cr_code=" & acc & " and cr_sub_code='" & id & "'")))
-        ' the loan is chosen on its screen and its EMI corrected: the schedule follows
+        ' the second loan, listed afresh, is deleted with its opening entry
         Ui.OpenMenu("Existing loan")
         f = Forms.frm_existing_loan
         f.cmb_loantype.SelectedIndex = f.cmb_loantype.FindStringExact("Marriage loan")
-        Dim pick = Sub()
-                       Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("borrower").Value = "Jaya P")
-                       f.grid_view.CurrentCell = row.Cells("btn_select")
-                       Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(row.Cells("btn_select").ColumnIndex, row.Index))
-                   End Sub
-        pick()
-        Assert.Equal("Jaya P", f.txt_borrowr.Text)
-        f.txt_emi.Text = "8000"
-        Ui.Answer = "Yes"
-        Assert.Equal("Success..", Ui.Shown(Sub() f.btn_edit.PerformClick()).Last())
-        Ui.Answer = "OK"
-        Assert.Equal(5L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
-        Assert.Equal(40000D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003")))
-        ' the edited loan, listed afresh, is deleted with its opening entry
-        pick()
+        pick("Ravi K")
         Ui.Answer = "Yes"
         Assert.Equal("Success...", Ui.Shown(Sub() f.btn_delete.PerformClick()).Last())
         Ui.Answer = "OK"
-        Assert.Equal(0L, Scalar("select count(*) from vw_trans where dr_code=" & acc & " and dr_sub_code='" & id & "' and cr_code=40001003"))
+        Assert.Equal(0D, CDec(Scalar(String.Format(opening, id2))))
     End Sub
     <Fact>
     Public Sub UncollectedLoanInterestIsClosedAtYearEndAndReversedInTheNext()
