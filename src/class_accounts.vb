@@ -1025,7 +1025,7 @@ inner join
         End If
         Dim sql As String
         sql = "select rb.t_id, sum(interest_amt) as amt ,rb.ent_id,memb_name,memb_no  from rbs_interest rb inner join vw_members vm 
-        on vm.memb_id=rb.ent_id where interest_upto='" & Ymd(CDate(chk_dt)) & "' and (transfered_id=0  or transfered_id is null) group by rb.t_id, rb.ent_id,memb_name,memb_no
+        on vm.memb_id=rb.ent_id where interest_upto='" & Ymd(CDate(chk_dt)) & "' and (transfered_id=0  or transfered_id is null) and rb.t_id in (select t_id from t_master where t_status=11) group by rb.t_id, rb.ent_id,memb_name,memb_no
             order by memb_no"
         Return oDb.selectdata(sql)
     End Function

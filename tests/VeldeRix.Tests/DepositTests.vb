@@ -6,16 +6,24 @@ Public Class DepositTests
         Dim f = Forms.Ob_setup_others
         f.dt1.Value = #6/15/2026#
         f.txt_descri.Text = "Expense adjusted"
-        For Each line In {(80002001, "250.75", True), (10001001, "250.75", False)}
-            f.cmb_acc.SelectedValue = CStr(line.Item1)
-            f.txt_amt.Text = line.Item2
-            If line.Item3 Then f.rad_debit.Checked = True Else f.rad_credit.Checked = True
-            f.btn_add.PerformClick()
-        Next
+        Dim add = Sub(acc As Integer, amt As String, debit As Boolean)
+                      f.cmb_acc.SelectedValue = CStr(acc)
+                      f.txt_amt.Text = amt
+                      If debit Then f.rad_debit.Checked = True Else f.rad_credit.Checked = True
+                      f.btn_add.PerformClick()
+                  End Sub
+        ' two debits and a credit; the credit is taken off with X and entered again
+        add(80002001, "200.50", True)
+        add(80002001, "50.25", True)
+        add(10001001, "250.75", False)
+        Assert.Equal("250.75", f.txt_dr_tot.Text)
+        Ui.Key(f, "grid_items_CellClick", f.grid_items, New DataGridViewCellEventArgs(f.grid_items.Columns("del").Index, 2))
+        Assert.Empty(Ui.Shown(Sub() add(10001001, "250.75", False)))
+        Assert.Equal(3, f.grid_items.Rows.Count)
         Ui.Answer = "Yes"
         Ui.Shown(Sub() f.btn_save.PerformClick())
         Ui.Answer = "OK"
-        Dim t As DataTable = oDb.selectdata("select t_type, amount from vw_trans where description='Expense adjusted'")
+        Dim t As DataTable = oDb.selectdata("select t_type, sum(amount) as amount from vw_trans where description='Expense adjusted' group by t_type")
         Assert.Equal(ENUM_TRANSACTION.JOURNAL, CType(t(0)("t_type"), ENUM_TRANSACTION))
         Assert.Equal(250.75D, CDec(t(0)("amount")))
     End Sub
@@ -105,6 +113,12 @@ Public Class DepositTests
         Assert.Equal(fds(0)("fd_acc_no"), fds(1)("fd_acc_no"))
         Assert.Equal(1800D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=80001001 and cr_sub_code='" & id & "'")))
         Assert.Equal(26800D + 25000D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=41001001 and cr_sub_code='" & id & "'")))
+        ' at the year end only the renewal is charged interest, not the FD it renewed
+        Ui.OpenMenu("Deposit interest")
+        Dim y = Forms.frm_fd_interest
+        y.txt_dt.SelectedValue = #3/31/2027#
+        y.rad_fd.Checked = True
+        Assert.Equal(1, y.grid_view.Rows.Cast(Of DataGridViewRow).Count(Function(x) x.Cells("ent_id").Value = id))
         ' the renewed FD is then paid back, and listed among the withdrawals
         Dim dep = Scalar("select max(dep_id) from fd_receives where ent_id='" & id & "'")
         Ui.OpenMenu("FD withdrawal")
@@ -155,7 +169,17 @@ Public Class DepositTests
         Assert.Equal(1800D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=41001004 and cr_sub_code='" & id & "'")))
         Assert.Equal(180D, CDec(Scalar("select sum(amount) from vw_trans where cr_code=42001004 and cr_sub_code='" & id & "'")))
         Assert.Equal(180D, CDec(Scalar("select interest_amt from rbs_interest ri inner join t_master t on t.t_id=ri.t_id where t_status=11 and ent_id='" & id & "'")))
-        Assert.Equal(#3/31/2025#, Scalar("select interest_upto from rbs_interest ri inner join t_master t on t.t_id=ri.t_id where t_status=11 and ent_id='" & id & "'"))
+        ' the interest is offered at the opening of the year 01-04-2025 and moved into the deposit
+        Ui.OpenMenu("RBS interest opening")
+        Dim o = Forms.frm_rbs_int_opening_entry
+        o.cmb_yr.SelectedIndex = o.cmb_yr.FindStringExact("01-04-2025")
+        o.Button1.PerformClick()
+        Dim offered = o.grid_rbs.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
+        Assert.Equal(180D, CDec(offered.Cells("amt").Value))
+        Ui.Answer = "Yes"
+        Assert.Equal("Success", Ui.Shown(Sub() o.Button2.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(180D, CDec(Scalar("select sum(amount) from vw_trans where t_type=1002 and dr_code=42001004 and cr_code=41001004 and cr_sub_code='" & id & "'")))
     End Sub
     <Fact>
     Public Sub TheYearsRdInterestIsPostedForEachDeposit()
@@ -181,6 +205,10 @@ Public Class DepositTests
         Assert.Equal("Success.", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
         Assert.Equal(amt, CDec(Scalar("select sum(amount) from vw_trans where t_type=67 and dr_code=80001002 and dr_sub_code='" & id & "'")))
         Assert.Equal(#3/31/2027#, Scalar("select max(paid_upto) from rd_interest where ent_id='" & id & "'"))
+        ' the interest is no instalment: the instalments due still count from the opening
+        Ui.OpenMenu("RD instalments due")
+        Dim due = Forms.frm_rd_payment_all.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("depositor").Value = "Sumi G")
+        Assert.Equal(DateDiff(DateInterval.Month, #11/10/2026#, Now), CLng(due.Cells("due_mnth").Value))
     End Sub
     <Fact>
     Public Sub RbsMembersJoinAndLeaveAndTheirInterestMovesIntoTheDeposit()
