@@ -10,7 +10,9 @@ Partial Public Class frm_sales
         Dim obj As New class_trans
         ' Val turns a blank or non-numeric receipt number into 0, so the query still runs and
         ' simply finds no rows.
-        Dim dt As DataTable = obj.GetReceiptDetails(" and receipt_no=" & Val(txt_search_rpt.Text) & " ")
+        ' Credit sales are numbered in series A and the others in B, each from 1: the series is the
+        ' one of the payment mode chosen, so that two receipts of one number do not mix.
+        Dim dt As DataTable = obj.GetReceiptDetails(" and receipt_no=" & Val(txt_search_rpt.Text) & " and category='" & If(rad_credit.Checked, "A", "B") & "'")
 
         If dt.Rows.Count > 0 Then
 

@@ -133,6 +133,18 @@ Public Class StockTests
         Ui.Answer = "OK"
         Assert.Equal(10D, CDec(Scalar("select sum(stock_in) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id where item_name='Coconut oil'")))
         Assert.Equal(1500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and cr_code=44001001 and cr_sub_code='" & supplier & "'")))
+        ' reopened from the list it is still on credit, and an edit keeps the supplier's credit
+        Ui.OpenMenu("Stock purchase")
+        f = Forms.frm_item_puchase
+        f.Button1.PerformClick()
+        Dim bill = f.grid_view1.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("grid_invoice").Value = "INV-77")
+        f.grid_view1.CurrentCell = bill.Cells("btn_select")
+        Ui.Key(f, "grid_view1_CellClick", f.grid_view1, New DataGridViewCellEventArgs(bill.Cells("btn_select").ColumnIndex, bill.Index))
+        Assert.True(f.rad_credit.Checked)
+        Ui.Answer = "Yes"
+        Assert.Equal("Success.", Ui.Shown(Sub() f.btn_edit.PerformClick()).Last())
+        Ui.Answer = "OK"
+        Assert.Equal(1500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and cr_code=44001001 and cr_sub_code='" & supplier & "'")))
         ' four bottles go back on credit
         Ui.OpenMenu("Purchase returns")
         Dim r = Forms.frm_purchase_returs
@@ -150,7 +162,7 @@ Public Class StockTests
         Ui.Answer = "Yes"
         Assert.Equal("Success.", Ui.Shown(Sub() r.Button1.PerformClick()).Last())
         Ui.Answer = "OK"
-        Assert.Equal(6D, CDec(Scalar("select sum(stock_in)-sum(stock_out) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id where item_name='Coconut oil'")))
+        Assert.Equal(6D, Stock("Coconut oil"))
         Assert.Equal(600D, CDec(Scalar("select sum(amount) from vw_trans where t_type=53 and dr_code=44001001 and dr_sub_code='" & supplier & "'")))
         ' the supplier's bill, less the return, is then paid in cash
         Ui.OpenMenu("Other payments")
@@ -199,6 +211,7 @@ Public Class StockTests
     <Fact>
     Public Sub GroupsItemsAndSuppliersAreMade()
         Dim id = NewItem("Grocery", "Rice 5kg")
+        NewItem("Grocery", "Rice bran oil")
         Assert.Equal("Grocery", Scalar("select group_name from stock_items si inner join stock_group sg on sg.group_id=si.group_id where item_id=" & id))
         Ui.OpenMenu("Stock groups")
         Forms.frm_stock_group.txt_group.Text = "grocery"
@@ -212,16 +225,21 @@ Public Class StockTests
         s.txt_gst.Text = "32ABCDE"
         Assert.Equal({"Saved."}, Ui.Shown(Sub() s.btn_save.PerformClick()))
         Assert.Equal("32ABCDE", Scalar("select gst_no from suppliers s inner join entities e on e.ent_id=s.supplier_id where ent_name='Kerala Traders'"))
+        ' the next supplier starts from empty boxes
+        Assert.Equal({"", "", "", "", ""}, {s.txt_name.Text, s.txt_add.Text, s.txt_gst.Text, s.txt_pan.Text, s.txt_email.Text})
         s.txt_name.Text = "Kerala Traders"
         Assert.Equal({"Already exist."}, Ui.Shown(Sub() s.btn_save.PerformClick()))
         ' a billing item is looked up by part of its name, typed a key at a time: the list opens
         ' on the first key and narrows, and the item is picked from it
         Ui.OpenMenu("Billing items")
-        For Each typed In {"r", "ri", "ric", "rice"}
+        For Each typed In {"r", "ri"}
             Forms.frm_bill_item.txt_itm_name.Text = typed
         Next
         Dim l = Forms.item_list
         Assert.True(l.Visible)
+        Assert.Equal(2, l.grid_items.Rows.Count)
+        ' and narrows as one types in its own box
+        l.txt_itm_name.Text = "rice 5"
         Dim row = l.grid_items.Rows.Cast(Of DataGridViewRow).Single()
         Ui.Key(l, "grid_items_CellDoubleClick", l.grid_items, New DataGridViewCellEventArgs(0, row.Index))
         Assert.Equal(CStr(id), Forms.frm_bill_item.txt_item_code.Text)
@@ -234,9 +252,11 @@ Public Class StockTests
         f.txt_qty.Text = qty
         Ui.Key(f, "txt_rt_TextChanged", f.txt_qty, New KeyEventArgs(Keys.D0))
         Ui.Key(f, "txt_qty_KeyPress", f.txt_qty, New KeyPressEventArgs(Chr(13)))
+        ' the Enter comes up on the emptied item name, and is let pass
+        Assert.Empty(Ui.Shown(Sub() Ui.Key(f, "txt_itm_name_KeyUp", f.txt_itm_name, New KeyEventArgs(Keys.Enter))))
     End Sub
     Private Shared Function Stock(item As String) As Decimal
-        Return CDec(Scalar("select sum(stock_in)-sum(stock_out) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id where item_name='" & item & "'"))
+        Return CDec(Scalar("select sum(stock_in)-sum(stock_out) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id inner join t_master t on t.t_id=sm.t_id where t_status=11 and item_name='" & item & "'"))
     End Function
     <Fact>
     Public Sub ASavedReceiptTakesBackSomeItemsAndThenAll()
@@ -244,16 +264,25 @@ Public Class StockTests
             NewItem("Writing", it.Item1)
             OpeningStock("Writing", it.Item1, 20, it.Item2)
         Next
+        Dim bank = BankTests.NewBank("South Indian Bank Irinjalakuda")
         MemberTests.Apply("Member before the system", "Ajith C", 803, "83")
+        MemberTests.Apply("Member before the system", "Beena D", 804, "84")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=803")
+        Dim id2 As String = Scalar("select memb_id from memb_profile where emp_code=804")
         Ui.OpenMenu("Sales")
         Dim f = Forms.frm_sales
-        ' the member is found by member number
+        ' the member is found by member number, by Enter on the employee code or on the name
         f.txt_memb_code.Text = "9083"
         Assert.Equal({"Invalid member number"}, Ui.Shown(Sub() Ui.Key(f, "txt_memb_code_Leave", f.txt_memb_code, EventArgs.Empty)))
         f.txt_memb_code.Text = "83"
         Ui.Key(f, "txt_memb_code_Leave", f.txt_memb_code, EventArgs.Empty)
         Assert.Equal("803", f.txt_emp_code.Text)
+        f.txt_emp_name.Text = "beena d"
+        Ui.Key(f, "txt_emp_name_KeyUp", f.txt_emp_name, New KeyEventArgs(Keys.Enter))
+        Assert.Equal("804", f.txt_emp_code.Text)
+        f.txt_emp_code.Text = "803"
+        Ui.Key(f, "txt_emp_code_KeyUp", f.txt_emp_code, New KeyEventArgs(Keys.Enter))
+        Assert.Equal("Ajith C", f.txt_emp_name.Text)
         AddToBill(f, "ink pen", "2")
         AddToBill(f, "eraser", "4")
         AddToBill(f, "ruler", "1")
@@ -271,33 +300,64 @@ Public Class StockTests
         Assert.Equal("40", f.txt_rpt_tot.Text)
         f.rad_credit.Checked = True
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
-        ' the receipt is found by its number and printed again, then the erasers are returned, then the rest
-        Dim rpt = "select receipt_no from receipts r inner join t_master t on t.t_id=r.t_id inner join t_details d on d.t_id=t.t_id where t_status=11 and t_type=18 and d.sub_code='" & id & "'"
-        f.txt_search_rpt.Text = Scalar(rpt)
+        ' the second member's sale is paid by bank, naming the bank and the reference
+        f.txt_emp_code.Text = "804"
+        Ui.Key(f, "txt_emp_code_KeyUp", f.txt_emp_code, New KeyEventArgs(Keys.Enter))
+        AddToBill(f, "ruler", "3")
+        f.rd_bank.Checked = True
+        Assert.True(f.pnl_paybnk.Enabled And f.pnl_cheque.Enabled)
+        f.cmb_bank.SelectedValue = bank
+        f.txt_chqueno.Text = "5566"
+        Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
+        Assert.Equal(24D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and dr_code=10002001 and dr_sub_code='" & bank & "' and cr_sub_code='" & id2 & "'")))
+        Dim sale = "select {0} from receipts r inner join t_master t on t.t_id=r.t_id inner join t_details d on d.t_id=t.t_id where t_status=11 and t_type=18 and d.sub_code='{1}'"
+        ' the credit receipt is found by its number and printed again, then the erasers are returned
+        Dim no = Scalar(String.Format(sale, "receipt_no", id))
+        f.rad_credit.Checked = True
+        f.txt_search_rpt.Text = no
         f.btn_search.PerformClick()
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_dupe.PerformClick()))
-        For Each round In {1, 2}
-            f.txt_search_rpt.Text = Scalar(rpt)
-            f.btn_search.PerformClick()
-            Assert.True(f.butn_delete.Visible)
-            For Each row As DataGridViewRow In f.grid_view.Rows
-                If round = 2 Or row.Cells("itm_name").Value = "Eraser" Then
-                    row.Cells("chk").Value = True
-                    Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(f.grid_view.Columns("chk").Index, row.Index))
-                End If
-            Next
-            If round = 1 Then
-                Assert.Equal("20", f.txt_rpt_tot.Text)
-                Assert.Equal({"preview"}, Ui.Shown(Sub() f.bt_edit.PerformClick()))
-                Assert.Equal(20D, Stock("Eraser"))
-                Assert.Equal(20D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and cr_sub_code='" & id & "'")))
-                Assert.Equal(1L, Scalar("select count(*) from sales_details where ent_id='" & id & "'"))
-            Else
-                Assert.Equal({"Deleted"}, Ui.Shown(Sub() f.bt_edit.PerformClick()))
-                Assert.Equal(20D, Stock("Ink pen"))
-                Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=18 and cr_sub_code='" & id & "'"))
-            End If
-        Next
+        f.rad_credit.Checked = True
+        f.txt_search_rpt.Text = no
+        f.btn_search.PerformClick()
+        Assert.True(f.butn_delete.Visible And f.btn_edit.Enabled)
+        Assert.True(f.rad_credit.Checked)
+        f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("itm_name").Value = "Eraser").Cells("chk").Value = True
+        Assert.Equal({"preview"}, Ui.Shown(Sub() f.bt_edit.PerformClick()))
+        Assert.Equal(20D, Stock("Eraser"))
+        Dim tid = Scalar(String.Format(sale, "t.t_id", id))
+        Assert.Equal(20D, CDec(Scalar("select sum(amount) from t_details where debit=1 and t_id=" & tid)))
+        Assert.Equal(20D, CDec(Scalar("select sum(amount) from vw_trans where t_id=" & tid & " and dr_code=21001000 and cr_sub_code='" & id & "'")))
+        Assert.Equal(20D, CDec(Scalar("select sum(amount) from member_dues m inner join t_master t on t.t_id=m.t_id where t_status=11 and acc_code=21001000 and ent_id='" & id & "'")))
+        Assert.Equal({"A", no.ToString(), "Ajith C"}, {Scalar("select category from receipts where t_id=" & tid), Scalar("select receipt_no from receipts where t_id=" & tid).ToString(), Scalar("select payee from receipts where t_id=" & tid)})
+        Assert.Equal(1L, Scalar("select count(*) from sales_details where ent_id='" & id & "'"))
+        Assert.Equal(0L, Scalar("select count(*) from stock_trans_details sd inner join stock_items si on si.item_id=sd.item_id where item_name='Eraser' and sd.t_id=" & tid))
+        ' the bank receipt is found with its bank, edited, then returned whole
+        Dim no2 = Scalar(String.Format(sale, "receipt_no", id2))
+        Assert.Equal(no, no2)
+        f.rd_cash.Checked = True
+        f.txt_search_rpt.Text = no2
+        f.btn_search.PerformClick()
+        Assert.True(f.rd_bank.Checked)
+        Assert.Equal(bank, f.cmb_bank.SelectedValue)
+        Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
+        Assert.Equal(24D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and dr_code=10002001 and dr_sub_code='" & bank & "' and cr_sub_code='" & id2 & "'")))
+        Assert.Equal(17D, Stock("Ruler"))
+        f.rd_cash.Checked = True
+        f.txt_search_rpt.Text = no2
+        f.btn_search.PerformClick()
+        Assert.Equal({"Deleted"}, Ui.Shown(Sub() f.butn_delete.PerformClick()))
+        Assert.Equal(20D, Stock("Ruler"))
+        Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=18 and cr_sub_code='" & id2 & "'"))
+        Assert.Equal(0L, Scalar("select count(*) from sales_details where ent_id='" & id2 & "'"))
+        Assert.Equal("", f.txt_bill_id.Text)
+        ' the rest of the credit receipt comes back too
+        f.rad_credit.Checked = True
+        f.txt_search_rpt.Text = no
+        f.btn_search.PerformClick()
+        Assert.Equal({"Deleted"}, Ui.Shown(Sub() f.butn_delete.PerformClick()))
+        Assert.Equal(20D, Stock("Ink pen"))
+        Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=18 and cr_sub_code='" & id & "'"))
     End Sub
     <Fact>
     Public Sub ACashPurchaseIsReopenedAndItsQuantityCorrected()
