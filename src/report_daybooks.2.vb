@@ -297,6 +297,7 @@ Partial Public Class report_daybooks
         g.ScaleTransform(2, 2)
         Dim s As New Printing.PrintPageEventArgs(g, e.MarginBounds, page, e.PageSettings)
         DrawPage(s)
+        g.Dispose()
         more = s.HasMorePages
         Return b
     End Function

@@ -75,6 +75,39 @@ Public Class BankTests
         f.txt_acc_no.Text = "7654321"
         Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
         Assert.Equal("7654321", Scalar("select acc_no from bank b inner join dm on dm.dm_id=b.dm_id where dm_status=11 and bnk_id='" & id & "'"))
+        ' cash goes into each of two banks and is drawn back by cheque: each is listed once
+        Dim id2 = NewBank("Canara Kodungallur")
+        For Each b In {(id, "State Bank Thrissur", "100001"), (id2, "Canara Kodungallur", "200001")}
+            Ui.OpenMenu("Bank remittance")
+            Dim r = Forms.frm_bank_remit
+            r.cbbank.SelectedValue = b.Item1
+            r.tbamount.Text = "3000"
+            r.tbdescri.Text = "Cash to " & b.Item2
+            r.rbcash.Checked = True
+            r.rbsavings.Checked = True
+            Assert.Equal("Success....", Ui.Shown(Sub() r.btsave.PerformClick()).Last())
+            Assert.Equal(1, r.gvremit.Rows.Cast(Of DataGridViewRow).Count(Function(x) x.Cells("bank").Value = b.Item2))
+            Ui.OpenMenu("Bank withdrawal")
+            Dim w = Forms.frm_bank_withdraw
+            w.cmb_bank.SelectedValue = b.Item1
+            w.txt_amnt.Text = "1000"
+            w.txt_chq.Text = b.Item3
+            Assert.Equal({"Saved."}, Ui.Shown(Sub() w.btn_save.PerformClick()))
+            Assert.Equal(2, w.grid_view.Rows.Cast(Of DataGridViewRow).Count(Function(x) x.Cells("sub_code").Value = b.Item1))
+        Next
+        ' the cheques issued book shows each cheque's number, and prints
+        Dim cheques = New class_report().ChequeIssues(Now, Now)
+        For Each b In {("State Bank Thrissur", "100001"), ("Canara Kodungallur", "200001")}
+            Assert.Equal(b.Item2, cheques.Rows.Cast(Of DataRow).Single(Function(x) x("bank") = b.Item1)("cheque_no"))
+        Next
+        Ui.OpenMenu("Day books")
+        Dim d = Forms.report_daybooks
+        d.btn_cheque.PerformClick()
+        d.dt_from.Value = Now
+        d.dt_to.Value = Now
+        Assert.Contains("/MediaBox [0 0 841 594]", BookTests.PrintToPdf(Sub() d.btn_cash.PerformClick(), "1-1"))
+        Ui.OpenMenu("Banks")
+        f = Forms.frm_bank
         ' and deleted
         row = f.grid_view.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("grid_dmid").Value IsNot Nothing AndAlso
             Scalar("select bnk_id from bank where dm_id=" & r.Cells("grid_dmid").Value) = id)
