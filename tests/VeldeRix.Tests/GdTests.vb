@@ -176,7 +176,7 @@ Public Class GdTests
         For Each k In {1, 2, 3}
             If CLng(Scalar("select count(*) from chitt_setup where chit_id=3")) = 0 Then NewScheme("GDO" & k & " 2025")
         Next
-        Dim scheme As String = Scalar("select chit_name from chitt_setup where chit_id=3")
+        Dim scheme As String = Scalar("select chit_name from chitt_setup cs inner join dm on dm.dm_id=cs.dm_id where dm_status=11 and chit_id=3")
         Dim id = Admit(scheme, "Gracy M", 1321)
         Ui.OpenMenu("GD opening")
         Dim f = Forms.frm_Op_gd

@@ -212,7 +212,7 @@ Public Class MemberTests
         Ui.Key(f, "emp_code_KeyUp", f.emp_code, New KeyEventArgs(Keys.Enter))
         f.btn_clear.PerformClick()
         f.txt_memb_name.Text = "Jose K"
-        f.emp_code.Text = "503"
+        f.emp_code.Text = "519"
         f.txt_apply_share.Text = "2"
         f.txt_appl_fee.Text = "10"
         Assert.Equal({"Saved.", "preview"}, Ui.Shown(Sub() f.btn_save_memb.PerformClick()))
