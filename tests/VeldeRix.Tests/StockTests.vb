@@ -136,6 +136,7 @@ Public Class StockTests
         ' reopened from the list it is still on credit, and an edit keeps the supplier's credit
         Ui.OpenMenu("Stock purchase")
         f = Forms.frm_item_puchase
+        f.rd_cash.Checked = True
         f.Button1.PerformClick()
         Dim bill = f.grid_view1.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("grid_invoice").Value = "INV-77")
         f.grid_view1.CurrentCell = bill.Cells("btn_select")
