@@ -24,6 +24,47 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AnErrorInAHandlerIsShownAndTheProgramGoesOn()
+        Dim seen As New List(Of String)
+        ' the program runs from its start on a thread of its own; a timer there makes the login
+        ' window's Paint throw once, as a handler given a wrong number does, answers the message,
+        ' then closes the window
+        Dim program As New Threading.Thread(
+            Sub()
+                Dim ticks = 0
+                Dim timer As New Timer With {.Interval = 50}
+                Dim wrong As PaintEventHandler = Sub(o, e)
+                                                     RemoveHandler Forms.loginform.Paint, wrong
+                                                     Throw New InvalidCastException("Conversion from string """" to type 'Double' is not valid.")
+                                                 End Sub
+                AddHandler timer.Tick,
+                    Sub()
+                        ticks += 1
+                        Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                        If box IsNot Nothing Then
+                            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                            seen.Add(box.GetType().GetField("msgbox_text", flags).GetValue(box))
+                            CType(box.GetType().GetField("buttons", flags).GetValue(box), Button()).First(Function(b) b IsNot Nothing).PerformClick()
+                        ElseIf ticks = 5 Then
+                            AddHandler Forms.loginform.Paint, wrong
+                            Forms.loginform.Invalidate()
+                        ElseIf ticks > 10 Then
+                            Dim login = Application.OpenForms.OfType(Of loginform)().Single()
+                            seen.Add("still running")
+                            timer.Stop()
+                            login.Close()
+                        End If
+                    End Sub
+                timer.Start()
+                Module1.Main()
+            End Sub)
+        program.SetApartmentState(Threading.ApartmentState.STA)
+        program.Start()
+        Assert.True(program.Join(30000))
+        Assert.Equal({"Conversion from string """" to type 'Double' is not valid.", "still running"}, seen)
+    End Sub
+
+    <Fact>
     Public Sub AMenuItemOpensItsScreenInItsMode()
         Ui.LogIn()
         Dim main = Forms.frm_main
