@@ -24,7 +24,8 @@ Partial Public Class frm_sales
 
             txt_tid.Text = dt(0)("t_id")
             txt_bill_id.Text = dt(0)("bill_id")
-            ' The payment mode (1 cash, 2 bank, 3 cheque, 4 UPI, 5 credit), bank and reference it was saved with.
+            ' The payment mode (1 cash, 2 bank, 3 cheque, 4 UPI, 5 credit), bank and reference it
+            ' was saved with.
             Dim modes = {rd_cash, rd_bank, rd_cheque, rd_upi, rad_credit}
             modes(dt(0)("pay_mod") - 1).Checked = True
             If rd_bank.Checked Or rd_upi.Checked Then cmb_bank.SelectedValue = dt(0)("dr_sub_code")

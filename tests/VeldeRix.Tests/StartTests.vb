@@ -49,10 +49,9 @@ Public Class StartTests
                             AddHandler Forms.loginform.Paint, wrong
                             Forms.loginform.Invalidate()
                         ElseIf ticks > 10 Then
-                            Dim login = Application.OpenForms.OfType(Of loginform)().Single()
                             seen.Add("still running")
                             timer.Stop()
-                            login.Close()
+                            Forms.loginform.Close()
                         End If
                     End Sub
                 timer.Start()
