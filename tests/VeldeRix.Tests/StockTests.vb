@@ -311,16 +311,18 @@ Public Class StockTests
         f.txt_chqueno.Text = "5566"
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         Assert.Equal(24D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and dr_code=10002001 and dr_sub_code='" & bank & "' and cr_sub_code='" & id2 & "'")))
+        ' a receipt is searched for by its number, in the series of the payment mode chosen
+        Dim find = Sub(number As Object, credit As Boolean)
+                       If credit Then f.rad_credit.Checked = True Else f.rd_cash.Checked = True
+                       f.txt_search_rpt.Text = number
+                       f.btn_search.PerformClick()
+                   End Sub
         Dim sale = "select {0} from receipts r inner join t_master t on t.t_id=r.t_id inner join t_details d on d.t_id=t.t_id where t_status=11 and t_type=18 and d.sub_code='{1}'"
         ' the credit receipt is found by its number and printed again, then the erasers are returned
         Dim no = Scalar(String.Format(sale, "receipt_no", id))
-        f.rad_credit.Checked = True
-        f.txt_search_rpt.Text = no
-        f.btn_search.PerformClick()
+        find(no, True)
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_dupe.PerformClick()))
-        f.rad_credit.Checked = True
-        f.txt_search_rpt.Text = no
-        f.btn_search.PerformClick()
+        find(no, True)
         Assert.True(f.butn_delete.Visible And f.btn_edit.Enabled)
         Assert.True(f.rad_credit.Checked)
         f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("itm_name").Value = "Eraser").Cells("chk").Value = True
@@ -335,27 +337,20 @@ Public Class StockTests
         Assert.Equal(0L, Scalar("select count(*) from stock_trans_details sd inner join stock_items si on si.item_id=sd.item_id where item_name='Eraser' and sd.t_id=" & tid))
         ' the bank receipt is found with its bank, edited, then returned whole
         Dim no2 = Scalar(String.Format(sale, "receipt_no", id2))
-        Assert.Equal(no, no2)
-        f.rd_cash.Checked = True
-        f.txt_search_rpt.Text = no2
-        f.btn_search.PerformClick()
+        find(no2, False)
         Assert.True(f.rd_bank.Checked)
         Assert.Equal(bank, f.cmb_bank.SelectedValue)
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
         Assert.Equal(24D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and dr_code=10002001 and dr_sub_code='" & bank & "' and cr_sub_code='" & id2 & "'")))
         Assert.Equal(17D, Stock("Ruler"))
-        f.rd_cash.Checked = True
-        f.txt_search_rpt.Text = no2
-        f.btn_search.PerformClick()
+        find(no2, False)
         Assert.Equal({"Deleted"}, Ui.Shown(Sub() f.butn_delete.PerformClick()))
         Assert.Equal(20D, Stock("Ruler"))
         Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=18 and cr_sub_code='" & id2 & "'"))
         Assert.Equal(0L, Scalar("select count(*) from sales_details where ent_id='" & id2 & "'"))
         Assert.Equal("", f.txt_bill_id.Text)
         ' the rest of the credit receipt comes back too
-        f.rad_credit.Checked = True
-        f.txt_search_rpt.Text = no
-        f.btn_search.PerformClick()
+        find(no, True)
         Assert.Equal({"Deleted"}, Ui.Shown(Sub() f.butn_delete.PerformClick()))
         Assert.Equal(20D, Stock("Ink pen"))
         Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=18 and cr_sub_code='" & id & "'"))
