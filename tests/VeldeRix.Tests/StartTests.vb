@@ -42,9 +42,7 @@ Public Class StartTests
                         ticks += 1
                         Dim box = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
                         If box IsNot Nothing Then
-                            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                            seen.Add(box.GetType().GetField("msgbox_text", flags).GetValue(box))
-                            CType(box.GetType().GetField("buttons", flags).GetValue(box), Button()).First(Function(b) b IsNot Nothing).PerformClick()
+                            seen.Add(Ui.AnswerBox(box))
                         ElseIf ticks = 5 Then
                             AddHandler Forms.loginform.Paint, wrong
                             Forms.loginform.Invalidate()

@@ -68,14 +68,20 @@ Friend Module Ui
                 f.Close()
             End If
             If f.GetType().Name <> "MessageBoxForm" Then Continue For
-            Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-            Messages.Add(f.GetType().GetField("msgbox_text", flags).GetValue(f))
-            Dim buttons As Button() = f.GetType().GetField("buttons", flags).GetValue(f)
-            Dim b = buttons.FirstOrDefault(Function(x) x IsNot Nothing AndAlso x.Text.Replace("&", "") = Answer)
-            If b Is Nothing Then b = buttons.First(Function(x) x IsNot Nothing)
-            b.PerformClick()
+            Messages.Add(AnswerBox(f))
         Next
     End Sub
+
+    ''' <summary>Answers Mono's message box f with the Answer button (else its first); returns its text.</summary>
+    Public Function AnswerBox(f As Form) As String
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim text As String = f.GetType().GetField("msgbox_text", flags).GetValue(f)
+        Dim buttons As Button() = f.GetType().GetField("buttons", flags).GetValue(f)
+        Dim b = buttons.FirstOrDefault(Function(x) x IsNot Nothing AndAlso x.Text.Replace("&", "") = Answer)
+        If b Is Nothing Then b = buttons.First(Function(x) x IsNot Nothing)
+        b.PerformClick()
+        Return text
+    End Function
 
     ''' <summary>Logs in as the first user, as the login window does.</summary>
     Public Sub LogIn()
