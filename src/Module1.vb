@@ -15,8 +15,12 @@ Public Module Module1
     ''' <summary>The program's start: the login window, which opens the main window.</summary>
     Public Sub Main()
         Application.EnableVisualStyles()
-        ' An error in a handler shows its message and the program goes on, as on Windows.
-        AddHandler Application.ThreadException, Sub(s, e) MsgBox(e.Exception.Message, MsgBoxStyle.Critical, title)
+        ' An error in a handler ends a save it left half done and shows its message, and the
+        ' program goes on, as on Windows.
+        AddHandler Application.ThreadException, Sub(s, e)
+                                                    oDb.transrollback()
+                                                    MsgBox(e.Exception.Message, MsgBoxStyle.Critical, title)
+                                                End Sub
         Application.Run(loginform)
     End Sub
 

@@ -1249,7 +1249,7 @@ Public Class class_entity
     Public Function GetCancelledMembForApproval(Optional ByVal con As String = "") As DataTable
         Dim qry As String = "select t1.*,dm_date from (select  sum(ms.no_of_shares) as num_share,sum(share_value) as share_value,ent_id ,ent_name ,mp.dm_id ,emp_code" & vbCrLf &
                   " from memb_cancell  mp inner join vw_entities vw on vw.ent_id=mp.memb_id inner join " & vbCrLf &
-                 "dm on dm.dm_id=mp.dm_id inner join memb_profile m on m.memb_id=mp.memb_id " & vbCrLf &
+                 "dm on dm.dm_id=mp.dm_id inner join memb_profile m on m.memb_id=mp.memb_id and m.dm_id in (select dm_id from vw_dm) " & vbCrLf &
                  " inner join memb_share  ms on ms.memb_id  =mp.memb_id inner join t_master t on t.t_id=ms.t_id " & vbCrLf &
                 "where dm_status=11 and t_status=11 " & con & " group by ent_id," & vbCrLf &
                 "ent_name,mp.dm_id,emp_code )t1 inner join dm on dm.dm_id=t1.dm_id"

@@ -354,7 +354,7 @@ Partial Class frm_bank_withdraw
         tr.arrayTrans.Rows.Add(10001001, 0, 0, 1, Val(txt_amnt.Text), 1)
         tr.arrayTrans.Rows.Add(10002001, cmb_bank.SelectedValue, 0, 0, Val(txt_amnt.Text), 2)
         tr.arrayTransDetails.Rows.Add(10001001, 0, 10002001, cmb_bank.SelectedValue, 0, Val(txt_amnt.Text), 1)
-        If tr.SaveBankWithdrawal(txt_chq.Text, cmb_bank.SelectedValue) Then
+        If tr.TransSave() Then
             MsgBox("Saved.", MsgBoxStyle.OkOnly, title)
             txt_amnt.Text = ""
             fillGrid()

@@ -543,6 +543,7 @@ Public Class frm_item_puchase
             Dim total = ""
             Dim discount = ""
             Dim grand_tot = ""
+            txt_discount.Text = ""
             ' The codes match the rows that Save writes. 70001001 fills the total, 61003001 fills
             ' the discount, and any other code fills the net.
             For j = 0 To dt2.Rows.Count - 1

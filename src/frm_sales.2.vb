@@ -374,11 +374,7 @@ Partial Public Class frm_sales
             obj.doc_type = "rpt"
             obj.entity_id = txt_entid.Text
 
-            Dim chque_no As String = ""
-
-            If txt_chqueno.Text <> "" Then
-                chque_no = Val(txt_chqueno.Text)
-            End If
+            obj.pay_ref = txt_chqueno.Text
 
             ' Entries are added only for a positive total. A zero total saves the sale with no
             ' accounting lines and shows "Deleted" instead of printing.

@@ -268,8 +268,9 @@ Partial Public Class report_daybooks
         End If
     End Sub
     ''' <summary>
-    ''' Mono's preview draws each page on its paper size as it stands, not turned for Landscape
-    ''' (its printer does turn it), so there a previewed landscape page gets the paper turned.
+    ''' Mono's preview draws each page on its paper size as it stands, not turned for Landscape,
+    ''' so there a previewed landscape page gets the paper turned (PrintToPrinter turns it for
+    ''' the printer).
     ''' </summary>
     Private Sub PrintDocument1_QueryPageSettings(ByVal sender As Object, ByVal e As Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
         Dim p = e.PageSettings.PaperSize
@@ -285,13 +286,12 @@ Partial Public Class report_daybooks
         Return more
     End Function
     ''' <summary>
-    ''' The book's next page on a bitmap of twice the page's size in 1/100 inch, turned for
-    ''' Landscape as Mono's printer turns the paper; more tells if another page follows.
+    ''' The book's next page on a bitmap of twice the page's size in 1/100 inch; more tells if
+    ''' another page follows.
     ''' </summary>
     Private Function PageImage(ByVal e As Printing.PrintPageEventArgs, ByRef more As Boolean) As Bitmap
         pageNo += 1
         Dim page = e.PageBounds
-        If e.PageSettings.Landscape AndAlso page.Width < page.Height Then page = New Rectangle(0, 0, page.Height, page.Width)
         Dim b As New Bitmap(page.Width * 2, page.Height * 2)
         Dim g = Graphics.FromImage(b)
         g.ScaleTransform(2, 2)
@@ -364,13 +364,21 @@ Partial Public Class report_daybooks
     ''' <summary>
     ''' Prints PrintDocument1 on the printer. Mono's preview leaves its own controller on the
     ''' document (and puts it back while the print dialog is open), with which Print would only
-    ''' preview again.
+    ''' preview again. Mono's printer turns every landscape page after the first once more, so
+    ''' there a landscape book is printed on turned paper.
     ''' </summary>
     Private Sub PrintToPrinter()
         Dim preview = PrintDocument1.PrintController
+        Dim settings = PrintDocument1.DefaultPageSettings
+        If settings.Landscape AndAlso System.Type.GetType("Mono.Runtime") IsNot Nothing Then
+            PrintDocument1.DefaultPageSettings = settings.Clone()
+            PrintDocument1.DefaultPageSettings.PaperSize = New Printing.PaperSize(settings.PaperSize.PaperName, settings.PaperSize.Height, settings.PaperSize.Width)
+            PrintDocument1.DefaultPageSettings.Landscape = False
+        End If
         PrintDocument1.PrintController = New Printing.StandardPrintController
         PrintDocument1.Print()
         PrintDocument1.PrintController = preview
+        PrintDocument1.DefaultPageSettings = settings
     End Sub
     Private Sub CashPrint()
         PrintWholeBook()

@@ -130,9 +130,9 @@ create view vw_trans as select td.id, td.t_id, td.dr_code, td.dr_sub_code, td.cr
   from trans_details td inner join t_master tm on tm.t_id = td.t_id where tm.t_status = 11;
 create view vw_entities as select e.ent_id, e.ent_name, e.mob, e.dob from entities e inner join dm on dm.dm_id = e.dm_id where dm.dm_status = 11;
 create view vw_members as select mp.*, e.ent_name as memb_name, mp.memb_id as ent_id, mo.office_id, o.office_name as m_office_name
-  from memb_profile mp inner join dm on dm.dm_id = mp.dm_id inner join entities e on e.ent_id = mp.memb_id
+  from memb_profile mp inner join dm on dm.dm_id = mp.dm_id inner join vw_entities e on e.ent_id = mp.memb_id
   left join (select mf.ent_id, mf.office_id from member_office mf inner join dm d on d.dm_id = mf.dm_id where d.dm_status = 11) mo on mo.ent_id = mp.memb_id
   left join (select of1.office_id, of1.office_name from offices of1 inner join dm d2 on d2.dm_id = of1.dm_id where d2.dm_status = 11) o on o.office_id = mo.office_id
   where dm.dm_status = 11;
 create view vw_active_members as select memb_id, memb_no, emp_code, memb_name as member_name, dm_id from vw_members where approv_id > 0 and coalesce(cancel_id, 0) = 0;
-create view vw_member_shares as select memb_id, sum(no_of_shares) as no_of_shares, sum(share_value) as share_value from memb_share group by memb_id;
+create view vw_member_shares as select memb_id, sum(no_of_shares) as no_of_shares, sum(share_value) as share_value from memb_share where t_id in (select t_id from vw_t_master) group by memb_id;

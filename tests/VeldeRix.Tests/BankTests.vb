@@ -183,7 +183,7 @@ Public Class BankTests
         f.txt_chq.Text = "101"
         Assert.Equal({"Saved."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         Assert.Equal(2500D, CDec(Scalar("select amount from vw_trans where t_type=123 and dr_code=10001001 and cr_sub_code='" & bank & "'")))
-        Assert.Equal("101", Scalar("select cheque_no from cheque_issue where bank_id='" & bank & "'"))
+        Assert.Equal(1L, Scalar("select count(*) from cheque_issue where cheque_no=101 and bank_id='" & bank & "'"))
         ' the FD is renewed with 7,000 interest
         Dim fd = f.grid_fd.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("ac_no").Value = "FD-9")
         Ui.Key(f, "grid_fd_CellClick", f.grid_fd, New DataGridViewCellEventArgs(0, fd.Index))

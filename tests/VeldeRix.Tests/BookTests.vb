@@ -37,6 +37,22 @@ Public Class BookTests
         Throw New Xunit.Sdk.XunitException("no PDF")
     End Function
 
+    ''' <summary>How many pages of a PDF place their image upright (not turned by its matrix).</summary>
+    Private Shared Function UprightImages(pdf As String) As Integer
+        Dim latin = Text.Encoding.GetEncoding(28591)
+        Dim found = 0
+        For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(pdf, "/FlateDecode[^>]*>>\s*stream\r?\n", Text.RegularExpressions.RegexOptions.Singleline)
+            Dim bytes = latin.GetBytes(pdf.Substring(m.Index + m.Length, Math.Min(2000, pdf.Length - m.Index - m.Length)))
+            Try
+                Using z As New IO.Compression.DeflateStream(New IO.MemoryStream(bytes, 2, bytes.Length - 2), IO.Compression.CompressionMode.Decompress), r As New IO.StreamReader(z, latin)
+                    If Text.RegularExpressions.Regex.IsMatch(r.ReadToEnd(), "q [\d.]+ 0 0 [\d.]+ [-\d. ]+ cm\s*/\w+ Do") Then found += 1
+                End Using
+            Catch ex As IO.InvalidDataException
+            End Try
+        Next
+        Return found
+    End Function
+
     <Fact>
     Public Sub ACashBookPrintsThePagesAskedForOnLandscapePages()
         ' cash drawn from a bank by cheque on two days, enough for two pages of the cash book
@@ -68,13 +84,17 @@ Public Class BookTests
         ' the PDF holds the one page asked for, on a landscape A4 page
         Assert.Contains("/Count 1", pdf)
         Assert.Contains("/MediaBox [0 0 841 594]", pdf)
-        ' so does the day book's first page
+        ' the whole book and the whole day book: every page landscape, its image upright on it
+        pdf = PrintToPdf(Sub() f.btn_cash.PerformClick(), "all")
+        Assert.Contains("/Count 2", pdf)
+        Assert.Equal(2, UprightImages(pdf))
         f.Button7.PerformClick()
         f.dt_from.Value = #4/10/2025#
         f.dt_to.Value = #4/11/2025#
-        pdf = PrintToPdf(Sub() f.btn_cash.PerformClick(), "1-1")
-        Assert.Contains("/Count 1", pdf)
-        Assert.Contains("/MediaBox [0 0 841 594]", pdf)
+        pdf = PrintToPdf(Sub() f.btn_cash.PerformClick(), "all")
+        Assert.Contains("/Count 2", pdf)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(pdf, "/MediaBox \[0 0 841 594\]").Count)
+        Assert.Equal(2, UprightImages(pdf))
     End Sub
 
     <Fact>

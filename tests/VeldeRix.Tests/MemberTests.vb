@@ -24,6 +24,15 @@ Public Class MemberTests
         row.Cells("chk_bx").Value = True
         Return Ui.Shown(Sub() f.btn_save.PerformClick())
     End Function
+    ''' <summary>Loads the member by employee code on the mode's screen, changes the office and saves the edit.</summary>
+    Friend Shared Function Edit(mode As String, empCode As Integer) As List(Of String)
+        Ui.OpenMenu(mode)
+        Dim f = Forms.frm_memb
+        f.emp_code.Text = empCode
+        Ui.Key(f, "emp_code_KeyUp", f.emp_code, New KeyEventArgs(Keys.Enter))
+        f.txt_office.Text = "Collectorate"
+        Return Ui.Shown(Sub() f.btn_edit.PerformClick())
+    End Function
     <Fact>
     Public Sub ApplyingForMembershipSavesTheMemberAndItsReceipt()
         Assert.Equal({"Saved.", "preview"}, Apply("New member", "Anitha K", 501))
@@ -110,12 +119,15 @@ Public Class MemberTests
     <Fact>
     Public Sub AMemberIsCancelledAndTheCancellationApproved()
         Apply("Member before the system", "Jayan T", 507, "57")
+        ' an edit replaces the opening entry; only the live entry's shares count
+        Assert.Equal({"Saved."}, Edit("Member before the system", 507))
         Ui.OpenMenu("Cancellation request")
         Dim f = Forms.frm_memb_cancel
         Assert.Equal({"Please enter the employee code" & vbCrLf}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         f.txt_memb_no.Text = "57"
         Ui.Key(f, "txt_memb_no_Leave", f.txt_memb_no, EventArgs.Empty)
         Assert.Equal("Jayan T", f.txt_empname.Text)
+        Assert.Equal(200D, CDec(f.txt_share_value.Text))
         Assert.Equal({"Success."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=507")
         Assert.Equal("0", Scalar("select approv_resl from memb_cancell where memb_id='" & id & "'"))
@@ -153,6 +165,7 @@ Public Class MemberTests
     <Fact>
     Public Sub AMemberIsMappedToAnOfficeAndLeavesTheList()
         Apply("Member before the system", "Suma G", 508, "58")
+        Edit("Member before the system", 508)
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=508")
         oDb.execqry("update memb_profile set office_name='Treasury' where memb_id=@p0", id)
         Ui.OpenMenu("Office mapping")
@@ -196,6 +209,7 @@ Public Class MemberTests
         Assert.Equal("Tomy A", f.txt_memb_name.Text)
         f.txt_fathr.Text = "Antony"
         Assert.Equal({"Saved.", "preview"}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
+        Assert.Equal(1L, Scalar("select count(*) from vw_members where memb_id='" & id & "'"))
         Dim live = "select {0} from memb_profile mp inner join dm on dm.dm_id=mp.dm_id where dm_status=11 and emp_code=509"
         Assert.Equal("Antony", Scalar(String.Format(live, "memb_father")))
         Assert.Equal(id, Scalar(String.Format(live, "memb_id")))

@@ -27,14 +27,15 @@ Public Class StartTests
     Public Sub AnErrorInAHandlerIsShownAndTheProgramGoesOn()
         Dim seen As New List(Of String)
         ' the program runs from its start on a thread of its own; a timer there makes the login
-        ' window's Paint throw once, as a handler given a wrong number does, answers the message,
-        ' then closes the window
+        ' window's Paint throw once inside a save, as a save given a wrong number does, answers
+        ' the message, then closes the window
         Dim program As New Threading.Thread(
             Sub()
                 Dim ticks = 0
                 Dim timer As New Timer With {.Interval = 50}
                 Dim wrong As PaintEventHandler = Sub(o, e)
                                                      RemoveHandler Forms.loginform.Paint, wrong
+                                                     oDb.transbegin()
                                                      Throw New InvalidCastException("Conversion from string """" to type 'Double' is not valid.")
                                                  End Sub
                 AddHandler timer.Tick,
@@ -59,6 +60,11 @@ Public Class StartTests
         program.Start()
         Assert.True(program.Join(30000))
         Assert.Equal({"Conversion from string """" to type 'Double' is not valid.", "still running"}, seen)
+        ' the half-done save was ended, so the next save reaches the database at once
+        oDb.transbegin()
+        oDb.execqry("insert into test (id, name) values ('start', 'saved')")
+        oDb.transcommit()
+        Assert.Equal(1, CInt(New dbconnect().selectdata("select count(*) from test where id='start'")(0)(0)))
     End Sub
 
     <Fact>

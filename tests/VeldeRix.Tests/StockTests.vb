@@ -137,11 +137,13 @@ Public Class StockTests
         Ui.OpenMenu("Stock purchase")
         f = Forms.frm_item_puchase
         f.rd_cash.Checked = True
+        f.txt_discount.Text = "50"
         f.Button1.PerformClick()
         Dim bill = f.grid_view1.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("grid_invoice").Value = "INV-77")
         f.grid_view1.CurrentCell = bill.Cells("btn_select")
         Ui.Key(f, "grid_view1_CellClick", f.grid_view1, New DataGridViewCellEventArgs(bill.Cells("btn_select").ColumnIndex, bill.Index))
         Assert.True(f.rad_credit.Checked)
+        Assert.Equal("", f.txt_discount.Text)
         Ui.Answer = "Yes"
         Assert.Equal("Success.", Ui.Shown(Sub() f.btn_edit.PerformClick()).Last())
         Ui.Answer = "OK"
@@ -305,12 +307,13 @@ Public Class StockTests
         f.txt_emp_code.Text = "804"
         Ui.Key(f, "txt_emp_code_KeyUp", f.txt_emp_code, New KeyEventArgs(Keys.Enter))
         AddToBill(f, "ruler", "3")
+        AddToBill(f, "ink pen", "1")
         f.rd_bank.Checked = True
         Assert.True(f.pnl_paybnk.Enabled And f.pnl_cheque.Enabled)
         f.cmb_bank.SelectedValue = bank
         f.txt_chqueno.Text = "5566"
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_save.PerformClick()))
-        Assert.Equal(24D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and dr_code=10002001 and dr_sub_code='" & bank & "' and cr_sub_code='" & id2 & "'")))
+        Assert.Equal(34D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and dr_code=10002001 and dr_sub_code='" & bank & "' and cr_sub_code='" & id2 & "'")))
         ' a receipt is searched for by its number, in the series of the payment mode chosen
         Dim find = Sub(number As Object, credit As Boolean)
                        If credit Then f.rad_credit.Checked = True Else f.rd_cash.Checked = True
@@ -341,8 +344,13 @@ Public Class StockTests
         Assert.True(f.rd_bank.Checked)
         Assert.Equal(bank, f.cmb_bank.SelectedValue)
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_edit.PerformClick()))
-        Assert.Equal(24D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and dr_code=10002001 and dr_sub_code='" & bank & "' and cr_sub_code='" & id2 & "'")))
+        Assert.Equal(34D, CDec(Scalar("select sum(amount) from vw_trans where t_type=18 and dr_code=10002001 and dr_sub_code='" & bank & "' and cr_sub_code='" & id2 & "'")))
         Assert.Equal(17D, Stock("Ruler"))
+        ' its ink pen is returned: the receipt keeps its bank reference
+        find(no2, False)
+        f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("itm_name").Value = "Ink pen").Cells("chk").Value = True
+        Assert.Equal({"preview"}, Ui.Shown(Sub() f.bt_edit.PerformClick()))
+        Assert.Equal("5566", Scalar("select pay_ref from receipts where t_id=" & Scalar(String.Format(sale, "t.t_id", id2))))
         find(no2, False)
         Assert.Equal({"Deleted"}, Ui.Shown(Sub() f.butn_delete.PerformClick()))
         Assert.Equal(20D, Stock("Ruler"))

@@ -8,7 +8,7 @@ Friend Module Ui
     ''' <summary>The text of the button that answers the next message boxes.</summary>
     Public Answer As String = "OK"
     Private WithEvents Watcher As Timer
-    ''' <summary>The pages ("from-to") a preview prints through its print button, or "" to print none.</summary>
+    ''' <summary>The pages ("from-to", or "all") a preview prints through its print button, or "" to print none.</summary>
     Public PrintPages As String = ""
     Public Printed As Boolean
     Private PreviewTicks As Integer
@@ -42,9 +42,13 @@ Friend Module Ui
 
     Private Sub Watcher_Tick(sender As Object, e As EventArgs) Handles Watcher.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            ' The print dialog prints the pages PrintPages asks for ("from-to").
+            ' The print dialog prints the pages PrintPages asks for ("from-to" or "all").
             Dim pages = f.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.OfType(Of RadioButton)).FirstOrDefault(Function(x) x.Text = "Pa&ges")
-            If pages IsNot Nothing Then
+            If pages IsNot Nothing AndAlso PrintPages = "all" Then
+                pages.Parent.Controls.OfType(Of RadioButton).First(Function(x) x.Text = "&All").Checked = True
+                f.Controls.OfType(Of Button).First(Function(x) x.Text = "OK").PerformClick()
+                Continue For
+            ElseIf pages IsNot Nothing Then
                 pages.Checked = True
                 Dim boxes = pages.Parent.Controls.OfType(Of TextBox).OrderBy(Function(x) x.Left).ToList()
                 boxes(0).Text = PrintPages.Split("-")(0)
