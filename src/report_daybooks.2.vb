@@ -179,6 +179,13 @@ Partial Public Class report_daybooks
 
         ' This runs even when Report matches no branch. In that case no state is reset and the
         ' preview shows whatever PrintDocument1 was last set up for.
+        ' Mono draws a landscape page on its paper as it stands, not turned, and its printer turns
+        ' every page after the first once more, so there the paper itself is turned.
+        Dim page = PrintDocument1.DefaultPageSettings
+        If page.Landscape AndAlso System.Type.GetType("Mono.Runtime") IsNot Nothing Then
+            page.PaperSize = New Printing.PaperSize(page.PaperSize.PaperName, page.PaperSize.Height, page.PaperSize.Width)
+            page.Landscape = False
+        End If
         PrintPreviewDialog1.ShowDialog()
     End Sub
 
@@ -267,18 +274,6 @@ Partial Public Class report_daybooks
             e.HasMorePages = False
         End If
     End Sub
-    ''' <summary>
-    ''' Mono's preview draws each page on its paper size as it stands, not turned for Landscape,
-    ''' so there a previewed landscape page gets the paper turned (PrintToPrinter turns it for
-    ''' the printer).
-    ''' </summary>
-    Private Sub PrintDocument1_QueryPageSettings(ByVal sender As Object, ByVal e As Printing.QueryPageSettingsEventArgs) Handles PrintDocument1.QueryPageSettings
-        Dim p = e.PageSettings.PaperSize
-        If e.PageSettings.Landscape AndAlso PrintDocument1.PrintController.IsPreview AndAlso System.Type.GetType("Mono.Runtime") IsNot Nothing Then
-            e.PageSettings.PaperSize = New Printing.PaperSize(p.PaperName, p.Height, p.Width)
-            e.PageSettings.Landscape = False
-        End If
-    End Sub
     ''' <summary>Draws the book's next page on a bitmap that is not printed; False after its last page.</summary>
     Private Function ScratchPage(ByVal e As Printing.PrintPageEventArgs) As Boolean
         Dim more As Boolean
@@ -364,21 +359,13 @@ Partial Public Class report_daybooks
     ''' <summary>
     ''' Prints PrintDocument1 on the printer. Mono's preview leaves its own controller on the
     ''' document (and puts it back while the print dialog is open), with which Print would only
-    ''' preview again. Mono's printer turns every landscape page after the first once more, so
-    ''' there a landscape book is printed on turned paper.
+    ''' preview again.
     ''' </summary>
     Private Sub PrintToPrinter()
         Dim preview = PrintDocument1.PrintController
-        Dim settings = PrintDocument1.DefaultPageSettings
-        If settings.Landscape AndAlso System.Type.GetType("Mono.Runtime") IsNot Nothing Then
-            PrintDocument1.DefaultPageSettings = settings.Clone()
-            PrintDocument1.DefaultPageSettings.PaperSize = New Printing.PaperSize(settings.PaperSize.PaperName, settings.PaperSize.Height, settings.PaperSize.Width)
-            PrintDocument1.DefaultPageSettings.Landscape = False
-        End If
         PrintDocument1.PrintController = New Printing.StandardPrintController
         PrintDocument1.Print()
         PrintDocument1.PrintController = preview
-        PrintDocument1.DefaultPageSettings = settings
     End Sub
     Private Sub CashPrint()
         PrintWholeBook()
