@@ -738,7 +738,13 @@ Public Class class_entity
                 oDb.transrollback()
                 Return 0
             End If
-
+        ElseIf old_dm_id > 1 Then
+            ' An edit keeps the approval of the entry it replaces, as it keeps the member number.
+            If oDb.execqry("update memb_profile set approv_id=(select approv_id from memb_profile where dm_id=@p1) where dm_id=@p0", dm_id, old_dm_id) < 0 OrElse
+                oDb.execqry("update shares_applied set approve_id=(select approve_id from shares_applied where t_id=@p1) where t_id=@p0", m_tid, t.old_tid) < 0 Then
+                oDb.transrollback()
+                Return 0
+            End If
         End If
         oDb.transcommit()
         Return m_tid

@@ -321,4 +321,7 @@ Public Class frm_gd_payment
         End If
 
     End Sub
+    Private Sub btn_close_Click(sender As Object, e As EventArgs) Handles btn_close.Click
+        Me.Close()
+    End Sub
 End Class

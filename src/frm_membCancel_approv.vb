@@ -129,4 +129,7 @@ Public Class frm_membCancel_approv
             FillGrid()
         End If
     End Sub
+    Private Sub btn_close_Click(sender As Object, e As EventArgs) Handles btn_close.Click
+        Me.Close()
+    End Sub
 End Class

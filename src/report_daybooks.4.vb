@@ -249,12 +249,14 @@ Partial Public Class report_daybooks
                     verticalLines(g, lx, rh - 20)
 
                 End If
-                ' Page break after more than 26 counted lines. The next row index goes into
+                ' Page break after more than 26 counted lines, or where the next row with its
+                ' closing lines (up to 130 high), or the savings bank section after the last row,
+                ' could pass the page's bottom. The next row index goes into
                 ' rowCount, and the method returns before the reset at the bottom. So ct1, bt1,
                 ' ct2, bt2 and any partial transaction sums carry onto the next page. If the break
                 ' falls on lastRow, the next page skips the loop and prints only the savings bank
                 ' section.
-                If count > 26 Then
+                If count > 26 OrElse rh > e.PageBounds.Bottom - 150 Then
                     pageCount += 1
                     prnt.Drline(g, lx, rh, 1130, rh)
                     rowCount = l + 1

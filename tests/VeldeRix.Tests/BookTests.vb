@@ -75,12 +75,29 @@ Public Class BookTests
         f.dt_to.Value = #4/11/2025#
         Dim sizes As New List(Of Drawing.Size)
         Dim size As Drawing.Printing.PrintPageEventHandler = Sub(s, e) If f.PrintDocument1.PrintController.IsPreview Then sizes.Add(e.PageBounds.Size)
+        ' the ink in the last tenth of an inch of each page the preview drew, which Mono's preview
+        ' keeps in the controller that its own wraps
+        Dim bottoms As New List(Of Integer)
+        Dim bottom As Drawing.Printing.PrintEventHandler =
+            Sub(s, e)
+                Dim c = f.PrintDocument1.PrintController
+                If Not c.IsPreview Then Return
+                Dim preview = c.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Select(Function(x) x.GetValue(c)).OfType(Of Drawing.Printing.PreviewPrintController).First()
+                For Each p In preview.GetPreviewPageInfo()
+                    Dim b = CType(p.Image, Drawing.Bitmap)
+                    bottoms.Add(Aggregate y In Enumerable.Range(b.Height * 99 \ 100, b.Height \ 100), x In Enumerable.Range(0, b.Width) Where b.GetPixel(x, y).GetBrightness() < 0.9 Into Count())
+                Next
+            End Sub
         AddHandler f.PrintDocument1.PrintPage, size
+        AddHandler f.PrintDocument1.EndPrint, bottom
         Dim pdf = PrintToPdf(Sub() f.btn_cash.PerformClick(), "2-2")
         RemoveHandler f.PrintDocument1.PrintPage, size
-        ' the preview drew landscape pages, at least two of them
+        RemoveHandler f.PrintDocument1.EndPrint, bottom
+        ' the preview drew landscape pages, at least two of them, and none runs off its bottom
         Assert.True(sizes.Count >= 2)
         Assert.All(sizes, Sub(s) Assert.True(s.Width > s.Height))
+        Assert.Equal(sizes.Count, bottoms.Count)
+        Assert.All(bottoms, Sub(n) Assert.Equal(0, n))
         ' the PDF holds the one page asked for, on a landscape A4 page
         Assert.Contains("/Count 1", pdf)
         Assert.Contains("/MediaBox [0 0 841 594]", pdf)

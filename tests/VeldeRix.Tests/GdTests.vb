@@ -156,6 +156,8 @@ Public Class GdTests
         Assert.Equal("Deleted.", Ui.Shown(Sub() Ui.Key(p, "grid_view_CellContentClick", p.grid_view, New DataGridViewCellEventArgs(p.grid_view.CurrentCell.ColumnIndex, 0))).Last())
         Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=25 and dr_sub_code='" & w & "'"))
         Assert.Equal(0, Scalar("select encashed_id from chit_members where memb_id='" & w & "'"))
+        p.btn_close.PerformClick()
+        Assert.False(p.Visible)
         Ui.OpenMenu("GD approval")
         a = Forms.frm_gd_approv
         a.cmb_chit2.SelectedIndex = a.cmb_chit2.FindStringExact("Pooja 2027 B")

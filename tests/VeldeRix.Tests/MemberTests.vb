@@ -95,6 +95,11 @@ Public Class MemberTests
         Assert.Equal("R-12", Scalar("select approval_resl from memb_share where memb_id='" & id & "'"))
         Assert.Equal(17, Scalar("select t_type from t_master where t_id=" & m(0)("approv_id")))
         Assert.Equal(0L, Scalar("select count(*) from shares_applied where approve_id=0 and member_id='" & id & "'"))
+        ' an edit keeps her approval with her number: she stays active and is not offered again
+        Assert.Equal({"Saved.", "preview"}, Edit("New member", 505))
+        Assert.Equal(1L, Scalar("select count(*) from vw_active_members where memb_no=" & m(0)("memb_no") & " and memb_id='" & id & "'"))
+        Ui.OpenMenu("Membership approval")
+        Assert.DoesNotContain(Forms.frm_memb_approval.grid_view.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("ent_id").Value = id)
     End Sub
     <Fact>
     Public Sub AMemberBuysMoreSharesForCash()
@@ -141,6 +146,8 @@ Public Class MemberTests
         Assert.Equal("C-5", Scalar("select approv_resl from memb_cancell where memb_id='" & id & "'"))
         ' the share capital goes to the refund payable
         Assert.Equal(200D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=40001002 and dr_sub_code='" & id & "' and cr_code=43001002")))
+        a.btn_close.PerformClick()
+        Assert.False(a.Visible)
     End Sub
 
     <Fact>
