@@ -84,7 +84,7 @@ Public Class ShareAdd
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        If IsNumeric(txt_new_share.Text) = False Then
+        If IsNumeric(txt_new_share.Text) = False OrElse Val(txt_new_share.Text) <= 0 Then
             MsgBox("Enter valid number in share applied column")
             txt_new_share.Text = ""
             txt_share_value.Text = ""
