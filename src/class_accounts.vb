@@ -8,7 +8,7 @@ Public Class class_accounts
         Dim d2 As String = Format(obj_trans.getfinyearend(d1), "yyyy-MM-dd")
         Dim sql As String
         sql = "select parent_code,main_code,acc_code,sub_code,main_name+'-'+ acc_name + coalesce(+'-'+ ent_name,'') as ac_name,coalesce(debit,0) as debit ,coalesce(credit,0) as credit from coa left join " & _
-        " ( select acc_code as a_code,sub_code,(case when amount>0 then amount else 0 end) as debit,(case when amount<0 then amount else 0 end) as credit from " & _
+        " ( select acc_code as a_code,sub_code,(case when amount>0 then amount else 0 end) as debit,(case when amount<0 then -amount else 0 end) as credit from " & _
         " closing_balances  cb inner join t_master tm on tm.t_id=cb.t_id where t_status=11  and closing_date='" & Format(dt, "yyyy-MM-dd") & " ' " & _
         " Union all   select a_code,sub_code,  sum(case when debit=1 then amount else 0 end ) as debit,sum(case when debit=0 then amount else 0 end) as credit from t_details td " & _
         " inner join t_master tm on tm.t_id=td.t_id where t_status=11   and tm.t_date between'" & d1 & "' and '" & d2 & "' " & _
@@ -144,7 +144,7 @@ Public Class class_accounts
         Dim ob_date As Date
         Dim dt2 As Date
         Dim sql As String
-        sql = "select max(t_date) as obdate,t_id from t_master where t_type=1000 and t_status=11  and t_date<='" & Format(dt, "yyyy-MM-dd") & "' group by t_id"
+        sql = "select top 1 t_date as obdate,t_id from t_master where t_type=1000 and t_status=11  and t_date<='" & Format(dt, "yyyy-MM-dd") & "' order by t_date desc, t_id desc"
         Dim d As DataTable = oDb.selectdata(sql)
 
         Dim t_id As Integer
@@ -212,7 +212,7 @@ Public Class class_accounts
         Dim sql As String = ""
 
         sql = "select d.t_id,t_date,a_code,sub_code,acc_name,category as r_type,ve.ent_name, invoice_no,receipt_no as rpt_no,vr_no as voucher_no,
-case when v.payee is not null then v.payee when r.payee <>null then r.payee end as payee_name,description, 
+case when v.payee is not null then v.payee when r.payee is not null then r.payee end as payee_name,description, 
 sum(case when debit=1 then amount else 0 end )as debit ,  sum(case when debit=0 then amount else 0 end) as 
 credit from t_master t inner join t_details d on t.t_id=d.t_id  left join receipts r on r.t_id=t.t_id left join 
 payment_trans v on v.t_id=t.t_id  left join invoice_master pm on pm.t_id=t.t_id 
@@ -228,7 +228,7 @@ vr_no,invoice_no,r.payee,v.payee ,ve.ent_name,acc_name,description  order by t_d
             criteria = "  a_code ='" & acc_code & "'"
         End If
         If sub_code <> "" Then
-            condition = " and sub_code='" & sub_code & "'"
+            condition = condition & " and sub_code='" & sub_code & "'"
         End If
 
         Dim sql As String = ""
@@ -365,7 +365,11 @@ and  t_date<='" & Format(dt, "yyyy-MM-dd") & "' and  t_type=1000"
         Dim sql As String
         If obdate = dt Then
             sql = "select amount from t_master t inner join t_details d on t.t_id=d.t_id where a_code=499001 and t_type=1000 and  t_date='" & Format(dt, "yyyy-MM-dd") & "' and t_status=11"
-            Return CDbl(oDb.selectdata(sql)(0)("amount"))
+            Dim obr As DataTable = oDb.selectdata(sql)
+            If obr.Rows.Count = 0 Then
+                Return 0
+            End If
+            Return CDbl(obr(0)("amount"))
         Else
             Dim dt2 As Date = DateAdd(DateInterval.Day, -1, dt)
             sql = "select sum(case when debit=1 then amount else 0 end) - sum(case when debit=0 then amount else 0 end)  as balance from t_master t inner join t_details d on t.t_id=d.t_id inner join  coa on coa.acc_code =a_code  where t_status=11 " & _
@@ -714,21 +718,22 @@ t_type not in(10000 ))
     End Function
     Public Function TB(ByVal dt1 As Date, ByVal dt2 As Date) As DataTable
         Dim ob_date As Date = DateAdd(DateInterval.Day, -1, dt1)
+        Dim obdate As Date = GetOBDate(dt1)
 
         Dim sql As String
         sql = "select a_code,main_name,acc_name,amount from(select a_code,sum(amount) as amount from(select dr_code as a_code ,sum(amount) as amount from vw_trans
-                    where t_date between '2025-04-01' and '" & Format(dt2, "yyyy-MM-dd") & "' and dr_code<50000000 " & _
+                    where t_date between '" & Format(obdate, "yyyy-MM-dd") & "' and '" & Format(dt2, "yyyy-MM-dd") & "' and dr_code<50000000 " & _
                       " group by dr_code
                     union all
                     select cr_code as a_code ,sum(amount*-1) as amount from vw_trans
-                    where t_date between '2025-04-01' and '" & Format(dt2, "yyyy-MM-dd") & "' and cr_code<50000000 " & _
+                    where t_date between '" & Format(obdate, "yyyy-MM-dd") & "' and '" & Format(dt2, "yyyy-MM-dd") & "' and cr_code<50000000 " & _
                       " group by cr_code
                     union all
                     select 40001003 as a_code ,sum(amount) as amount from vw_trans
-                    where t_date between '2025-04-01' and '" & Format(ob_date, "yyyy-MM-dd") & "' and dr_code>=50000000 
+                    where t_date between '" & Format(obdate, "yyyy-MM-dd") & "' and '" & Format(ob_date, "yyyy-MM-dd") & "' and dr_code>=50000000 
                     union all
                     select 40001003 as a_code ,sum(amount*-1) as amount from vw_trans
-                    where t_date between '2025-04-01' and '" & Format(ob_date, "yyyy-MM-dd") & "' and cr_code>=50000000 
+                    where t_date between '" & Format(obdate, "yyyy-MM-dd") & "' and '" & Format(ob_date, "yyyy-MM-dd") & "' and cr_code>=50000000 
                     union all
                     select dr_code as a_code ,sum(amount) as amount from vw_trans
                     where t_date between '" & Format(dt1, "yyyy-MM-dd") & "' and '" & Format(dt2, "yyyy-MM-dd") & "' and dr_code>=50000000 group by dr_code
@@ -743,7 +748,7 @@ t_type not in(10000 ))
         Dim eff_date As Date = Now
 
         If Format(yr, "yyyy-MM-dd") = "2025-04-01" Then
-            eff_date = "01-04-2025"
+            eff_date = yr
         Else
             eff_date = DateAdd(DateInterval.Day, -1, yr)
         End If
@@ -1010,6 +1015,7 @@ inner join
              between '" & Ymd(dt1) & "' and '" & Ymd(dt2) & "' and t_type not in(10000,1000))) AS t1
                 WHERE(acc_code > 50000000)"
         Dim curr_profit As Object = oDb.selectdata(sql)(0)("amount")
+        If IsDBNull(curr_profit) Then curr_profit = 0.0
         Dim pobj As New class_accounts
         Dim stock_value As Double = pobj.GetStockValue(DateAdd(DateInterval.Day, 1, dt2))
 
