@@ -259,7 +259,7 @@ order by t_date,receipt_no ,vr_no ,t_id, a_code"
         Else
             op_dt = GetAccountStartDate()
         End If
-        Dim str2 As String = "select max(qty) as qty from stock_trans_details st inner join t_master tm on st.t_id=tm.t_id
+        Dim str2 As String = "select sum(qty) as qty from stock_trans_details st inner join t_master tm on st.t_id=tm.t_id
  where t_status=11 and st.t_type=" & 1000 & " and item_id=" & item_id & " 
  and t_date='" & Format(op_dt, "yyyy-MM-dd") & "'"
         Dim dtOpening As DataTable = oDb.selectdata(str2)
@@ -345,7 +345,7 @@ and t_date between '" & Format(op_dt, "yyyy-MM-dd") & "' and '" & Format(pre_dt,
         Dim str1 As String = "select * from rd_receives  rd inner join t_master tm on 
         tm.t_id=rd.t_id inner join vw_entities ve on ve.ent_id = rd.ent_id 
 inner join vw_members vm on vm.memb_id =ve.ent_id 
-where t_status=11  and encash_id=0 order by due_date"
+where t_status=11 and rd.due_date <='" & Format(tdt, "yyyy-MM-dd") & "' and encash_id=0 order by due_date"
         Dim dt As DataTable = oDb.selectdata(str1)
         Return dt
     End Function
@@ -354,7 +354,7 @@ where t_status=11  and encash_id=0 order by due_date"
         Dim str1 As String = "select * from fd_receives  rd inner join t_master tm on 
         tm.t_id=rd.t_id inner join vw_entities ve on ve.ent_id = rd.ent_id 
 left join vw_members vm on vm.memb_id =ve.ent_id 
-where t_status=11  and encash_id=0 order by maturity_date"
+where t_status=11 and rd.maturity_date <='" & Format(tdt, "yyyy-MM-dd") & "' and encash_id=0 order by maturity_date"
         Dim dt As DataTable = oDb.selectdata(str1)
         Return dt
     End Function
@@ -484,7 +484,7 @@ inner join t_master t on t.t_id=loan_payment.t_id
 where t_status=11
 group by loan_id) t5 on t5.loan_id =t4.sub_id 
 left join (select sub_id, sum(case when cr_code=" & loan_code + 50000000 & " then amount else(case when dr_code=" & loan_code + 50000000 & " then (amount*-1) else 0 end) end) as interest from 
-vw_trans where cr_code=" & loan_code + 50000000 & " and t_type<>1000 group by sub_id)t6 on t6.sub_id =t4.sub_id 
+vw_trans where (cr_code=" & loan_code + 50000000 & " or dr_code=" & loan_code + 50000000 & ") and t_type<>1000 group by sub_id)t6 on t6.sub_id =t4.sub_id 
 where (loan_paid-loan_return)>0"
         Return oDb.selectdata(str1)
     End Function
@@ -548,7 +548,7 @@ where t_status=11 and st.t_type=" & 1000 & " and t_date<='" & Format(dt, "yyyy-M
         If dt1.Rows.Count > 0 AndAlso Not IsDBNull(dt1(0)("t_date")) Then
             op_dt = dt1(0)("t_date")
         Else
-            op_dt = CDate("2025-04-01")
+            op_dt = GetAccountStartDate()
         End If
         If Ymd(op_dt) = Ymd(dt) Then
             str1 = "select * from(
@@ -642,7 +642,7 @@ order by group_id ,item_id"
 union all
 select cr_sub_code as sub_code,amount as amount from vw_trans where cr_code=40001002 and t_date between '" & Ymd(sdt) & "' and '" & Ymd(dt1) & "') t1 group by sub_code)t2 
  inner join vw_members vm on vm.ent_id=sub_code
-where share_value>0 order by memb_no"
+where share_value>0 " & con & " order by memb_no"
         Return oDb.selectdata(str1)
     End Function
     Public Function GetRBSBalance(dt1 As Date) As DataTable
@@ -752,15 +752,15 @@ where amount>0"
         Dim bank_a_code As Integer = a_code + 30000000
         Dim str1 As String = "select tt1.sub_code,tt1.sub_id,receipt,memb_no,memb_name, case when payment is null then 0 else payment end as payment, case when commission is null then 0 else commission end as commission from(
 select  sub_code,sub_id,sum(receipt) as receipt from
-(select cr_sub_code as sub_code,sub_id,sum(amount) as receipt from vw_trans  where cr_code=" & a_code & " and dr_code in(10001001,10002001) and t_date<='2026-03-31' group by cr_sub_code,sub_id
+(select cr_sub_code as sub_code,sub_id,sum(amount) as receipt from vw_trans  where cr_code=" & a_code & " and dr_code in(10001001,10002001) and t_date<='" & Ymd(dt) & "' group by cr_sub_code,sub_id
 union all
-select dr_sub_code as sub_code,sub_id,sum(amount*-1) as payment from vw_trans  where dr_code=" & a_code & "  and t_type=64 and t_date<='2026-03-31' group by dr_sub_code,sub_id)t1
+select dr_sub_code as sub_code,sub_id,sum(amount*-1) as payment from vw_trans  where dr_code=" & a_code & "  and t_type=64 and t_date<='" & Ymd(dt) & "' group by dr_sub_code,sub_id)t1
 group by sub_code,sub_id)tt1
 full join
-(select dr_sub_code as sub_code,sub_id,sum(amount) as payment from vw_trans  where dr_code=" & a_code & " and cr_code in(10001001,10002001) and t_type<>64 and t_date<='2026-03-31' group by dr_sub_code,sub_id)tt2
+(select dr_sub_code as sub_code,sub_id,sum(amount) as payment from vw_trans  where dr_code=" & a_code & " and cr_code in(10001001,10002001) and t_type<>64 and t_date<='" & Ymd(dt) & "' group by dr_sub_code,sub_id)tt2
 on tt1.sub_id=tt2.sub_id and tt1.sub_code=tt2.sub_code
 full join
-(select cr_sub_code as sub_code,sub_id,sum(amount) as commission from vw_trans  where cr_code=" & bank_a_code & "  and t_type<>64 and t_date<='2026-03-31' group by cr_sub_code,sub_id)tt3
+(select cr_sub_code as sub_code,sub_id,sum(amount) as commission from vw_trans  where cr_code=" & bank_a_code & "  and t_type<>64 and t_date<='" & Ymd(dt) & "' group by cr_sub_code,sub_id)tt3
 on tt1.sub_code=tt3.sub_code and tt1.sub_id=tt3.sub_id inner join vw_members vm on vm.memb_id =tt1.sub_code"
         Return oDb.selectdata(str1)
     End Function
