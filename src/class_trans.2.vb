@@ -49,7 +49,7 @@ Partial Public Class class_trans
     End Function
     Public Function UpdatTransEditRef(ByVal oldtid As Long, ByVal newtid As Long) As Boolean
         oDb.transbegin()
-        Dim qry As String = "insert into trans_edit_ref (old_tid,new_tid) values (" & old_tid & "," & newtid & ")"
+        Dim qry As String = "insert into trans_edit_ref (old_tid,new_tid) values (" & oldtid & "," & newtid & ")"
         If oDb.execqry(qry) < 0 Then
             oDb.transrollback()
             Return False
@@ -101,6 +101,7 @@ Partial Public Class class_trans
         Return t_id
     End Function
     Public Function DeleteLoanApproval(ByVal tid) As Boolean
+        oDb.transbegin()
         If UpadateTmasterStatus(tid, 91) Then
             If (oDb.execqry("update loan_application set approv_id=" & 0 & ",action='' where approv_id=" & tid)) < 0 Then
                 oDb.transrollback()
@@ -110,6 +111,7 @@ Partial Public Class class_trans
                 Return True
             End If
         Else
+            oDb.transrollback()
             Return False
         End If
 
@@ -194,6 +196,7 @@ bill_id>0 and (paid_id=0 or paid_id is null) and ent_id='" & Replace(ent_id, "'"
 
     End Function
     Public Function Deletedisburse(ByVal tid) As Boolean
+        oDb.transbegin()
         If UpadateTmasterStatus(tid, 91) Then
             If (oDb.execqry("update loan_application set paid_id=" & 0 & " ,action='Approved',status='Payament pending' where paid_id=" & tid)) < 0 Then
                 oDb.transrollback()
@@ -203,6 +206,7 @@ bill_id>0 and (paid_id=0 or paid_id is null) and ent_id='" & Replace(ent_id, "'"
                 Return True
             End If
         Else
+            oDb.transrollback()
             Return False
         End If
 
@@ -285,7 +289,7 @@ bill_id>0 and (paid_id=0 or paid_id is null) and ent_id='" & Replace(ent_id, "'"
             Return Nothing
         End If
         oDb.transcommit()
-        Return tid
+        Return t_id
     End Function
     Public Function loanInterestSave(ByVal tid As Long, ByVal loan_id As Integer, ByVal intUpto As Date, ByVal intAmount As Double) As Boolean
         Dim qry5 As String = "select max(interest_upto) as interest_upto from loan_interest l inner join t_master t on l.t_id=t.t_id where t_status=11
