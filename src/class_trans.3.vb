@@ -93,7 +93,7 @@ Partial Public Class class_trans
     Public Function MemeberDuesSaveWithoutSalaryrecoveryUpdate(due_date As Date, tid As Long, bill_id As Long, loan_id As Integer, entid As String, emp_code As Integer, loan_no As String, acc_code As Integer, amount As Double, dr As Integer, Optional oldtid As Long = -1) As Boolean
         oDb.transbegin()
         Dim sql = "insert into member_dues(id,t_id,bill_id,loan_id,loan_no,due_date,acc_code,ent_id,emp_code,amount,dr) values
-                     ((select coalesce(max(id)+1,1) from member_dues)," & t_id & "," & bill_id & "," & loan_id & ",'" & Replace(loan_no, "'", "''") & "','" & Format(due_date, "yyyy-MM-dd") & "'," & acc_code & ",'" & Replace(entid, "'", "''") & "'," & emp_code & ",
+                     ((select coalesce(max(id)+1,1) from member_dues)," & tid & "," & bill_id & "," & loan_id & ",'" & Replace(loan_no, "'", "''") & "','" & Format(due_date, "yyyy-MM-dd") & "'," & acc_code & ",'" & Replace(entid, "'", "''") & "'," & emp_code & ",
                      " & amount & "," & dr & ")"
         If oDb.execqry(sql) < 0 Then
             oDb.transrollback()
