@@ -202,13 +202,13 @@ a:
             If bill_id = 0 Then
                 Dim qry As String
 
-                qry = "select coalesce(max(bill_id)+1,1) as bill_id from sales_details where  bill_id<100"
+                qry = "select coalesce(max(bill_id)+1,1) as bill_id from sales_details where  bill_id<1000"
                 bill_id = oDb.selectdata(qry).AsEnumerable.ElementAtOrDefault(0).Item("bill_id")
                 sl = 1
             Else
                 Dim qry As String
 
-                qry = " select max(sl)+1 as sl from sales_details where bill_id=" & bill_id
+                qry = " select coalesce(max(sl)+1,1) as sl from sales_details where bill_id=" & bill_id
                 sl = oDb.selectdata(qry).AsEnumerable.ElementAtOrDefault(0).Item("sl")
             End If
 

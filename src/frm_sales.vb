@@ -202,8 +202,8 @@ Partial Public Class frm_sales
             Exit Sub
         End If
         grid_view.Rows.Clear()
-        ' Pending bills are numbered below 100 until the sale is saved.
-        For Each r As DataRow In New class_trans().GetTempBillItem(" where sd.bill_id<100").Rows
+        ' Pending bills are numbered below 1000 until the sale is saved.
+        For Each r As DataRow In New class_trans().GetTempBillItem(" where sd.bill_id<1000").Rows
             If r("bill_id") <> Val(txt_bill_id.Text) Then Continue For
             Dim n = grid_view.Rows.Add()
             grid_view.Rows(n).Cells("sl_no").Value = r("sl")
