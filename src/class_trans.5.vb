@@ -58,7 +58,7 @@ Partial Public Class class_trans
                 fd_id = GetNextFdId()
             End If
             Dim sql As Object = "insert into bank_fd (t_id,bank_id,ac_no,amt,months,maturity,encashed_id,renewal_id,interest,fd_id) 
-values(" & t_id & ",'" & bankid & "','" & acno & "'," & amt & ",0,'" & Format(maturity, "yyyy-MM-dd") & "',0,0," & interest & "," & fd_id & ")"
+values(" & t_id & ",'" & bankid & "','" & Replace(CStr(acno), "'", "''") & "'," & amt & ",0,'" & Format(maturity, "yyyy-MM-dd") & "',0,0," & interest & "," & fd_id & ")"
             If oDb.execqry(sql) < 1 Then
                 oDb.transrollback()
                 Return False
@@ -124,7 +124,7 @@ values(" & t_id & ",'" & bankid & "','" & acno & "'," & amt & ",0,'" & Format(ma
     Public Function SaveChequeIssue(ByVal t_id As Long, ByVal cheque_no As String, ByVal bank_id As String) As Boolean
         oDb.transbegin()
         Dim sql As String
-        sql = "insert into cheque_issue (t_id,bank_id,cheque_no) values (" & t_id & ",'" & bank_id & "','" & cheque_no & "')"
+        sql = "insert into cheque_issue (t_id,bank_id,cheque_no) values (" & t_id & ",'" & bank_id & "','" & Replace(cheque_no, "'", "''") & "')"
         If oDb.execqry(sql) < 0 Then
             oDb.transrollback()
             Return False
