@@ -7,13 +7,13 @@ Partial Public Class class_trans
             Return 0
         End If
 
-        Dim sl = 1
+        Dim sl = 0
         For r = 0 To frm_other_payments.grid_view.Rows.Count - 1
             Dim bill_id = frm_other_payments.grid_view.Rows(r).Cells("bill_id").Value
             Dim amnt_paying = frm_other_payments.grid_view.Rows(r).Cells("now_paying").Value
             If amnt_paying.ToString <> "" Then
                 If amnt_paying > 0 Then
-                    sl += r
+                    sl += 1
                     Dim qry = "insert into repayment_trans(t_id,bill_id,amount,sl)values(" & t_id & "," & bill_id & "," & amnt_paying & "," & sl & ")"
                     If oDb.execqry(qry) < 0 Then
                         Call oDb.transrollback()
@@ -21,7 +21,7 @@ Partial Public Class class_trans
                     End If
                 End If
                 If amnt_paying < 0 Then
-                    sl += r
+                    sl += 1
                     Dim qry = "insert into repayment_trans(t_id,bill_id,amount,sl)values(" & t_id & "," & bill_id & "," & amnt_paying * -1 & "," & sl & ")"
                     If oDb.execqry(qry) < 0 Then
                         Call oDb.transrollback()
@@ -169,11 +169,11 @@ Partial Public Class class_trans
 
         Dim que2 = "update fd_receives set renewed_id=" & t_id & " where dep_id=" & old_dep_id & " and ent_id='" & SqlText(entid) & "'and renewed_id=0"
 
-        Call oDb.transcommit()
         If oDb.execqry(que2) < 0 Then
             Call oDb.transrollback()
             Return False
         End If
+        Call oDb.transcommit()
 
         Return True
     End Function
@@ -183,7 +183,7 @@ Partial Public Class class_trans
     End Function
     Public Function GetFDreceivable(Optional ByVal con As String = "") As DataTable
         Dim qry = "select f.*,vw.*,mp.emp_code,t.t_date,memb_no,start_date from fd_receives f inner join t_master t on t.t_id=f.t_id inner join 
-                   vw_entities vw on vw.ent_id =f.ent_id inner join memb_profile mp on mp.memb_id =f.ent_id where t_status =11" & con & "order by fd_acc_no"
+                   vw_entities vw on vw.ent_id =f.ent_id inner join memb_profile mp on mp.memb_id =f.ent_id where t_status =11" & con & " order by fd_acc_no"
         Return oDb.selectdata(qry)
     End Function
     Public Function GetFDWithdrawals(ByVal dt_from As Date, ByVal dt_to As Date, Optional ByVal condition As String = "") As DataTable
@@ -328,7 +328,7 @@ inner join vw_entities ve on ve.ent_id=fr.ent_id
             Call oDb.transrollback()
             Return False
         End If
-        Dim qry = "insert into rd_interest(t_id,ent_id,dep_id,paid_upto,amount)values(" & t_id & ",'" & SqlText(entity_id) & "'," & depid & ",'" & dt & "',
+        Dim qry = "insert into rd_interest(t_id,ent_id,dep_id,paid_upto,amount)values(" & t_id & ",'" & SqlText(entity_id) & "'," & depid & ",'" & Format(dt, "yyyy-MM-dd") & "',
             " & amnt & ")"
         If oDb.execqry(qry) < 0 Then
             Call oDb.transrollback()
