@@ -589,9 +589,10 @@ skip:
             ElseIf pay_mode = 2 Then
                 ' Here a non-numeric pay_ref writes no cheque_issue row and does not stop the
                 ' save.
-                If doc_type = "vr" And IsNumeric(pay_ref) Then
+                Dim refChequeNo As Long
+                If doc_type = "vr" And Long.TryParse(pay_ref, refChequeNo) Then
                     qry = "insert into cheque_issue(t_id,bank_id,cheque_no) values(" & t_id & ",'" & Replace(bank_id, "'", "''") & "', 
-                                " & pay_ref & ")"
+                                " & refChequeNo & ")"
 
                     If oDb.execqry(qry) < 0 Then
                         oDb.transrollback()
