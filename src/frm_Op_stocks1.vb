@@ -116,9 +116,9 @@ Public Class frm_Op_stocks1
 
     Private Sub txt_item_KeyUp(sender As Object, e As KeyEventArgs) Handles txt_item.KeyUp
 
-        ' Key 13 is Enter. The lookup runs only when the text is longer than 3 characters.
+        ' Key 13 is Enter. The lookup runs only when the text is not empty.
         If e.KeyValue = 13 Then
-            If txt_item.Text.Length > 3 Then
+            If txt_item.Text.Length > 0 Then
                 Dim fobj As New class_dm
                 Dim dt As DataTable
                 ' Single quotes are doubled so that the name stays inside the SQL string literal.
@@ -136,6 +136,9 @@ Public Class frm_Op_stocks1
                     Else
                         txt_item_id.Text = ""
                     End If
+                Else
+                    txt_uni.Text = ""
+                    txt_item_id.Text = ""
                 End If
             End If
         End If
@@ -169,11 +172,11 @@ Public Class frm_Op_stocks1
     End Sub
 
     Private Sub txt_qty_TextChanged(sender As Object, e As EventArgs) Handles txt_qty.TextChanged
-
+        GetAmnt()
     End Sub
 
     ''' <summary>
-    ''' The amount is recomputed only on key-up in qty or rate; txt_amnt is read-only, so Save posts
+    ''' The amount is recomputed on every change in qty or rate; txt_amnt is read-only, so Save posts
     ''' whatever was last computed here.
     ''' </summary>
     Private Sub txt_qty_KeyUp(sender As Object, e As KeyEventArgs) Handles txt_qty.KeyUp
@@ -233,7 +236,7 @@ Public Class frm_Op_stocks1
 
     Private Sub grid_view_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_view.CellClick
 
-        If grid_view.CurrentCell.Value = "X" Then
+        If e.RowIndex >= 0 AndAlso grid_view.CurrentCell IsNot Nothing AndAlso "X".Equals(grid_view.CurrentCell.Value) Then
 
             ' Any answer other than No goes ahead with the delete.
             If MsgBox("Are you sure you want to delete this item?", MsgBoxStyle.YesNo) <> MsgBoxResult.No Then
@@ -252,7 +255,7 @@ Public Class frm_Op_stocks1
     End Sub
 
     Private Sub txt_rt_TextChanged(sender As Object, e As EventArgs) Handles txt_rt.TextChanged
-
+        GetAmnt()
     End Sub
 
     Private Sub txt_rt_KeyUp(sender As Object, e As KeyEventArgs) Handles txt_rt.KeyUp
