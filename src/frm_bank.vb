@@ -117,8 +117,10 @@ Public Class frm_bank
         Dim classentity As New class_entity
         Dim dt As DataTable
         dt = classentity.GetBank(" and bank.dm_id=" & dmid)
-        txt_branch.Text = dt(0)("bnk_branch")
-        ' Only micr and ifsc are checked for DBNull before assignment.
+        If Not IsDBNull(dt(0)("bnk_branch")) Then
+            txt_branch.Text = dt(0)("bnk_branch")
+        End If
+        ' Only branch, micr and ifsc are checked for DBNull before assignment.
         If Not IsDBNull(dt(0)("micr")) Then
             txt_micr.Text = dt(0)("micr")
         End If
@@ -170,7 +172,9 @@ Public Class frm_bank
         Else
             ' The id text is converted to Long for Save's dmid parameter.
             Save(dmid)
-            clear()
+            If txt_dmid.Text = "" Then
+                clear()
+            End If
             FillGridView()
         End If
     End Sub
