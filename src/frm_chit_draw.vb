@@ -43,6 +43,8 @@ Public Class frm_chit_draw
                     grid_view.Rows(n).Cells("memb_no").Value = dt(i)("memb_no")
                     grid_view.Rows(n).Cells("chit_member_no").Value = dt(i)("chit_memb_no")
                 Next
+            Else
+                txt_chit_amnt.Text = ""
             End If
         End If
 
