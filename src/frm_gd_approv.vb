@@ -155,7 +155,7 @@ Public Class frm_gd_approv
         End If
 
         If (Me.cmb_winner.Text = "") Then
-            msg = "Please select the winner" & vbCrLf
+            msg = msg & "Please select the winner" & vbCrLf
         End If
         If (msg <> "") Then
             MsgBox(msg)
@@ -234,6 +234,8 @@ Public Class frm_gd_approv
                 grid_view.Rows(smsg).Cells("btn_delete").Value = "X"
 
             Next i
+        Else
+            grid_view.Rows.Clear()
         End If
 
     End Sub
