@@ -88,6 +88,7 @@ Public Class frm_gd_payment
             pnl_paybnk.Visible = False
             txt_chqueno.Text = ""
             cmb_bank.SelectedValue = 0
+            txt_sub_code.Text = 0
         End If
         Dim cls_trans As New class_trans
         ' The balance is refreshed only for bank or cash. For any other mode the label keeps its
@@ -109,8 +110,8 @@ Public Class frm_gd_payment
             Dim cls_dm As New class_dm
             Dim chit_id = cmb_chit.SelectedValue
             Dim dt As DataTable
-            ' Only approved, unpaid lot-draw rows are read. If none match, the fields keep the
-            ' previous winner's values.
+            ' Only approved, unpaid lot-draw rows are read. If none match, the fields are
+            ' cleared.
             dt = cls_dm.GetLotDrawDetails(" and ld.ent_id='" & cmb_winner.SelectedValue & "' and ld.chit_id=" & chit_id & " and ld.approv_id <>0 and paid_id=0")
             If dt.Rows.Count > 0 Then
                 txt_amnt.Text = dt(0)("prize_mny")
@@ -123,6 +124,13 @@ Public Class frm_gd_payment
                 ' are numeric, e.g. 90000 + 5000 + 5000 = 100000. Only the prize money is posted
                 ' on save.
                 txt_sala.Text = dt(0)("prize_mny") + dt(0)("admin_charge") + dt(0)("deduct_amnt")
+            Else
+                txt_amnt.Text = ""
+                txt_entname.Text = ""
+                txt_admin.Text = ""
+                txt_deduct.Text = ""
+                txt_chit_memb_id.Text = ""
+                txt_sala.Text = ""
             End If
         End If
     End Sub
@@ -146,6 +154,8 @@ Public Class frm_gd_payment
 
                 txt_acc_code.Text = dt(0)("acc_code")
 
+            Else
+                txt_acc_code.Text = ""
             End If
 
 
