@@ -124,7 +124,7 @@ Public Class frm_gd_setup
         Dim dmid As Integer = -1
         ' Only the button column holds the text "Select", so clicks on data cells do not load the
         ' form.
-        If grid_view.CurrentCell.Value.ToString = "Select" Then
+        If grid_view.CurrentCell IsNot Nothing AndAlso grid_view.CurrentCell.Value.ToString = "Select" Then
             dmid = CType(grid_view.CurrentRow.Cells("dmid").Value, Integer)
             FillForm(dmid)
         End If
@@ -162,8 +162,11 @@ Public Class frm_gd_setup
     Private Sub btn_edit_Click(sender As Object, e As EventArgs) Handles btn_edit.Click
         Dim dmid As String = txt_dmid.Text
         Save(dmid)
-        Clear()
-        FillGrid()
+        ' Save clears the id only when it succeeds; otherwise the loaded record stays on the form.
+        If txt_dmid.Text = "" Then
+            Clear()
+            FillGrid()
+        End If
     End Sub
 
     Private Sub btn_clear_Click(sender As Object, e As EventArgs) Handles btn_clear.Click
