@@ -195,7 +195,7 @@ Public Class frm_itm_purchase
 
     Private Sub grid_view_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_view.CellClick
         ' Only the delete column holds "X", so clicks on other cells do nothing.
-        If grid_view.CurrentCell.Value = "X" Then
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso "X".Equals(grid_view.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
             Dim r As MsgBoxResult
             r = MsgBox("Are you sure you want to delete this item?", MsgBoxStyle.YesNo)
             If r = MsgBoxResult.No Then Exit Sub
