@@ -52,7 +52,7 @@ Public Class frm_loan_topup
             txt_dmid.Text = dt(0)("dm_id")
             Dim bal As Double = GetBalanceLoan()
             Dim dtadjusted As Date
-            dtadjusted = Format(cls_trans.GetInterestAdjustedUpto(dt(0)("loan_id")), "dd-MM-yyyy")
+            dtadjusted = cls_trans.GetInterestAdjustedUpto(dt(0)("loan_id"))
             txt_paid_amnt.Text = bal
             ' The interest runs from the interest-adjusted date to the top-up date. A top-up date
             ' earlier than that date gives negative days, which is clamped to zero below.
@@ -67,6 +67,7 @@ Public Class frm_loan_topup
             txt_inst_due.Text = cls_trans.GetLoanInstallmentDueButNotPaid(dt(0)("ent_id"), txt_loanid.Text)
         Else
             MsgBox("invalid..!")
+            Clear()
         End If
     End Sub
 
@@ -262,9 +263,10 @@ Public Class frm_loan_topup
         End If
     End Sub
     Private Function GetEmi() As Double
-        ' Adding 0.5 before rounding to whole units pushes a fractional instalment up. For
+        ' Rounding up to whole units pushes a fractional instalment up. For
         ' example, 78000 over 7 is 11142.86, which becomes 11143.
-        Return Math.Round((Val(txt_loan_required.Text) + Val(txt_paid_amnt.Text) - Val(txt_inst_due.Text)) / Val(txt_intstal.Text) + 0.5, 0)
+        If Val(txt_intstal.Text) = 0 Then Return 0
+        Return Math.Ceiling((Val(txt_loan_required.Text) + Val(txt_paid_amnt.Text) - Val(txt_inst_due.Text)) / Val(txt_intstal.Text))
     End Function
 
 
@@ -336,7 +338,7 @@ Public Class frm_loan_topup
     Private Sub grid_loan_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_loan.CellClick
         ' Any cell whose text is "X" starts a delete. FillGrid puts that text only in the del
         ' column.
-        If grid_loan.CurrentCell.Value.ToString = "X" Then
+        If Convert.ToString(grid_loan.CurrentCell.Value) = "X" Then
             If MsgBox("Do yo want to delete this?", MsgBoxStyle.YesNo, title) = MsgBoxResult.No Then Exit Sub
 
             Dim cls_trans As New class_trans
