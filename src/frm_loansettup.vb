@@ -133,7 +133,7 @@ Public Class frm_loansettup
 
         ' Only the button column holds the text "Select", so only that column loads the row into
         ' the form. The switch to edit mode above happens on a click in any cell.
-        If datagrid_loan.CurrentCell.Value.ToString = "Select" Then
+        If Convert.ToString(datagrid_loan.CurrentCell.Value) = "Select" Then
             ' The hidden grid_dmid column carries the record id for each row.
             dmid = datagrid_loan.CurrentRow.Cells("grid_dmid").Value
             Dim cls As New class_entity
@@ -243,8 +243,11 @@ Public Class frm_loansettup
             Exit Sub
         End If
 
-        ' The reset below runs after Save returns, whether or not the save succeeded.
+        ' Save empties txt_dmid only on success, so the reset below runs only after a successful save.
         Save(Val(txt_dmid.Text))
+        If txt_dmid.Text <> "" Then
+            Exit Sub
+        End If
         btn_edit.Enabled = False
         btn_edit.Visible = False
         btn_delete.Enabled = False
