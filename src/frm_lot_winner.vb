@@ -118,7 +118,7 @@ Public Class frm_lot_winner
         End If
 
         If cmb_winner.SelectedValue = "0" Then
-            msg = "Please select the winner" & vbNewLine
+            msg &= "Please select the winner" & vbNewLine
         End If
 
         If msg <> "" Then
@@ -190,7 +190,7 @@ Public Class frm_lot_winner
 
     Private Sub grid_view_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_view.CellClick
         ' "X" is the text FillGrid puts in the delete column, so only that cell starts a delete.
-        If grid_view.CurrentCell.Value = "X" Then
+        If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso "X".Equals(grid_view.Rows(e.RowIndex).Cells(e.ColumnIndex).Value) Then
             If MsgBox("Are you sure you want to delete this item?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Return
             End If
