@@ -4,11 +4,13 @@ Partial Public Class frm_memb
 
     Private Sub per_pin_KeyUp(sender As Object, e As KeyEventArgs) Handles per_pin.KeyUp
         ' KeyValue 48–57 are the top-row digits and 96–105 the keypad digits; 9, 8, 46, 37 and 39
-        ' are Tab, Backspace, Delete and the Left and Right arrows. Because this runs on KeyUp,
+        ' are Tab, Backspace, Delete and the Left and Right arrows; 13, 16, 17, 35 and 36 are Enter,
+        ' Shift, Ctrl, End and Home. Because this runs on KeyUp,
         ' the rejected character is already in the box, so the whole PIN is emptied rather than
         ' just that character.
         If ((e.KeyValue >= 48 And e.KeyValue <= 57) Or (e.KeyValue >= 96 And e.KeyValue <= 105) _
-                Or (e.KeyValue = 9 Or e.KeyValue = 8 Or e.KeyValue = 46 Or e.KeyValue = 37 Or e.KeyValue = 39)) = False Then
+                Or (e.KeyValue = 9 Or e.KeyValue = 8 Or e.KeyValue = 46 Or e.KeyValue = 37 Or e.KeyValue = 39) _
+                Or (e.KeyValue = 13 Or e.KeyValue = 16 Or e.KeyValue = 17 Or e.KeyValue = 35 Or e.KeyValue = 36)) = False Then
             MsgBox("Numbers only")
             per_pin.Text = ""
         End If
