@@ -3,7 +3,7 @@ Public Class frm_other_duesOB
         FillGrid()
         txt_dt.Format = DateTimePickerFormat.Custom
         txt_dt.CustomFormat = "dd-MM-yyyy"
-        txt_dt.Value = "01-04-2025"
+        txt_dt.Value = New Date(2025, 4, 1)
     End Sub
     Private Sub FillGrid()
         Dim obj As New class_trans
@@ -47,6 +47,9 @@ Public Class frm_other_duesOB
             txt_phn.Text = dt(0)("mob")
             txt_entid.Text = dt(0)("ent_id")
         Else
+            txt_empname.Text = ""
+            txt_phn.Text = ""
+            txt_entid.Text = ""
             MsgBox("invalid..!")
         End If
     End Sub
@@ -84,15 +87,16 @@ Public Class frm_other_duesOB
     Private Sub Save()
 
         Dim msg As String = ""
+        Dim amnt As Double
         ' txt_entid is filled only by a successful Fillform lookup, so a member must be found
         ' first.
         If Trim(txt_entid.Text) = "" Then
             msg = "invalid"
         End If
 
-        ' Val reads only leading digits: "1,500" posts as 1 and "abc" as 0. Only blank text is
+        ' The amount is read as a number in the current culture. Blank or non-numeric text is
         ' rejected here.
-        If Trim(txt_amnt.Text) = "" Then
+        If Not Double.TryParse(Trim(txt_amnt.Text), amnt) Then
             msg = "Please enter the amount."
         End If
 
@@ -112,10 +116,10 @@ Public Class frm_other_duesOB
 
         ' Both rows carry the same amount, so the entry balances. Change the account, entity or
         ' amount on both rows and in the detail row together.
-        obj.arrayTrans.Rows.Add(40001003, 0, 0, 0, Val(txt_amnt.Text), 1)
-        obj.arrayTrans.Rows.Add(21001000, txt_entid.Text, 0, 1, Val(txt_amnt.Text), 2)
+        obj.arrayTrans.Rows.Add(40001003, 0, 0, 0, amnt, 1)
+        obj.arrayTrans.Rows.Add(21001000, txt_entid.Text, 0, 1, amnt, 2)
 
-        obj.arrayTransDetails.Rows.Add(21001000, txt_entid.Text, 40001003, 0, 0, Val(txt_amnt.Text), 1)
+        obj.arrayTransDetails.Rows.Add(21001000, txt_entid.Text, 40001003, 0, 0, amnt, 1)
 
         If obj.SaveOtherDuesOB = False Then
             MsgBox("Error")
