@@ -4,8 +4,8 @@ Public Class frm_rbs_settup
         FillGridView()
         txt_dt.Format = DateTimePickerFormat.Custom
         txt_dt.CustomFormat = "dd-MM-yyyy"
-        ' The string is converted to Date with the current culture.
-        txt_dt.Value = "28-02-2025"
+        ' The date is built from year, month and day, whatever the current culture.
+        txt_dt.Value = New Date(2025, 2, 28)
 
     End Sub
     Private Sub FillGridView()
