@@ -38,7 +38,7 @@ Public Class frm_rd_payment_all
             Dim endDate = grid_view.Rows(index).Cells("upto_dt").Value
             ' DateDiff counts month boundaries crossed, not whole months: 31 Jan to 1 Feb gives 1,
             ' while 1 Jan to 31 Jan gives 0.
-            grid_view.Rows(index).Cells("due_mnth").Value = DateDiff(DateInterval.Month, CDate(startDate), CDate(endDate))
+            grid_view.Rows(index).Cells("due_mnth").Value = DateDiff(DateInterval.Month, Date.ParseExact(CStr(startDate), "dd-MM-yyyy", System.Globalization.CultureInfo.InvariantCulture), Date.ParseExact(CStr(endDate), "dd-MM-yyyy", System.Globalization.CultureInfo.InvariantCulture))
 
             ' When no month boundary is crossed, one instalment is still shown as due; otherwise
             ' due is instalment times months, e.g. 500 x 3 = 1500.
