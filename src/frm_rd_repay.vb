@@ -2,8 +2,8 @@ Imports System.Data.SqlClient
 
 Public Class frm_rd_repay
     Private Sub frm_rd_repay_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        ' The gray "Search" placeholder is real text, so leaving the box unchanged looks up member
-        ' number 0, since Val of non-numeric text is 0.
+        ' The gray "Search" placeholder is real text, but Val of it is 0, so leaving the box
+        ' unchanged looks nobody up.
         If txt_membno.Text = "" Then
             txt_membno.Text = "Search"
             txt_membno.ForeColor = Color.Gray
@@ -11,30 +11,29 @@ Public Class frm_rd_repay
 
     End Sub
     Private Sub Fillform1()
-        If txt_membno.Text <> "" Then
+        If Val(txt_membno.Text) > 0 Then
             Dim member1 As New class_trans
             ' Val keeps only the leading number, so "12a" searches member 12.
             Dim dt1 As DataTable = member1.GetRDcollectionAll(" and memb_no= " & Val(txt_membno.Text) & " ")
 
 
-            ' With no rows, the combo, name and phone keep what the previous member loaded.
-            If dt1.Rows.Count <> 0 Then
-                CreateCombo(dt1, cmb_rd, "dep_id", "rd_acc_no", "0")
-                If dt1.Rows.Count > 0 Then
-                    ' Name, id and phone come from the first row only.
-                    txt_entid.Text = dt1(0)("ent_id")
-                    txt_ent_name.Text = dt1(0)("ent_name")
-                    txt_phone.Text = dt1(0)("mob")
+            ' The combo is reloaded from this lookup, so an unknown number does not keep the previous member's accounts.
+            CreateCombo(dt1, cmb_rd, "dep_id", "rd_acc_no", "0")
+            If dt1.Rows.Count > 0 Then
+                ' Name, id and phone come from the first row only.
+                txt_entid.Text = dt1(0)("ent_id")
+                txt_ent_name.Text = dt1(0)("ent_name")
+                txt_phone.Text = dt1(0)("mob")
 
-                Else
-                    MsgBox("Invalid member No.")
-                    txt_ent_name.Text = ""
-                    txt_entid.Text = ""
-                    txt_membno.Text = ""
-                    txt_phone.Text = ""
-                End If
-
+            Else
+                MsgBox("Invalid member No.")
+                txt_ent_name.Text = ""
+                txt_entid.Text = ""
+                txt_membno.Text = ""
+                txt_phone.Text = ""
+                grid_view.Rows.Clear()
             End If
+
         End If
     End Sub
     Private Sub txt_membno_LostFocus(sender As Object, e As EventArgs) Handles txt_membno.LostFocus
@@ -51,7 +50,7 @@ Public Class frm_rd_repay
     Private Sub fillGrid()
         If txt_membno.Text <> "" Then
             Dim objclas As New class_trans
-            Dim dt As DataTable = objclas.GetRDcollectionAll(" and f.dep_id= " & Val(cmb_rd.SelectedValue) & " and memb_no='" & txt_membno.Text.Replace("'", "''") & "' ")
+            Dim dt As DataTable = objclas.GetRDcollectionAll(" and f.dep_id= " & Val(cmb_rd.SelectedValue) & " and memb_no= " & Val(txt_membno.Text) & " ")
 
 
             ' Clearing first makes a new account replace the rows instead of adding to them; the
