@@ -56,13 +56,13 @@ Public Class frm_sales_returns
     End Sub
 
     Private Sub grid_details_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_details.CellClick
-        If grid_details.Rows.Count = 0 Then Exit Sub
+        If grid_details.Rows.Count = 0 OrElse e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Exit Sub
         ' Only the button cell holds the text "Select", set when the grid is filled, so clicks on
         ' any other cell do nothing.
-        If grid_details.CurrentCell.Value.ToString <> "Select" Then Exit Sub
+        If grid_details.Rows(e.RowIndex).Cells(e.ColumnIndex).Value.ToString <> "Select" Then Exit Sub
         ' The hidden tid column carries the sale's id to the pop-up, set before Show so it is
         ' present when the form opens.
-        frm_sales_return_popup.txt_tid.Text = grid_details.CurrentRow.Cells("tid").Value
+        frm_sales_return_popup.txt_tid.Text = grid_details.Rows(e.RowIndex).Cells("tid").Value
         frm_sales_return_popup.Show()
 
     End Sub
