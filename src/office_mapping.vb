@@ -61,7 +61,7 @@ Public Class office_mapping
 
     Private Sub grid_office_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_office.CellClick
         ' Only cells holding "X" start a removal; clicks on any other cell are ignored.
-        If grid_office.CurrentCell.Value <> "X" Then
+        If grid_office.CurrentCell Is Nothing OrElse Not "X".Equals(grid_office.CurrentCell.Value) Then
             Exit Sub
         End If
         Dim conf = MsgBox("Do ypu want to delete this item ? ", MsgBoxStyle.YesNo, title)
