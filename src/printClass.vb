@@ -39,6 +39,8 @@ Public Class printClass
         Else
             oGraphics.DrawString(strtowrite, Font, Brushes.Black, Rect, Format)
         End If
+        Font.Dispose()
+        Format.Dispose()
 
     End Sub
 
@@ -173,8 +175,9 @@ Public Class printClass
         Dim Rect = New Rectangle(x, y, w, h)
         Dim head As New Font("AnjaliOldLipi", fs, FontStyle.Bold, GraphicsUnit.Point)
         Dim stf1 = New StringFormat
-        stf1.Alignment = StringAlignment.Far
+        stf1.Alignment = StringAlignment.Near
         oGraphics.DrawString("Clerk/Secretary", head, Brushes.Black, Rect, stf1)
+        stf1.Alignment = StringAlignment.Far
         oGraphics.DrawString("Clerk/Executive Officer", head, Brushes.Black, Rect, stf1)
     End Function
     Public Function footer1(ByVal oGraphics As System.Drawing.Graphics, x As Integer, y As Integer, w As Integer, h As Integer, fs As Integer) As Rectangle
