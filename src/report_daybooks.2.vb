@@ -430,7 +430,8 @@ Partial Public Class report_daybooks
             End If
 
         Catch ex As Exception
-
+            noprint = False
+            MsgBox(ex.Message)
         End Try
     End Sub
 
