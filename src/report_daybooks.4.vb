@@ -320,6 +320,8 @@ Partial Public Class report_daybooks
             rowCount = 0
             lastRow = 0
             pageCount = 1
+            transid = 0
+            acccode = 0
         End Using
     End Sub
 
