@@ -140,7 +140,6 @@ Partial Public Class report_daybooks
                     ' On the last row of a transaction, its voucher or receipt number is written
                     ' in the Vr / Rpt column.
                     If transid <> out(i + 1).Item("t_id") Then
-                        prnt.WriteString(g, xPos, yPos, 100, 30, font, 10, "r", "left", out(i).Item("t_date"), "black")
                         transid = out(i).Item("t_id")
                         ac_code = out(i).Item("a_code")
 
@@ -382,7 +381,7 @@ Partial Public Class report_daybooks
                 ' account heading, 1 per subtotal and 4 per day close. The check runs only after a
                 ' whole entry and its closing lines are drawn, so one entry is never split across
                 ' pages. rowCount = i + 1 makes the next call resume at the following row.
-                If rowNumber > 20 Then
+                If rowNumber > 20 AndAlso i < lastRow Then
                     pageCount += 1
                     prnt.Drline(g, xPos, yPos + 15, 1130, yPos + 15)
                     rowCount = i + 1
