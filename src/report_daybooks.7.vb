@@ -110,11 +110,9 @@ Partial Public Class report_daybooks
                         ename = ent1.GetEntName(out.AsEnumerable().ElementAtOrDefault(CInt(i)).Item("bank_id"))
                         prnt.WriteString(g, y + 100, x, 350, 20, myFont, 10, "b", "left", ename, "black")
                         x = x + 20
-                    Else
-                        prnt.WriteString(g, y + 100, x, 350, 20, myFont, 10, "b", "left", part, "black")
+                        j = j + 1
                     End If
-                    ename = ent1.GetEntName(out.AsEnumerable().ElementAtOrDefault(CInt(i)).Item("bank_id"))
-                    prnt.WriteString(g, y + 100, x, 350, 20, myFont, 10, "b", "left", ename, "black")
+                    prnt.WriteString(g, y + 100, x, 350, 20, myFont, 10, "b", "left", part, "black")
                     x = x + 20
                     j = j + 1
                 End If
@@ -197,6 +195,8 @@ Partial Public Class report_daybooks
                         Else
                             bal = gp_tot
                             prnt.WriteString(g, y + 650, x, 100, 30, myFont, 10, "b", "right", FormatNumber(gp_tot - gr_tot), 2)
+                            gp_tot = gp_tot - gr_tot
+                            gr_tot = 0
                         End If
                         x = x + 20
                         prnt.Drline(g, y + 450, x, 1130, x)
@@ -258,7 +258,7 @@ Partial Public Class report_daybooks
                 x = x + 20
                 ' j counts printed lines, both rows and account headings. Past 25 the page ends,
                 ' and rowCount points at the next unprinted row so the next call resumes there.
-                If j > 25 Then
+                If j > 25 AndAlso i < lastRow Then
                     e.HasMorePages = True
                     rowCount = i + 1
                     ' The page record stores its start row, the next row, the page running totals,
