@@ -227,7 +227,7 @@ Partial Public Class report_daybooks
                 If out(item)("excess") <> 0 Then prnt.WriteString(g, hpos + 750, vpos, 70, 50, fontName, 8, "r", "right", out(item)("excess"), "black")
 
                 ' Deficit and expired share one column and print as their sum.
-                If out(item)("deficit") <> 0 Or out(item)("expired") Then prnt.WriteString(g, hpos + 820, vpos, 70, 30, fontName, 8, "r", "right", out(item)("deficit") + out(item)("expired"), "black")
+                If out(item)("deficit") <> 0 Or out(item)("expired") <> 0 Then prnt.WriteString(g, hpos + 820, vpos, 70, 30, fontName, 8, "r", "right", out(item)("deficit") + out(item)("expired"), "black")
 
                 ' Closing balance is opening + purchase + sales return + excess, minus sales +
                 ' purchase return + deficit + expired. For example, 10 + 5 + 1 + 0 − (8 + 2 + 1 +
