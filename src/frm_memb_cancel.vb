@@ -192,7 +192,7 @@ Public Class frm_memb_cancel
 
     Private Sub grid_view_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_view.CellClick
         ' The delete column is recognised by the "X" that FillGrid writes into its cells.
-        If grid_view.CurrentCell IsNot Nothing AndAlso grid_view.CurrentCell.Value = "X" Then
+        If grid_view.CurrentCell IsNot Nothing AndAlso "X".Equals(grid_view.CurrentCell.Value) Then
             Dim istr As MsgBoxResult
             istr = MsgBox("Are you sure you want to delete this item?", MsgBoxStyle.YesNo)
             If istr = MsgBoxResult.No Then

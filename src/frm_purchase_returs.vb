@@ -394,7 +394,7 @@ Public Class frm_purchase_returs
 
         ' Only the "X" cell deletes. The user must confirm, and the list is reloaded after either
         ' result.
-        If grid_show.CurrentCell.Value <> "X" Then
+        If Not "X".Equals(grid_show.CurrentCell.Value) Then
             Exit Sub
         End If
         If MsgBox("Do you want to delete this transaction?", MsgBoxStyle.YesNo, title) = MsgBoxResult.No Then

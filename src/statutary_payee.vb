@@ -87,7 +87,7 @@ Public Class statutary_payee
 
         If grid_show.Rows.Count = 0 Then Exit Sub
         ' Only the delete column is filled with "X".
-        If grid_show.CurrentCell.Value <> "X" Then Exit Sub
+        If Not "X".Equals(grid_show.CurrentCell.Value) Then Exit Sub
         Dim dmid = grid_show.CurrentRow.Cells("dm_id").Value
         Dim entid = grid_show.CurrentRow.Cells("ent_id").Value
         Dim entity As New class_entity
