@@ -421,7 +421,7 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
 
         Dim tr As New class_trans
         tr.t_type = 1000
-        tr.t_date = CDate("01-04-2025")
+        tr.t_date = New Date(2025, 4, 1)
         tr.t_status = 11
         If frm_existing_loan.txt_tid.Text <> "" Then
             tr.old_tid = Val(frm_existing_loan.txt_tid.Text)
@@ -469,12 +469,12 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
             End If
         End If
 
-        Dim frmdt As Date = "28-02-2025"
-        Dim todt As Date = "01-03-2025"
-        If dt > "28-02-2025" Then
+        Dim frmdt As Date = New Date(2025, 2, 28)
+        Dim todt As Date = New Date(2025, 3, 1)
+        If dt > New Date(2025, 2, 28) Then
             frmdt = dt
             If loanType = 2 Then
-                todt = "01-04-2025"
+                todt = New Date(2025, 4, 1)
             End If
         End If
 

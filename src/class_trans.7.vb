@@ -285,12 +285,12 @@ inner join vw_entities ve on ve.ent_id=fr.ent_id
             If col_insta <> "" Then
                 If col_insta > 0 Then
                     months -= col_insta
-                    start_at = "31-03-2025"
+                    start_at = New Date(2025, 3, 31)
                 End If
             End If
             Dim paidupto As Date = start_at
             For t = 0 To months - 1
-                If paidupto >= "31-03-2025" Then
+                If paidupto >= New Date(2025, 3, 31) Then
                     If Not SaveMemberDues(paidupto, t_id, -1, Dep_id, entity_id, empcode, rd_acc_no, 41001002, mnth_amnt, 1, -1) Then
                         Call oDb.transrollback()
                         MsgBox("Error", vbOKOnly, title)

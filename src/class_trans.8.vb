@@ -347,7 +347,7 @@ and is_live=(select max(is_live) from loan_payment where emp_code=" & empcode & 
         emp_code = frm_other_duesOB.txt_emp_code.Text
 
 
-        If SaveMemberDues(CDate("31-03-2025"), t_id, t_id, 0, ent_id, emp_code, 0, 21001000, bill_amount, 1, -1) = False Then
+        If SaveMemberDues(New Date(2025, 3, 31), t_id, t_id, 0, ent_id, emp_code, 0, 21001000, bill_amount, 1, -1) = False Then
             oDb.transrollback()
             Return False
         Else

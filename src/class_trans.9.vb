@@ -100,7 +100,7 @@ Partial Public Class class_trans
             msg = "Error in TranSave."
             Return msg
         End If
-        Dim RefDt As Date = "31-03-2025"
+        Dim RefDt As Date = New Date(2025, 3, 31)
         If SaveMemberDues(RefDt, t_id, t_id, chit_id, ent_id, emp_code, chit_memb_id, 31000006, due_amt, 1, -1) = False Then
             oDb.transrollback()
             msg = "Error."

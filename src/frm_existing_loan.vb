@@ -130,7 +130,7 @@ Public Class frm_existing_loan
         CreateCombo(ce.GetLoansetup(""), cmb_loantype, "type_id", "loan_type", "0")
         txt_dt.Format = DateTimePickerFormat.Custom
         txt_dt.CustomFormat = "dd-MM-yyyy"
-        txt_dt.Value = "28-02-2025"
+        txt_dt.Value = New Date(2025, 2, 28)
         FillGrid()
 
         btn_save.FlatStyle = FlatStyle.Flat

@@ -62,7 +62,7 @@ Public Class frm_rbs_settup
         Dim trans As New class_trans
         trans.t_type = 1000
         ' The posting date is fixed here and is not taken from txt_dt.
-        trans.t_date = "01-04-2025"
+        trans.t_date = New Date(2025, 4, 1)
         trans.t_status = 11
         trans.description = "RB scheme Interest"
         For index As Integer = 0 To grid_view.Rows.Count - 1 Step 1
@@ -95,7 +95,7 @@ Public Class frm_rbs_settup
     Private Function save() As Boolean
         Dim trans As New class_trans
         trans.t_type = 1000
-        trans.t_date = "01-04-2025"
+        trans.t_date = New Date(2025, 4, 1)
         trans.t_status = 11
         trans.description = "RB scheme"
         For index As Integer = 0 To grid_view.Rows.Count - 1 Step 1
