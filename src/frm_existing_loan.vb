@@ -428,10 +428,11 @@ Public Class frm_existing_loan
             MsgBox("You didn't select anyone for editing.")
         Else
             Save(ids)
-            ' This runs whether or not Save succeeded, so the form is cleared and the grid
-            ' reloaded either way.
-            Clear()
-            FillGrid()
+            ' Save clears the id only when it succeeds; otherwise the loaded record stays on the form.
+            If txt_dmid.Text = "" Then
+                Clear()
+                FillGrid()
+            End If
         End If
 
     End Sub
