@@ -257,10 +257,10 @@ Public Class DepositTests
         Ui.Key(f, "txt_emp_code_Leave", f.txt_emp_code, EventArgs.Empty)
         Assert.Equal("67", f.txt_memb_no.Text)
         Assert.Equal({"Please enter the amount."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
-        f.txt_amnt.Text = "780.25"
+        f.txt_amnt.Text = "1,780.25"
         Ui.Answer = "Yes"
         Assert.Equal("Success.", Ui.Shown(Sub() f.btn_save.PerformClick()).Last())
-        Assert.Equal(780.25D, CDec(Scalar("select sum(amount) from vw_trans where t_type=1000 and dr_code=21001000 and dr_sub_code='" & id & "'")))
+        Assert.Equal(1780.25D, CDec(Scalar("select sum(amount) from vw_trans where t_type=1000 and dr_code=21001000 and dr_sub_code='" & id & "'")))
         Assert.Equal(#3/31/2025#, Scalar("select due_date from member_dues where ent_id='" & id & "'"))
         Dim row = f.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("memb_no").Value = 67)
         f.grid_view.CurrentCell = row.Cells("btn_delete")

@@ -206,6 +206,10 @@ Public Class LoanTests
                         Assert.Equal("40000", u.txt_paid_amnt.Text)
                         Assert.Equal("20000", u.txt_availb_amnt.Text)
                         u.txt_loan_required.Text = "10000"
+                        ' an instalment that divides evenly is not rounded up
+                        u.txt_intstal.Text = "16"
+                        Ui.Key(u, "txt_intstal_KeyUp", u.txt_intstal, New KeyEventArgs(Keys.D6))
+                        Assert.Equal("3125", u.txt_emi.Text)
                         u.txt_intstal.Text = "10"
                         Ui.Key(u, "txt_intstal_KeyUp", u.txt_intstal, New KeyEventArgs(Keys.D0))
                         Assert.Equal("5000", u.txt_emi.Text)

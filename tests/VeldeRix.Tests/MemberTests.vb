@@ -112,6 +112,8 @@ Public Class MemberTests
         Assert.Empty(Ui.Shown(Sub() f.btn_search.PerformClick()))
         Assert.Equal("Eapen J", f.txt_name.Text)
         Assert.Equal("4", f.txt_share_held.Text)
+        f.txt_new_share.Text = "0"
+        Assert.Equal({"Enter valid number in share applied column"}, Ui.Shown(Sub() f.Button1.PerformClick()))
         f.txt_new_share.Text = "2.5"
         f.rad_cash.Checked = True
         Assert.Empty(Ui.Shown(Sub() f.Button1.PerformClick()))
