@@ -295,41 +295,40 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
         Dim loan_no As Integer = 0
         a = "insert into loan_application(dm_id,ent_id,emp_code,memb_no,loan_type_id,loan_no,loan_id,apply_dt," &
                     "loan_amount,acc_code, loan_interest,loan_desc,loan_emi,loan_period)values(" &
-                   dm_id & ",'" & ent_id & "'," & emp_code & "," & memb_code & "," & loan_type & ",'" & loan_no &
-                   "', " & " " & loan_id & ",'" & Format(dt, "yyyy-MM-dd") & "'," & appli_amount & "," & acc_code &
-                   "," & intrst & ",'" & description & "'," & emi & ", " & "" & period & ")"
-        If oDb.execqry(a) < 0 Then
+                   "@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13)"
+        If oDb.execqry(a, dm_id, ent_id, emp_code, memb_code, loan_type, loan_no, loan_id, Format(dt, "yyyy-MM-dd"), appli_amount, acc_code,
+                       intrst, description, emi, period) < 0 Then
             oDb.transrollback()
             Return 0
         End If
         Dim sqlscheduule As String
-        sqlscheduule = "insert into loan_salary_details(dm_id,loan_id,sl_no,month,salary)values(" & dm_id & "," & loan_id & ",1 ," & month1 & "," & sal1 & ")"
-        If oDb.execqry(sqlscheduule) < 0 Then
+        sqlscheduule = "insert into loan_salary_details(dm_id,loan_id,sl_no,month,salary)values(@p0,@p1,1,@p2,@p3)"
+        If oDb.execqry(sqlscheduule, dm_id, loan_id, month1, sal1) < 0 Then
             oDb.transrollback()
             Return 0
         End If
 
-        sqlscheduule = "insert into loan_salary_details(dm_id,loan_id,sl_no,month,salary)values(" & dm_id & "," & loan_id & ", 2," & month2 & "," & sal2 & ")"
-        If oDb.execqry(sqlscheduule) < 0 Then
+        sqlscheduule = "insert into loan_salary_details(dm_id,loan_id,sl_no,month,salary)values(@p0,@p1,2,@p2,@p3)"
+        If oDb.execqry(sqlscheduule, dm_id, loan_id, month2, sal2) < 0 Then
             oDb.transrollback()
             Return 0
         End If
 
-        sqlscheduule = "insert into loan_salary_details(dm_id,loan_id,sl_no,month,salary)values(" & dm_id & "," & loan_id & ", 3," & month3 & "," & sal3 & ")"
-        If oDb.execqry(sqlscheduule) < 0 Then
+        sqlscheduule = "insert into loan_salary_details(dm_id,loan_id,sl_no,month,salary)values(@p0,@p1,3,@p2,@p3)"
+        If oDb.execqry(sqlscheduule, dm_id, loan_id, month3, sal3) < 0 Then
             oDb.transrollback()
             Return 0
         End If
 
         If guarntr1 <> "" Then
-            sqlscheduule = "insert into loan_guarantor(dm_id,loan_id,sl_No,gurantor,guar_memb_no)values(" & dm_id & "," & loan_id & ",1,'" & guarntr1 & "'," & guar_no1 & ")"
-            If oDb.execqry(sqlscheduule) < 0 Then
+            sqlscheduule = "insert into loan_guarantor(dm_id,loan_id,sl_No,gurantor,guar_memb_no)values(@p0,@p1,1,@p2,@p3)"
+            If oDb.execqry(sqlscheduule, dm_id, loan_id, guarntr1, guar_no1) < 0 Then
                 oDb.transrollback()
                 Return 0
             End If
 
-            sqlscheduule = "insert into loan_guarantor(dm_id,loan_id,sl_No,gurantor,guar_memb_no)values(" & dm_id & "," & loan_id & ",2,'" & guarntr2 & "'," & guar_no2 & ")"
-            If oDb.execqry(sqlscheduule) < 0 Then
+            sqlscheduule = "insert into loan_guarantor(dm_id,loan_id,sl_No,gurantor,guar_memb_no)values(@p0,@p1,2,@p2,@p3)"
+            If oDb.execqry(sqlscheduule, dm_id, loan_id, guarntr2, guar_no2) < 0 Then
                 oDb.transrollback()
                 Return 0
             End If
@@ -359,8 +358,8 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
         End If
         Dim loan_no As String = CreateNewLoanNo(loan_type_id, yr)
         a = "update  loan_application set loan_no='" & loan_no & "',approv_id =" & dm_id & ",action='" & Action & "', " &
-            " status='Payment Pending',resolution_no='" & frm_loanApproval.txt_desc.Text & "' where dm_id= " & dmid
-        If oDb.execqry(a) < 0 Then
+            " status='Payment Pending',resolution_no=@p0 where dm_id= " & dmid
+        If oDb.execqry(a, frm_loanApproval.txt_desc.Text) < 0 Then
             oDb.transrollback()
             Return 0
         End If
@@ -443,27 +442,24 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
         Dim loan As String
         loan = "insert into loan_application(dm_id,ent_id,emp_code,loan_type_id,memb_no,loan_no,loan_id,apply_dt," &
             "loan_amount,acc_code, loan_interest,loan_desc,loan_emi,loan_period,approv_id,paid_id,action,status,insurance)" &
-            "values(" & dm_id & ",'" & ent_id & "'," &
-            emp_code & "," & "
-            " & loan_type & "," & memb_no & ",'" & loan_no & "',  '" & loan_id & "','" & Format(dt, "yyyy-MM-dd") & "'," &
-             amount & "," & acc_code & "," & intrst & ",'" & description & "'," & "
-            " & emi & ", " & period & "," & t1_id & "," & t1_id & ",'Paid','Active'," & insurance & ")"
-        If oDb.execqry(loan) < 0 Then
+            "values(@p0,@p1,@p2,@p3,@p4,@p5,@p6,@p7,@p8,@p9,@p10,@p11,@p12,@p13,@p14,@p15,'Paid','Active',@p16)"
+        If oDb.execqry(loan, dm_id, ent_id, emp_code, loan_type, memb_no, loan_no, loan_id, Format(dt, "yyyy-MM-dd"),
+                       amount, acc_code, intrst, description, emi, period, t1_id, t1_id, insurance) < 0 Then
             oDb.transrollback()
             Return 0
         End If
 
         If guarntr1 <> "" Then
-            Dim sqlscheduule As String = "insert into loan_guarantor(dm_id,loan_id,sl_No,gurantor,guar_memb_no)values(" & dm_id & ",'" & loan_id & "',1,'" & guarntr1 & "'," & guar_no1 & ")"
-            If oDb.execqry(sqlscheduule) < 0 Then
+            Dim sqlscheduule As String = "insert into loan_guarantor(dm_id,loan_id,sl_No,gurantor,guar_memb_no)values(@p0,@p1,1,@p2,@p3)"
+            If oDb.execqry(sqlscheduule, dm_id, loan_id, guarntr1, guar_no1) < 0 Then
                 oDb.transrollback()
                 Return 0
             End If
         End If
 
         If guarntr2 <> "" Then
-            Dim sqlscheduule2 As String = "insert into loan_guarantor(dm_id,loan_id,sl_No,gurantor,guar_memb_no)values(" & dm_id & ",'" & loan_id & "',2,'" & guarntr2 & "'," & guar_no2 & ")"
-            If oDb.execqry(sqlscheduule2) < 0 Then
+            Dim sqlscheduule2 As String = "insert into loan_guarantor(dm_id,loan_id,sl_No,gurantor,guar_memb_no)values(@p0,@p1,2,@p2,@p3)"
+            If oDb.execqry(sqlscheduule2, dm_id, loan_id, guarntr2, guar_no2) < 0 Then
                 oDb.transrollback()
                 Return 0
             End If

@@ -38,7 +38,7 @@ Public Class LoanTests
         f.txt_apply_amnt.Text = "10000"
         f.txt_loan_period.Text = "5"
         f.txt_emi.Text = "2000"
-        f.txt_desc.Text = "House repair"
+        f.txt_desc.Text = "Daughter's house repair"
         For Each c In {f.cmb_month1, f.cmb_month2, f.cmb_month3}
             c.SelectedIndex = 1
         Next
@@ -48,15 +48,16 @@ Public Class LoanTests
         Assert.Equal({"Saved."}, Ui.Shown(Sub() f.btn_save.PerformClick()))
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1101")
         Assert.Equal(3L, Scalar("select count(*) from loan_salary_details sd inner join loan_application la on la.loan_id=sd.loan_id where la.ent_id='" & id & "'"))
+        Assert.Equal("Daughter's house repair", Scalar("select loan_desc from loan_application where ent_id='" & id & "'"))
         Ui.OpenMenu("Loan approval")
         Dim a = Forms.frm_loanApproval
         Dim row = a.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)
         a.grid_view.CurrentCell = row.Cells("ent_name")
-        a.txt_desc.Text = "L-7"
+        a.txt_desc.Text = "Board's L-7"
         Assert.Equal({"Approved."}, Ui.Shown(Sub() a.btn_save.PerformClick()))
         Dim la As DataTable = oDb.selectdata("select loan_no, resolution_no, status from loan_application where ent_id='" & id & "'")
         Assert.Equal(1, la(0)("loan_no"))
-        Assert.Equal("L-7", la(0)("resolution_no"))
+        Assert.Equal("Board's L-7", la(0)("resolution_no"))
         Assert.Equal("Payment Pending", la(0)("status"))
         Ui.OpenMenu("Loan disbursement")
         Dim d = Forms.loan_disburse
@@ -136,7 +137,7 @@ Public Class LoanTests
         NewLoanType("Marriage loan", "MRL", "24", "12")
         MemberTests.Apply("Member before the system", "Jaya P", 1601, "161")
         MemberTests.Apply("Member before the system", "Ravi K", 1602, "162")
-        MemberTests.Apply("Member before the system", "Guar A", 1603, "163")
+        MemberTests.Apply("Member before the system", "D'Souza A", 1603, "163")
         MemberTests.Apply("Member before the system", "Guar B", 1604, "164")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1601")
         Dim id2 As String = Scalar("select memb_id from memb_profile where emp_code=1602")
@@ -195,7 +196,7 @@ Public Class LoanTests
         Assert.Equal(5L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
         Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id))))
         pick("Jaya P")
-        Assert.Equal({"163", "164"}, {f.txt_guarno_1.Text, f.txt_guar_no2.Text})
+        Assert.Equal({"163", "164", "D'Souza A"}, {f.txt_guarno_1.Text, f.txt_guar_no2.Text, f.txt_guar1.Text})
         ' the top-up finds the loan, adds 10,000 over ten instalments and rebuilds the schedule
         Dim giveTopUp = Sub(emp As String)
                         Ui.OpenMenu("Loan top-up")
