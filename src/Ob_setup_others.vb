@@ -223,6 +223,7 @@ Public Class Ob_setup_others
                     If grid_items.Rows(i).Cells("dr_amt").Value > 0 Then
                         dr_id = grid_items.Rows(i).Cells("acc_code").Value
                         dr_ent = grid_items.Rows(i).Cells("ent_id").Value
+                        sub_id_dr = grid_items.Rows(i).Cells("sub_id").Value
 
                         Dim sub_id As Integer = 0
                         If sub_id_dr > 0 Then

@@ -106,7 +106,7 @@ Public Class frm_closing
         Dim v_t_id1 = l_trans.t_id
         l_trans.t_id = -1
 
-        sr_no = 1
+        sr_no = 2
         l_trans.arrayTrans.Rows.Clear()
         l_trans.arrayTransDetails.Rows.Clear()
         s_trans_total = 0

@@ -229,16 +229,21 @@ Public Class BankTests
     Public Sub TheYearIsClosedWithItsLossOnTheNetLossAccount()
         Ui.OpenMenu("Journal and opening balances")
         Dim j = Forms.Ob_setup_others
-        j.dt1.Value = #6/15/2025#
-        j.txt_descri.Text = "Building repairs"
-        For Each line In {(80002001, True), (10001001, False)}
-            j.cmb_acc.SelectedValue = CStr(line.Item1)
-            j.txt_amt.Text = "900000"
-            If line.Item2 Then j.rad_debit.Checked = True Else j.rad_credit.Checked = True
-            j.btn_add.PerformClick()
+        ' repairs paid in cash, the debit with a sub id of its own, and a discount received
+        For Each entry In {(80002001, 10001001, "3", "900000"), (10001001, 61003001, "", "1000")}
+            j.dt1.Value = #6/15/2025#
+            j.txt_descri.Text = "Building repairs"
+            For Each line In {(entry.Item1, entry.Item3, True), (entry.Item2, "", False)}
+                j.cmb_acc.SelectedValue = CStr(line.Item1)
+                j.txt_amt.Text = entry.Item4
+                j.txt_sub_id.Text = line.Item2
+                If line.Item3 Then j.rad_debit.Checked = True Else j.rad_credit.Checked = True
+                j.btn_add.PerformClick()
+            Next
+            Ui.Answer = "Yes"
+            Ui.Shown(Sub() j.btn_save.PerformClick())
         Next
-        Ui.Answer = "Yes"
-        Ui.Shown(Sub() j.btn_save.PerformClick())
+        Assert.Equal(3, Scalar("select sub_id from trans_details where dr_code=80002001 and amount=900000"))
         Ui.OpenMenu("Closing")
         Dim f = Forms.frm_closing
         f.cmb_yr.SelectedValue = #3/31/2026#
@@ -251,5 +256,7 @@ Public Class BankTests
         Dim credit = Scalar("select credit_id from p_and_l_account where yr='2026-03-31'")
         Assert.Equal(loss, CDbl(Scalar("select amount from t_details where a_code=49001002 and t_id=" & credit)))
         Assert.Equal(loss, CDbl(Scalar("select amount from trans_details where dr_code=49001002 and t_id=" & credit)))
+        ' the discount's line and the balancing line have serials of their own
+        Assert.Equal(0L, Scalar("select count(*) - count(distinct sl) from t_details where t_id=" & credit))
     End Sub
 End Class
