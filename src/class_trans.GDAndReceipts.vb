@@ -79,8 +79,8 @@ Partial Public Class class_trans
             Dim query As String = ""
             If sub_acc = "0" Then
 
-                query = "Select  sum(case when dr_code='" & acc_code & "' then amount else 0 end) - 
-            sum(case when cr_code='" & acc_code & "' then amount else 0 end )As balance
+                query = "Select  sum(case when dr_code='" & acc_code & "'" & If(sub_id = 0, "", " and sub_id=" & sub_id) & " then amount else 0 end) - 
+            sum(case when cr_code='" & acc_code & "'" & If(sub_id = 0, "", " and sub_id=" & sub_id) & " then amount else 0 end )As balance
             From t_master t inner Join trans_details d on t.t_id=d.t_id Where t_status = 11 And t_type <> 1000 
             and t_date between '" & start_date & "' and '" & dat & "'"
 
@@ -540,7 +540,7 @@ Partial Public Class class_trans
         Dim sql As String = "select distinct sub_code ,ent_name  from (select t1.bill_id,a_code,sub_code,amount as bill_amount ,
             case when amnt is null then 0 else amnt end as paid_amnt from (select td.t_id as bill_id,a_code,
             sub_code,amount from t_details td inner join t_master tm on tm.t_id=td.t_id where t_status=11 and 
-            (substring(a_code,1,5) in(44001,42002) and debit=0 ) or(substring(a_code,1,5) in(44001,42002) and debit=1 and t_type=53)) t1 left join (select sum(amount)as amnt,bill_id from 
+            ((substring(a_code,1,5) in(44001,42002) and debit=0 ) or(substring(a_code,1,5) in(44001,42002) and debit=1 and t_type=53))) t1 left join (select sum(amount)as amnt,bill_id from 
             repayment_trans rt inner join t_master tm on tm.t_id =rt.t_id where t_status=11group by bill_id)t2
             on t1.bill_id=t2.bill_id)t3 inner join vw_entities vw on vw.ent_id =t3.sub_code  where bill_amount > paid_amnt"
         Return oDb.selectdata(sql)

@@ -400,6 +400,33 @@ Public Class StockTests
         Next
         Assert.Equal(320D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and dr_sub_code='" & supplier & "' and cr_code=10001001")))
         Assert.Equal(8D, CDec(Scalar("select sum(qty) from stock_trans_details sd inner join t_master t on t.t_id=sd.t_id inner join stock_items si on si.item_id=sd.item_id where t_status=11 and item_name='Sugar 1kg'")))
+        ' two bags go back on credit: the supplier owes and is a payee until the return is deleted
+        Ui.OpenMenu("Purchase returns")
+        Dim r = Forms.frm_purchase_returs
+        r.cmb_supplier.SelectedValue = supplier
+        r.txt_dt.Value = Now.AddDays(-1)
+        r.btn_show.PerformClick()
+        r.grid_view.CurrentCell = r.grid_view.Rows(0).Cells("btn_slct")
+        Ui.Key(r, "grid_view_CellClick", r.grid_view, New DataGridViewCellEventArgs(r.grid_view.CurrentCell.ColumnIndex, 0))
+        r.grid_view2.CurrentCell = r.grid_view2.Rows(0).Cells("return_qty")
+        r.grid_view2.Rows(0).Cells("return_qty").Value = "2"
+        Ui.Key(r, "grid_view2_CellLeave", r.grid_view2, New DataGridViewCellEventArgs(r.grid_view2.CurrentCell.ColumnIndex, 0))
+        r.rad_credit.Checked = True
+        Ui.Answer = "Yes"
+        Assert.Equal("Success.", Ui.Shown(Sub() r.Button1.PerformClick()).Last())
+        Dim payees = Function()
+                         Ui.OpenMenu("Other payments")
+                         Return CType(Forms.frm_other_payments.cmb_payee.DataSource, System.Data.DataTable).Rows.Cast(Of DataRow)().Select(Function(x) CStr(x("sub_code"))).ToList()
+                     End Function
+        Assert.Contains(supplier, payees())
+        Ui.OpenMenu("Purchase returns")
+        r = Forms.frm_purchase_returs
+        r.Button2.PerformClick()
+        Dim ret = r.grid_show.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("name_1").Value = "Kochi Sugars")
+        r.grid_show.CurrentCell = ret.Cells("del")
+        Assert.Equal("Deleted", Ui.Shown(Sub() Ui.Key(r, "grid_show_CellClick", r.grid_show, New DataGridViewCellEventArgs(ret.Cells("del").ColumnIndex, ret.Index))).Last())
+        Ui.Answer = "OK"
+        Assert.DoesNotContain(supplier, payees())
     End Sub
     <Fact>
     Public Sub AnOpeningStockLineIsListedAndDeleted()
