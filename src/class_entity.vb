@@ -461,11 +461,6 @@ Public Class class_entity
         oDb.transbegin()
         Dim qry As String = ""
 
-        qry = "insert into test(id,name)values('1','test')"
-        If oDb.execqry(qry) < 1 Then
-            oDb.transrollback()
-            Return False
-        End If
         qry = "insert into banks (dm_id,bank_id,acc_no,ifsc,micr)values(" & dm_id & ",'" & SqlStr(bank_id) & "','" & SqlStr(acc_no) & "','" & SqlStr(ifsc) _
                       & "','" & SqlStr(micr) & "')"
         If oDb.execqry(qry) < 1 Then

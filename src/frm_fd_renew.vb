@@ -118,13 +118,20 @@ Public Class frm_fd_renew
             If dbForInt > 0 Then
                 oTrans.arrayTrans.Rows.Add(a_code.Bank_FD_Interest_receivables, imAcId, dbFdId, EnumDrCr.Credit, dbForInt, 3)
             End If
+            ' Less interest than was accounted: the excess is taken back from FD interest.
+            If dbRemainingInt < 0 Then
+                oTrans.arrayTrans.Rows.Add(a_code.Bank_FD_Interest, imAcId, dbFdId, EnumDrCr.Debit, -dbRemainingInt, 4)
+            End If
 
 
             If dbRemainingInt > 0 Then
                 oTrans.arrayTransDetails.Rows.Add(a_code.bank_fd, imAcId, a_code.Bank_FD_Interest, imAcId, dbFdId, dbRemainingInt, 1)
             End If
             If dbForInt > 0 Then
-                oTrans.arrayTransDetails.Rows.Add(a_code.bank_fd, imAcId, a_code.Bank_FD_Interest_receivables, imAcId, dbFdId, dbForInt, 2)
+                oTrans.arrayTransDetails.Rows.Add(a_code.bank_fd, imAcId, a_code.Bank_FD_Interest_receivables, imAcId, dbFdId, Math.Min(dbForInt, dbIntChargedtobank), 2)
+            End If
+            If dbRemainingInt < 0 Then
+                oTrans.arrayTransDetails.Rows.Add(a_code.Bank_FD_Interest, imAcId, a_code.Bank_FD_Interest_receivables, imAcId, dbFdId, -dbRemainingInt, 3)
             End If
             If oTrans.SaveFDinterest(lgTransId, dbForInt) = False Then
                 oDb.transrollback()
