@@ -149,16 +149,7 @@ Public Class StockTests
         Ui.Answer = "OK"
         Assert.Equal(1500D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and cr_code=44001001 and cr_sub_code='" & supplier & "'")))
         ' four bottles go back on credit
-        Ui.OpenMenu("Purchase returns")
-        Dim r = Forms.frm_purchase_returs
-        r.cmb_supplier.SelectedValue = supplier
-        r.txt_dt.Value = Now.AddDays(-1)
-        r.btn_show.PerformClick()
-        r.grid_view.CurrentCell = r.grid_view.Rows(0).Cells("btn_slct")
-        Ui.Key(r, "grid_view_CellClick", r.grid_view, New DataGridViewCellEventArgs(r.grid_view.CurrentCell.ColumnIndex, 0))
-        r.grid_view2.CurrentCell = r.grid_view2.Rows(0).Cells("return_qty")
-        r.grid_view2.Rows(0).Cells("return_qty").Value = "4"
-        Ui.Key(r, "grid_view2_CellLeave", r.grid_view2, New DataGridViewCellEventArgs(r.grid_view2.CurrentCell.ColumnIndex, 0))
+        Dim r = EnterReturn(supplier, "4")
         Assert.Equal("600", r.txt_tot.Text)
         Assert.Equal({"Please select payament mode"}, Ui.Shown(Sub() r.Button1.PerformClick()))
         r.rad_credit.Checked = True
@@ -178,14 +169,7 @@ Public Class StockTests
         Assert.Equal(900D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=44001001 and dr_sub_code='" & supplier & "' and cr_code=10001001")))
         Assert.Equal(2100D, CDec(Scalar("select sum(rt.amount) from repayment_trans rt inner join t_details td on td.t_id=rt.bill_id where td.a_code=44001001 and td.sub_code='" & supplier & "'")))
         ' the return is listed and deleted: the bottles count again
-        Ui.OpenMenu("Purchase returns")
-        r = Forms.frm_purchase_returs
-        r.Button2.PerformClick()
-        Dim ret = r.grid_show.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("name_1").Value = "Malabar Oils")
-        r.grid_show.CurrentCell = ret.Cells("del")
-        Ui.Answer = "Yes"
-        Assert.Equal("Deleted", Ui.Shown(Sub() Ui.Key(r, "grid_show_CellClick", r.grid_show, New DataGridViewCellEventArgs(ret.Cells("del").ColumnIndex, ret.Index))).Last())
-        Ui.Answer = "OK"
+        Assert.Equal("Deleted", DeleteReturn("Malabar Oils"))
         Assert.Equal(0L, Scalar("select count(*) from vw_trans where t_type=53 and dr_sub_code='" & supplier & "'"))
         Assert.Equal(10D, Stock("Coconut oil"))
         Assert.Equal(0, p.grid_view.Rows.Count)
@@ -258,6 +242,31 @@ Public Class StockTests
         ' the Enter comes up on the emptied item name, and is let pass
         Assert.Empty(Ui.Shown(Sub() Ui.Key(f, "txt_itm_name_KeyUp", f.txt_itm_name, New KeyEventArgs(Keys.Enter))))
     End Sub
+    ''' <summary>Opens Purchase returns on the supplier's first purchase and enters qty to return.</summary>
+    Private Shared Function EnterReturn(supplier As String, qty As String) As frm_purchase_returs
+        Ui.OpenMenu("Purchase returns")
+        Dim r = Forms.frm_purchase_returs
+        r.cmb_supplier.SelectedValue = supplier
+        r.txt_dt.Value = Now.AddDays(-1)
+        r.btn_show.PerformClick()
+        r.grid_view.CurrentCell = r.grid_view.Rows(0).Cells("btn_slct")
+        Ui.Key(r, "grid_view_CellClick", r.grid_view, New DataGridViewCellEventArgs(r.grid_view.CurrentCell.ColumnIndex, 0))
+        r.grid_view2.CurrentCell = r.grid_view2.Rows(0).Cells("return_qty")
+        r.grid_view2.Rows(0).Cells("return_qty").Value = qty
+        Ui.Key(r, "grid_view2_CellLeave", r.grid_view2, New DataGridViewCellEventArgs(r.grid_view2.CurrentCell.ColumnIndex, 0))
+        Return r
+    End Function
+    ''' <summary>Deletes the supplier's return from the list on Purchase returns; the last message.</summary>
+    Private Shared Function DeleteReturn(supplier As String) As String
+        Ui.OpenMenu("Purchase returns")
+        Dim r = Forms.frm_purchase_returs
+        r.Button2.PerformClick()
+        Dim ret = r.grid_show.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("name_1").Value = supplier)
+        r.grid_show.CurrentCell = ret.Cells("del")
+        Ui.Answer = "Yes"
+        DeleteReturn = Ui.Shown(Sub() Ui.Key(r, "grid_show_CellClick", r.grid_show, New DataGridViewCellEventArgs(ret.Cells("del").ColumnIndex, ret.Index))).Last()
+        Ui.Answer = "OK"
+    End Function
     Private Shared Function Stock(item As String) As Decimal
         Return CDec(Scalar("select sum(stock_in)-sum(stock_out) from stock_trans_master sm inner join stock_items si on si.item_id=sm.item_id inner join t_master t on t.t_id=sm.t_id where t_status=11 and item_name='" & item & "'"))
     End Function
@@ -401,31 +410,17 @@ Public Class StockTests
         Assert.Equal(320D, CDec(Scalar("select sum(amount) from vw_trans where dr_code=70001001 and dr_sub_code='" & supplier & "' and cr_code=10001001")))
         Assert.Equal(8D, CDec(Scalar("select sum(qty) from stock_trans_details sd inner join t_master t on t.t_id=sd.t_id inner join stock_items si on si.item_id=sd.item_id where t_status=11 and item_name='Sugar 1kg'")))
         ' two bags go back on credit: the supplier owes and is a payee until the return is deleted
-        Ui.OpenMenu("Purchase returns")
-        Dim r = Forms.frm_purchase_returs
-        r.cmb_supplier.SelectedValue = supplier
-        r.txt_dt.Value = Now.AddDays(-1)
-        r.btn_show.PerformClick()
-        r.grid_view.CurrentCell = r.grid_view.Rows(0).Cells("btn_slct")
-        Ui.Key(r, "grid_view_CellClick", r.grid_view, New DataGridViewCellEventArgs(r.grid_view.CurrentCell.ColumnIndex, 0))
-        r.grid_view2.CurrentCell = r.grid_view2.Rows(0).Cells("return_qty")
-        r.grid_view2.Rows(0).Cells("return_qty").Value = "2"
-        Ui.Key(r, "grid_view2_CellLeave", r.grid_view2, New DataGridViewCellEventArgs(r.grid_view2.CurrentCell.ColumnIndex, 0))
+        Dim r = EnterReturn(supplier, "2")
         r.rad_credit.Checked = True
         Ui.Answer = "Yes"
         Assert.Equal("Success.", Ui.Shown(Sub() r.Button1.PerformClick()).Last())
+        Ui.Answer = "OK"
         Dim payees = Function()
                          Ui.OpenMenu("Other payments")
                          Return CType(Forms.frm_other_payments.cmb_payee.DataSource, System.Data.DataTable).Rows.Cast(Of DataRow)().Select(Function(x) CStr(x("sub_code"))).ToList()
                      End Function
         Assert.Contains(supplier, payees())
-        Ui.OpenMenu("Purchase returns")
-        r = Forms.frm_purchase_returs
-        r.Button2.PerformClick()
-        Dim ret = r.grid_show.Rows.Cast(Of DataGridViewRow).Single(Function(x) x.Cells("name_1").Value = "Kochi Sugars")
-        r.grid_show.CurrentCell = ret.Cells("del")
-        Assert.Equal("Deleted", Ui.Shown(Sub() Ui.Key(r, "grid_show_CellClick", r.grid_show, New DataGridViewCellEventArgs(ret.Cells("del").ColumnIndex, ret.Index))).Last())
-        Ui.Answer = "OK"
+        Assert.Equal("Deleted", DeleteReturn("Kochi Sugars"))
         Assert.DoesNotContain(supplier, payees())
     End Sub
     <Fact>
