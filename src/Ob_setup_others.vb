@@ -52,7 +52,7 @@ Public Class Ob_setup_others
             MsgBox("Select Account Code")
             Exit Sub
         End If
-        If txt_amt.Text = "" Then
+        If Not IsNumeric(txt_amt.Text) Then
             MsgBox("Enter Amount")
             Exit Sub
         End If

@@ -586,7 +586,7 @@ Public Class class_dm
         End If
         Dim qry2 = "insert into fd_int_master (dm_id,int_id,min_days,max_days,int_rate,senior_int_rate,
       effect_date) values (" & dm_id & "," & int_id & ",'" & Replace(min_days, "'", "''") & "','" & Replace(max_days, "'", "''") & "'," & int_rate & ",
-      " & sn_rate & ",'" & Format(effect_date, "yyyy-MM-dd") & "')"
+      " & sn_rate.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Format(effect_date, "yyyy-MM-dd") & "')"
         If oDb.execqry(qry2) < 0 Then
             oDb.transrollback()
             Return 0

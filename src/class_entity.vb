@@ -1155,7 +1155,7 @@ Public Class class_entity
                   "and memb_id='" & SqlStr(entid) & "' "
         Dim tb As DataTable = oDb.selectdata(qry)
         If tb.Rows.Count > 0 Then
-
+            oDb.transrollback()
             msg = "Already Cancelled"
             Return msg
         End If

@@ -326,7 +326,8 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
                 oDb.transrollback()
                 Return 0
             End If
-
+        End If
+        If guarntr2 <> "" Then
             sqlscheduule = "insert into loan_guarantor(dm_id,loan_id,sl_No,gurantor,guar_memb_no)values(@p0,@p1,2,@p2,@p3)"
             If oDb.execqry(sqlscheduule, dm_id, loan_id, guarntr2, guar_no2) < 0 Then
                 oDb.transrollback()

@@ -73,7 +73,7 @@ Partial Public Class class_trans
             dat = Format(dt, "yyyy-MM-dd")
         End If
 
-        If start_date = dt Then
+        If start_date = dt And type = "ob" Then
             GetAccBalance_New = OB
         Else
             Dim query As String = ""

@@ -87,7 +87,7 @@ Partial Public Class class_trans
         Dim sql As String = "select distinct a_code,acc_name from( select t1.bill_id,a_code,sub_code,amount as bill_amount ,
             case when amnt is null then 0 else amnt end as paid_amnt,acc_name from (select td.t_id as bill_id,a_code,
             sub_code,amount from t_details td inner join t_master tm on tm.t_id=td.t_id where t_status=11 and 
-            (substring(a_code,1,5) in(44001,42002) and debit=0 ) or(substring(a_code,1,5) in(44001,42002) and debit=1 and t_type=53)) t1 left join 
+            ((substring(a_code,1,5) in(44001,42002) and debit=0 ) or(substring(a_code,1,5) in(44001,42002) and debit=1 and t_type=53))) t1 left join 
 			(select sum(amount)as amnt,bill_id from 
             repayment_trans rt inner join t_master tm on tm.t_id =rt.t_id where t_status=11group by bill_id)t2
             on t1.bill_id=t2.bill_id inner join coa on coa.acc_code =a_code where sub_code='" & Replace(entId, "'", "''") & "' )tt
@@ -99,7 +99,7 @@ Partial Public Class class_trans
 			select distinct cr_code as a_code,acc_name from( select t1.bill_id,cr_code,cr_sub_code,amount as bill_amount ,
             case when amnt is null then 0 else amnt end as paid_amnt,acc_name from (select td.t_id as bill_id,cr_code,
             cr_sub_code,amount from trans_details td inner join t_master tm on tm.t_id=td.t_id where t_status=11 and 
-            (substring(convert(varchar(50),cr_code),1,5) in(44001,42002,41002)) or(substring(convert(varchar(50),dr_code),1,5) in(44001,42002) and  t_type=53)) t1 left join 
+            ((substring(convert(varchar(50),cr_code),1,5) in(44001,42002,41002)) or(substring(convert(varchar(50),dr_code),1,5) in(44001,42002) and  t_type=53))) t1 left join 
 			(select sum(amount)as amnt,bill_id from 
             repayment_trans rt inner join t_master tm on tm.t_id =rt.t_id where t_status=11group by bill_id)t2
             on t1.bill_id=t2.bill_id inner join coa on coa.acc_code =cr_code where cr_sub_code='" & Replace(entId, "'", "''") & "' )tt
@@ -165,7 +165,7 @@ st on st.bill_id=vt.t_id inner join (select s.* from stock_items s inner join dm
         Return oDb.selectdata(sql)
     End Function
     Function GetNextFDNo() As Integer
-        Dim sql As String = "select max(fd_acc_no)+1 as fd_no from fd_receives  f inner join t_master t on t.t_id=f.t_id where t_status =11"
+        Dim sql As String = "select coalesce(max(fd_acc_no)+1,1) as fd_no from fd_receives  f inner join t_master t on t.t_id=f.t_id where t_status =11"
         Return oDb.selectdata(sql)(0)("fd_no")
 
     End Function
@@ -365,7 +365,7 @@ inner join vw_active_members vm on vm.emp_code=t1.emp_code inner join coa on coa
     Function GetSalaryRecoveryRefund(dt1 As Date, dt2 As Date, Optional condition As String = "") As DataTable
         Dim sql As String = "select t1.*,acc_name from (select sum(amount) as amount,dr_code,t_date,t_id from vw_trans 
                 where t_type=" & 64 & " and t_date between '" & Format(dt1, "yyyy-MM-dd") & "' and
-                '" & Format(dt2, "yyyy-MM-dd") & "'group by t_id,dr_code,t_date) t1 inner join coa on coa.acc_code=dr_code"
+                '" & Format(dt2, "yyyy-MM-dd") & "'" & condition & " group by t_id,dr_code,t_date) t1 inner join coa on coa.acc_code=dr_code"
         Return oDb.selectdata(sql)
     End Function
     Function GetFDBorrowingsRenewed(dt1 As Date, dt2 As Date) As DataTable

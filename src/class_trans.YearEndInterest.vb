@@ -140,12 +140,15 @@ t_master t on t.t_id=f.t_id where t_status=11 and dep_id=" & dep_id
         Dim str = "select max(paid_upto) as paid_upto from fd_interest fd inner join t_master t on fd.t_id=t.t_id
             where t_status=11 and dep_id=" & dep_id
         Dim dt As DataTable = oDb.selectdata(str)
+        ' No interest charged yet gives no date.
+        If IsDBNull(dt(0)("paid_upto")) Then Return Nothing
         Return dt(0)("paid_upto")
     End Function
     Public Function GetFDBalance(dep_id As Integer) As Double
         Dim str = "select sum(case when cr_code=41001001 then amount else 0 end)-sum(case when dr_code=41001001 then amount else 0 end) as balance
 from  trans_details t inner join t_master m on m.t_id=t.t_id where t_status=11 and sub_id =" & dep_id
         Dim dt As DataTable = oDb.selectdata(str)
+        If IsDBNull(dt(0)("balance")) Then Return 0
         Return dt(0)("balance")
     End Function
     Public Function RDWithdrawal(dep_id As Integer, tid As Long) As Boolean

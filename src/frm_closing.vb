@@ -50,6 +50,10 @@ Public Class frm_closing
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         fillGrid()
     End Sub
+    Private Sub cmb_yr_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmb_yr.SelectedIndexChanged
+        ' Another year's amounts are not the ones shown, so SHOW must be pressed again.
+        grid_items.Rows.Clear()
+    End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' The posted amounts and the profit or loss are whatever the last SHOW left in the grid
@@ -87,7 +91,7 @@ Public Class frm_closing
         If Val(txt_tot.Text) > 0 Then
             l_trans.arrayTrans.Rows.Add(a_code.NetProfit, "0", 0, 0, Val(txt_tot.Text), sr_no)
             l_trans.arrayTransDetails.Rows.Add(l_acc, "0", a_code.NetProfit, "0", 0, Val(txt_tot.Text),
-                            sr_no + 1)
+                            sr_no)
             s_trans_total += Val(txt_tot.Text)
         End If
 

@@ -313,9 +313,9 @@ Public Class frm_employee
         Dim ent As class_entity
         ent = New class_entity
         ' Quotes are doubled for the SQL literal, so O'Neil becomes O''Neil. If no member matches,
-        ' the fields are left as they are.
+        ' the fields are left as they are, but no earlier member's id stays.
         Dim mdt As DataTable = ent.GetMember(" and memb_no='" & Replace(txt_memb_code.Text, "'", "''") & "'")
-        If mdt.Rows.Count = 0 Then Exit Sub
+        If mdt.Rows.Count = 0 Then txt_ent_id.Text = "" : Exit Sub
         txt_emp_code.Text = mdt(0).Item("emp_code")
         txt_emp_name.Text = mdt(0).Item("ent_name")
         txt_emp_phn.Text = mdt(0).Item("phn_no")

@@ -416,7 +416,7 @@ Public Class frm_existing_loan
         Dim requestid As Int32 = -1
         ' Only the Select button cell loads the row. Clicks on other cells change the buttons
         ' only.
-        If grid_view.CurrentCell.Value.ToString = "Select" Then
+        If grid_view.CurrentCell IsNot Nothing AndAlso grid_view.CurrentCell.Value.ToString = "Select" Then
             requestid = grid_view.CurrentRow.Cells("dmid").Value
             FillForm(requestid)
         End If

@@ -20,7 +20,7 @@ Partial Public Class frm_sales
             txt_emp_name.Text = dt(0)("ent_name")
             txt_entid.Text = dt(0)("ent_id")
             txt_tid.Text = dt(0)("t_id")
-            txt_dt.Value = Format(dt(0)("sale_dt"), "dd-MM-yyyy")
+            txt_dt.Value = dt(0)("sale_dt")
 
             txt_tid.Text = dt(0)("t_id")
             txt_bill_id.Text = dt(0)("bill_id")

@@ -38,7 +38,9 @@ Public Class frm_sales_return_popup
     End Sub
 
     Private Sub grid_sold_items_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid_sold_items.CellClick
-        ' A click toggles the row (both branches cleared it) and the total follows.
+        ' A click toggles the row (both branches cleared it) and the total follows. With no rows
+        ' there is no current row.
+        If grid_sold_items.CurrentRow Is Nothing Then Exit Sub
         If (grid_sold_items.CurrentRow.Cells("sel").Value = 1) Then
             grid_sold_items.CurrentRow.Cells("sel").Value = 0
         Else

@@ -246,6 +246,12 @@ Public Class BankTests
         Assert.Equal(3, Scalar("select sub_id from trans_details where dr_code=80002001 and amount=900000"))
         Ui.OpenMenu("Closing")
         Dim f = Forms.frm_closing
+        ' amounts shown for one year are not posted under another
+        f.cmb_yr.SelectedValue = #3/31/2026#
+        f.Button1.PerformClick()
+        f.cmb_yr.SelectedValue = #3/31/2027#
+        Assert.Empty(Ui.Shown(Sub() f.Button2.PerformClick()))
+        Assert.Equal(0L, Scalar("select count(*) from p_and_l_account"))
         f.cmb_yr.SelectedValue = #3/31/2026#
         f.Button1.PerformClick()
         Dim loss = -Val(f.txt_tot.Text)

@@ -19,6 +19,7 @@ Public Class DepositTests
         Assert.Equal("250.75", f.txt_dr_tot.Text)
         Ui.Key(f, "grid_items_CellClick", f.grid_items, New DataGridViewCellEventArgs(f.grid_items.Columns("del").Index, 2))
         Assert.Empty(Ui.Shown(Sub() add(10001001, "250.75", False)))
+        Assert.Equal({"Enter Amount"}, Ui.Shown(Sub() add(10001001, "abc", False)))
         Assert.Equal(3, f.grid_items.Rows.Count)
         Ui.Answer = "Yes"
         Ui.Shown(Sub() f.btn_save.PerformClick())
@@ -81,7 +82,14 @@ Public Class DepositTests
         s.txt_day_frm.Text = "1"
         s.txt_day_to.Text = "365"
         s.txt_int_rate.Text = "7.25"
-        Assert.Equal({"Saved."}, Ui.Shown(Sub() s.btn_save.PerformClick()))
+        ' on a machine whose decimal separator is a comma too
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal({"Saved."}, Ui.Shown(Sub() s.btn_save.PerformClick()))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Assert.Equal(7.75D, CDec(Scalar("select senior_int_rate from fd_int_master where max_days=365")))
         MemberTests.Apply("Member before the system", "Mini P", 602, "62")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=602")

@@ -143,10 +143,18 @@ Public Class GdTests
         Dim p = Forms.frm_gd_payment
         p.cmb_chit.SelectedIndex = p.cmb_chit.FindStringExact("Pooja 2027 B")
         p.cmb_winner.SelectedValue = w
-        p.rd_cash.Checked = True
+        ' paid on the opening day, the cash balance of that day counts it
+        Dim cash = Function()
+                       p.txt_dt.Value = #4/1/2025#
+                       p.rd_bank.Checked = True
+                       p.rd_cash.Checked = True
+                       Return Val(p.lbl_bal.Text)
+                   End Function
+        Dim before = cash()
         p.txt_amnt.Text = lot(0)("prize_mny").ToString()
         Assert.Equal("Success", Ui.Shown(Sub() p.btn_save.PerformClick()).Last())
         Ui.Answer = "OK"
+        Assert.Equal(before - CDbl(lot(0)("prize_mny")), cash())
         Assert.Equal(CDec(lot(0)("prize_mny")), CDec(Scalar("select sum(amount) from vw_trans where t_type=25 and dr_sub_code='" & w & "' and cr_code=10001001")))
         Assert.Equal("10001001", p.txt_pay_acc.Text)
         ' then undone in turn: the payment reversed, the approval cancelled, the winner deleted

@@ -16,6 +16,8 @@ Public Class LoanTests
     Public Sub AnExistingLoansGuarantorMayNotBeTheBorrower()
         Ui.OpenMenu("Existing loan")
         Dim f = Forms.frm_existing_loan
+        ' a click on a header of the empty list loads nothing
+        Ui.Key(f, "grid_view_CellClick", f.grid_view, New DataGridViewCellEventArgs(0, -1))
         f.txt_empcode.Text = "1401"
         f.txt_mem_no.Text = "131"
         f.txt_guarno_1.Text = "131"
@@ -39,6 +41,8 @@ Public Class LoanTests
         f.txt_loan_period.Text = "5"
         f.txt_emi.Text = "2000"
         f.txt_desc.Text = "Daughter's house repair"
+        f.txt_guarantor1.Text = "Ravi K"
+        f.txt_guar_no1.Text = "162"
         For Each c In {f.cmb_month1, f.cmb_month2, f.cmb_month3}
             c.SelectedIndex = 1
         Next
@@ -49,6 +53,8 @@ Public Class LoanTests
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=1101")
         Assert.Equal(3L, Scalar("select count(*) from loan_salary_details sd inner join loan_application la on la.loan_id=sd.loan_id where la.ent_id='" & id & "'"))
         Assert.Equal("Daughter's house repair", Scalar("select loan_desc from loan_application where ent_id='" & id & "'"))
+        ' only the one guarantor named
+        Assert.Equal(1L, Scalar("select count(*) from loan_guarantor lg inner join loan_application la on la.dm_id=lg.dm_id where la.ent_id='" & id & "'"))
         Ui.OpenMenu("Loan approval")
         Dim a = Forms.frm_loanApproval
         Dim row = a.grid_view.Rows.Cast(Of DataGridViewRow).Single(Function(r) r.Cells("ent_id").Value = id)

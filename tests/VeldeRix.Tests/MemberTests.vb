@@ -158,6 +158,12 @@ Public Class MemberTests
         Apply("Member before the system", "Kavya L", 9001, "91")
         Ui.OpenMenu("Employees")
         Dim f = Forms.frm_employee
+        ' a code that matches nobody keeps no earlier member's id
+        For Each code In {"91", "99"}
+            f.txt_memb_code.Text = code
+            Ui.Key(f, "txt_memb_code_Leave", f.txt_memb_code, EventArgs.Empty)
+        Next
+        Assert.Equal("", f.txt_ent_id.Text)
         f.txt_memb_code.Text = "91"
         Ui.Key(f, "txt_memb_code_Leave", f.txt_memb_code, EventArgs.Empty)
         f.txt_emp_code.Text = "9001"

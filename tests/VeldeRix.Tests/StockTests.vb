@@ -108,6 +108,10 @@ Public Class StockTests
         p.grid_sold_items.CurrentCell = p.grid_sold_items.Rows(0).Cells("sel")
         Ui.Key(p, "grid_sold_items_CellClick", p.grid_sold_items, New DataGridViewCellEventArgs(0, 0))
         Assert.Equal("60", p.txt_tot.Text)
+        ' with no rows, a click on a header changes nothing
+        p.grid_sold_items.Rows.Clear()
+        Ui.Key(p, "grid_sold_items_CellClick", p.grid_sold_items, New DataGridViewCellEventArgs(0, -1))
+        Assert.Equal("60", p.txt_tot.Text)
     End Sub
     <Fact>
     Public Sub ACreditPurchaseBringsStockInAndOwesTheSupplier()
@@ -332,7 +336,15 @@ Public Class StockTests
         Dim sale = "select {0} from receipts r inner join t_master t on t.t_id=r.t_id inner join t_details d on d.t_id=t.t_id where t_status=11 and t_type=18 and d.sub_code='{1}'"
         ' the credit receipt is found by its number and printed again, then the erasers are returned
         Dim no = Scalar(String.Format(sale, "receipt_no", id))
-        find(no, True)
+        ' on a month-first machine too it comes back with its own date
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            find(no, True)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        Assert.Equal(CDate(Scalar(String.Format(sale, "t_date", id))), f.txt_dt.Value.Date)
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_dupe.PerformClick()))
         find(no, True)
         Assert.True(f.butn_delete.Visible And f.btn_edit.Enabled)
