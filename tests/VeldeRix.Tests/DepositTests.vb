@@ -83,13 +83,7 @@ Public Class DepositTests
         s.txt_day_to.Text = "365"
         s.txt_int_rate.Text = "7.25"
         ' on a machine whose decimal separator is a comma too
-        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        Try
-            Assert.Equal({"Saved."}, Ui.Shown(Sub() s.btn_save.PerformClick()))
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        Ui.InCulture("de-DE", Sub() Assert.Equal({"Saved."}, Ui.Shown(Sub() s.btn_save.PerformClick())))
         Assert.Equal(7.75D, CDec(Scalar("select senior_int_rate from fd_int_master where max_days=365")))
         MemberTests.Apply("Member before the system", "Mini P", 602, "62")
         Dim id As String = Scalar("select memb_id from memb_profile where emp_code=602")

@@ -337,13 +337,7 @@ Public Class StockTests
         ' the credit receipt is found by its number and printed again, then the erasers are returned
         Dim no = Scalar(String.Format(sale, "receipt_no", id))
         ' on a month-first machine too it comes back with its own date
-        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
-        Try
-            find(no, True)
-        Finally
-            Threading.Thread.CurrentThread.CurrentCulture = culture
-        End Try
+        Ui.InCulture("en-US", Sub() find(no, True))
         Assert.Equal(CDate(Scalar(String.Format(sale, "t_date", id))), f.txt_dt.Value.Date)
         Assert.Equal({"preview"}, Ui.Shown(Sub() f.btn_dupe.PerformClick()))
         find(no, True)

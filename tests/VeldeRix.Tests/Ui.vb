@@ -113,6 +113,16 @@ Friend Module Ui
     Public Sub Key(f As Form, handler As String, sender As Control, e As EventArgs)
         f.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {sender, e})
     End Sub
+    ''' <summary>Runs act with the thread's culture set to name, as on a machine of that culture.</summary>
+    Public Sub InCulture(name As String, act As Action)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            act()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
     ''' <summary>The first cell of a query's first row.</summary>
     Public Function Scalar(sql As String) As Object
         Return oDb.selectdata(sql)(0)(0)
