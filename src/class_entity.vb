@@ -868,7 +868,7 @@ Public Class class_entity
 
 
         Dim qr1 As String = "insert into loan_setup (dm_id,type_id,eff_date,loan_type,recov_mode,max_no_install,rate_intrest_annum," &
-         " penalty_intrst,emi_due_date)values(" & dm_id & "," & typ_id & ",'" & dt & "','" & SqlStr(loanType) & "'," & " '" & SqlStr(loan_rec_mode) &
+         " penalty_intrst,emi_due_date)values(" & dm_id & "," & typ_id & ",'" & Format(dt, "yyyy-MM-dd") & "','" & SqlStr(loanType) & "'," & " '" & SqlStr(loan_rec_mode) &
          "'," & maxNoInstall & "," & intrstRate & "," & penaltyIntrst & "," & emi_due_dt & ")"
         If oDb.execqry(qr1) < 0 Then
             oDb.transrollback()

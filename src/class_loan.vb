@@ -50,7 +50,7 @@ Public Class class_loan
 
             a = "select * from loan_application la inner join dm on dm.dm_id=la.dm_id where dm_status=11 and loan_no=" & loan_no
             Dim sql As DataTable = oDb.selectdata(a)
-            If Not IsDBNull(sql(0)("loan_id")) Then
+            If sql.Rows.Count > 0 AndAlso Not IsDBNull(sql(0)("loan_id")) Then
                 loan_id = sql(0)("loan_id")
             Else
                 MsgBox("Loan number error")
@@ -516,7 +516,7 @@ inner join loan_payment lp on lp.loan_id=la.loan_id
         tr.Payee = frm_existing_loan.txt_borrowr.Text
 
         If instalment = 0 Then
-            instalment = Math.Round((amnt / emi) + 0.1, 0)
+            instalment = Math.Ceiling(amnt / emi)
         End If
 
         Dim frmdt As Date

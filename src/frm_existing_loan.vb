@@ -216,12 +216,14 @@ Public Class frm_existing_loan
 
     Private Sub txt_period_KeyUp(sender As Object, e As KeyEventArgs) Handles txt_period.KeyUp
         ' KeyUp runs after the character is already in the box. Keys 48–57 are the top-row digits,
-        ' 96–105 the numpad digits, 8 Backspace, 46 Delete, plus Tab. Any other key, including the
-        ' decimal point and Shift, empties the whole field. The other numeric boxes repeat this
-        ' same test.
+        ' 96–105 the numpad digits, 8 Backspace, 46 Delete, 16 Shift, 35–40 End, Home and the
+        ' arrows, plus Tab. Any other key, including the decimal point, empties the whole field.
+        ' The other numeric boxes repeat this same test; the interest rate also takes the decimal
+        ' point (110 and 190).
         If Not (e.KeyValue >= 48 And e.KeyValue <= 57 _
             Or e.KeyValue >= 96 And e.KeyValue <= 105 _
             Or e.KeyValue = 8 Or e.KeyValue = 46 _
+            Or e.KeyValue = 16 Or e.KeyValue >= 35 And e.KeyValue <= 40 _
             Or e.KeyData = System.Windows.Forms.Keys.Tab) Then
             MsgBox("Enter Number")
             txt_period.Text = ""
@@ -232,6 +234,7 @@ Public Class frm_existing_loan
         If Not (e.KeyValue >= 48 And e.KeyValue <= 57 _
             Or e.KeyValue >= 96 And e.KeyValue <= 105 _
             Or e.KeyValue = 8 Or e.KeyValue = 46 _
+            Or e.KeyValue = 16 Or e.KeyValue >= 35 And e.KeyValue <= 40 _
             Or e.KeyData = System.Windows.Forms.Keys.Tab) Then
             MsgBox("Then Numbers only")
             txt_loan_amnt.Text = ""
@@ -260,6 +263,7 @@ Public Class frm_existing_loan
         If Not (e.KeyValue >= 48 And e.KeyValue <= 57 _
             Or e.KeyValue >= 96 And e.KeyValue <= 105 _
             Or e.KeyValue = 8 Or e.KeyValue = 46 _
+            Or e.KeyValue = 16 Or e.KeyValue >= 35 And e.KeyValue <= 40 _
             Or e.KeyData = System.Windows.Forms.Keys.Tab) Then
             MsgBox("Then Numbers only")
             txt_balance.Text = ""
@@ -278,6 +282,7 @@ Public Class frm_existing_loan
         If Not (e.KeyValue >= 48 And e.KeyValue <= 57 _
             Or e.KeyValue >= 96 And e.KeyValue <= 105 _
             Or e.KeyValue = 8 Or e.KeyValue = 46 _
+            Or e.KeyValue = 16 Or e.KeyValue >= 35 And e.KeyValue <= 40 Or e.KeyValue = 110 Or e.KeyValue = 190 _
             Or e.KeyData = System.Windows.Forms.Keys.Tab) Then
             MsgBox("Then Numbers only")
             txt_intrst_rt.Text = ""
@@ -292,6 +297,7 @@ Public Class frm_existing_loan
         If Not (e.KeyValue >= 48 And e.KeyValue <= 57 _
             Or e.KeyValue >= 96 And e.KeyValue <= 105 _
             Or e.KeyValue = 8 Or e.KeyValue = 46 _
+            Or e.KeyValue = 16 Or e.KeyValue >= 35 And e.KeyValue <= 40 _
             Or e.KeyData = System.Windows.Forms.Keys.Tab) Then
             MsgBox("Then Numbers only")
             txt_emi.Text = ""
@@ -306,6 +312,7 @@ Public Class frm_existing_loan
         If Not (e.KeyValue >= 48 And e.KeyValue <= 57 _
             Or e.KeyValue >= 96 And e.KeyValue <= 105 _
             Or e.KeyValue = 8 Or e.KeyValue = 46 _
+            Or e.KeyValue = 16 Or e.KeyValue >= 35 And e.KeyValue <= 40 _
             Or e.KeyData = System.Windows.Forms.Keys.Tab) Then
             MsgBox("Then Numbers only")
             txt_guarno_1.Text = ""
@@ -320,6 +327,7 @@ Public Class frm_existing_loan
         If Not (e.KeyValue >= 48 And e.KeyValue <= 57 _
             Or e.KeyValue >= 96 And e.KeyValue <= 105 _
             Or e.KeyValue = 8 Or e.KeyValue = 46 _
+            Or e.KeyValue = 16 Or e.KeyValue >= 35 And e.KeyValue <= 40 _
             Or e.KeyData = System.Windows.Forms.Keys.Tab) Then
             MsgBox("Then Numbers only")
             txt_guar_no2.Text = ""

@@ -67,8 +67,8 @@ Public Class frm_int_refund
 
             ' The employee code comes from the member lookup above, so that lookup must run first.
             Dim dt1 As DataTable = dsloan.GetMemberLoanSetup(Val(txt_emp_code.Text), cmb_loan.SelectedValue, loan_no)
-            If dt1.Rows.Count = 0 Then
-                MsgBox("No Loan")
+            If dt1 Is Nothing OrElse dt1.Rows.Count = 0 Then
+                If dt1 IsNot Nothing Then MsgBox("No Loan")
                 ' The previous member's loan must not stay chosen.
                 txt_loan_id.Text = ""
                 Exit Sub

@@ -160,7 +160,10 @@ Public Class LoanTests
                         f.txt_loan_amnt.Text = amount
                         Ui.Key(f, "txt_loan_amnt_KeyUp", f.txt_loan_amnt, New KeyEventArgs(Keys.D0))
                         f.txt_balance.Text = "40000"
-                        f.txt_intrst_rt.Text = "12"
+                        ' a rate with a decimal point, and Home in the box, keep what is typed
+                        f.txt_intrst_rt.Text = "12.5"
+                        Assert.Empty(Ui.Shown(Sub() Ui.Key(f, "txt_intrst_rt_KeyUp", f.txt_intrst_rt, New KeyEventArgs(Keys.OemPeriod))))
+                        Assert.Empty(Ui.Shown(Sub() Ui.Key(f, "txt_intrst_rt_KeyUp", f.txt_intrst_rt, New KeyEventArgs(Keys.Home))))
                         f.txt_emi.Text = "5000"
                         f.txt_period.Text = "12"
                         f.txt_dt.Value = #1/10/2025#
@@ -177,6 +180,7 @@ Public Class LoanTests
         Dim acc = Scalar("select acc_code from loan_application where ent_id='" & id & "'")
         Dim opening = "select coalesce(sum(amount),0) from vw_trans where dr_code=" & acc & " and dr_sub_code='{0}' and cr_code=40001003"
         Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id))))
+        Assert.Equal(12.5D, CDec(Scalar("select loan_interest from loan_application where ent_id='" & id & "'")))
         ' eight instalments of 5,000 on the balance
         Assert.Equal(8L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
         Assert.Equal(40000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
@@ -193,13 +197,15 @@ Public Class LoanTests
         enter("8", "60000")
         Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id))))
         Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id2))))
-        ' its EMI corrected: the schedule follows, and it comes back with its own two guarantors
+        ' its EMI corrected: the schedule follows, its last instalment taking what remains, and it
+        ' comes back with its own two guarantors
         pick("Jaya P")
-        f.txt_emi.Text = "8000"
+        f.txt_emi.Text = "12000"
         Ui.Answer = "Yes"
         Assert.Equal("Success..", Ui.Shown(Sub() f.btn_edit.PerformClick()).Last())
         Ui.Answer = "OK"
-        Assert.Equal(5L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
+        Assert.Equal(4L, Scalar("select count(*) from loan_repayment_schedule where ent_id='" & id & "'"))
+        Assert.Equal(40000D, CDec(Scalar("select sum(principal) from loan_repayment_schedule where ent_id='" & id & "'")))
         Assert.Equal(40000D, CDec(Scalar(String.Format(opening, id))))
         pick("Jaya P")
         Assert.Equal({"163", "164", "D'Souza A"}, {f.txt_guarno_1.Text, f.txt_guar_no2.Text, f.txt_guar1.Text})
@@ -252,6 +258,9 @@ Public Class LoanTests
         r.cmb_loan.SelectedIndex = r.cmb_loan.FindStringExact("Marriage loan")
         Assert.Equal({"Enter Member No."}, Ui.Shown(Sub() r.Button1.PerformClick()))
         r.txt_mno.Text = "161"
+        r.txt_loan_no.Text = "99"
+        Assert.Equal({"Loan number error"}, Ui.Shown(Sub() r.Button1.PerformClick()))
+        r.txt_loan_no.Text = ""
         Assert.Empty(Ui.Shown(Sub() r.Button1.PerformClick()))
         Assert.Equal(loan.ToString(), r.txt_loan_id.Text)
         r.txt_int.Text = "150"
